@@ -1,0 +1,21 @@
+using NorvoZo.Drawing;
+
+namespace Presets
+{
+	/// <summary>
+	/// No adjustment defaults; only binds shape and empties its list.
+	/// </summary>
+	internal class PlainShapeM : ShapeObject
+	{
+		double Guide01;
+		double Guide02;
+
+
+		public PlainShapeM(Shape sourceShape)
+		{
+			shape = sourceShape;
+
+			shape.ᜀ().ᜀ().Clear();
+		}
+	}
+}

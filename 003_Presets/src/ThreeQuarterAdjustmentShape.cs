@@ -1,0 +1,42 @@
+using NorvoZo.Drawing;
+
+namespace	Presets
+{
+	/// <summary>
+	/// Preset with three equal defaults of 25000. Loading runs last, so stored values take
+	/// precedence over these.
+	/// </summary>
+	class ThreeQuarterAdjustmentShape : ShapeObject
+	{
+		private double	guide1;
+		private double	guide2;
+		private double	guide3;
+		private double	guide4;
+		private double	guide5;
+		private double	guide6;
+		private double	guide7;
+		private double	guide8;
+		private double	guide9;
+		private double	guide10;
+		private double	guide11;
+		private double	guide12;
+		private double	guide13;
+		private double	guide14;
+		private double	guide15;
+		private double	guide16;
+		private double	guide17;
+		private double	guide18;
+		private double	guide19;
+		private double	guide20;
+		public ThreeQuarterAdjustmentShape(NorvoZo.Drawing.Shape shape)
+		{
+			this.shape = shape;
+			// Clear before assigning, so no earlier adjustment entries remain.
+			this.shape.ᜀ().ᜀ().Clear();
+			this.adj1 = Helper.FmlaLiteralValue(25000.0);
+			this.adj2 = Helper.FmlaLiteralValue(25000.0);
+			this.adj3 = Helper.FmlaLiteralValue(25000.0);
+			base.SetLoadedAvLstValues(this.shape);
+		}
+	}
+}

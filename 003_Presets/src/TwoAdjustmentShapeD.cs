@@ -1,0 +1,33 @@
+using NorvoZo.Drawing;
+
+namespace Presets
+{
+	internal class TwoAdjustmentShapeD : ShapeObject
+	{
+		double Guide01;
+		double Guide02;
+		double Guide03;
+		double Guide04;
+		double Guide05;
+		double Guide06;
+		double Guide07;
+		double Guide08;
+		double Guide09;
+		double Guide10;
+
+
+		/// <summary>
+		/// Same defaults as TwoAdjustmentShapeC; loaded values applied afterwards override both.
+		/// </summary>
+		public TwoAdjustmentShapeD(Shape sourceShape)
+		{
+			shape = sourceShape;
+
+			shape.ᜀ().ᜀ().Clear();
+
+			Adjustment1 = Helper.FmlaLiteralValue(50000);
+			Adjustment2 = Helper.FmlaLiteralValue(50000);
+			SetLoadedAvLstValues(shape);
+		}
+	}
+}

@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_416 As Label
+    Friend WithEvents lbl_426 As Label
+    Friend WithEvents lbl_431 As Label
+    Friend WithEvents lbl_411 As Label
+    Friend WithEvents lbl_405 As Label
+    Friend WithEvents lbl_440 As Label
+    Friend WithEvents lbl_417 As Label
+    Friend WithEvents lbl_424 As Label
+    Friend WithEvents lbl_433 As Label
+    Friend WithEvents lbl_412 As Label
+    Friend WithEvents lbl_408 As Label
+    Friend WithEvents lbl_438 As Label
+    Friend WithEvents lbl_419 As Label
+    Friend WithEvents lbl_421 As Label
+    Friend WithEvents lbl_436 As Label
+    Friend WithEvents lbl_410 As Label
+    Friend WithEvents lbl_406 As Label
+    Friend WithEvents lbl_435 As Label
+    Friend WithEvents lbl_422 As Label
+    Friend WithEvents lbl_423 As Label
+    Friend WithEvents lbl_434 As Label
+    Friend WithEvents lbl_407 As Label
+    Friend WithEvents lbl_404 As Label
+    Friend WithEvents lbl_437 As Label
+    Friend WithEvents lbl_420 As Label
+    Friend WithEvents lbl_418 As Label
+    Friend WithEvents lbl_432 As Label
+    Friend WithEvents lbl_409 As Label
+    Friend WithEvents pan_10 As Panel
+    Friend WithEvents lbl_Tage10 As Label
+    Friend WithEvents lbl_Monat_10 As Label
+    Friend WithEvents lbl_478 As Label
+    Friend WithEvents lbl_491 As Label
+    Friend WithEvents lbl_492 As Label
+    Friend WithEvents lbl_451 As Label
+    Friend WithEvents lbl_464 As Label
+    Friend WithEvents lbl_452 As Label
+    Friend WithEvents lbl_477 As Label
+    Friend WithEvents lbl_479 As Label
+    Friend WithEvents lbl_465 As Label
+    Friend WithEvents lbl_475 As Label
+    Friend WithEvents lbl_480 As Label
+    Friend WithEvents lbl_463 As Label
+    Friend WithEvents lbl_453 As Label
+    Friend WithEvents lbl_489 As Label
+    Friend WithEvents lbl_466 As Label
+    Friend WithEvents lbl_476 As Label
+End Class

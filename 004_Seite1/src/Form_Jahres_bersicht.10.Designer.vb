@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_227 As Label
+    Friend WithEvents lbl_229 As Label
+    Friend WithEvents lbl_215 As Label
+    Friend WithEvents lbl_225 As Label
+    Friend WithEvents lbl_230 As Label
+    Friend WithEvents lbl_213 As Label
+    Friend WithEvents lbl_203 As Label
+    Friend WithEvents lbl_239 As Label
+    Friend WithEvents lbl_216 As Label
+    Friend WithEvents lbl_226 As Label
+    Friend WithEvents lbl_231 As Label
+    Friend WithEvents lbl_211 As Label
+    Friend WithEvents lbl_205 As Label
+    Friend WithEvents lbl_240 As Label
+    Friend WithEvents lbl_217 As Label
+    Friend WithEvents lbl_224 As Label
+    Friend WithEvents lbl_233 As Label
+    Friend WithEvents lbl_212 As Label
+    Friend WithEvents lbl_208 As Label
+    Friend WithEvents lbl_238 As Label
+    Friend WithEvents lbl_219 As Label
+    Friend WithEvents lbl_221 As Label
+    Friend WithEvents lbl_236 As Label
+    Friend WithEvents lbl_210 As Label
+    Friend WithEvents lbl_206 As Label
+    Friend WithEvents lbl_235 As Label
+    Friend WithEvents lbl_222 As Label
+    Friend WithEvents lbl_223 As Label
+    Friend WithEvents lbl_234 As Label
+    Friend WithEvents lbl_207 As Label
+    Friend WithEvents lbl_204 As Label
+    Friend WithEvents lbl_237 As Label
+    Friend WithEvents lbl_220 As Label
+    Friend WithEvents lbl_218 As Label
+    Friend WithEvents lbl_232 As Label
+    Friend WithEvents lbl_209 As Label
+    Friend WithEvents pan_6 As Panel
+    Friend WithEvents lbl_Tage6 As Label
+    Friend WithEvents lbl_Monat_6 As Label
+    Friend WithEvents lbl_278 As Label
+    Friend WithEvents lbl_291 As Label
+    Friend WithEvents lbl_292 As Label
+    Friend WithEvents lbl_251 As Label
+    Friend WithEvents lbl_264 As Label
+    Friend WithEvents lbl_252 As Label
+    Friend WithEvents lbl_277 As Label
+    Friend WithEvents lbl_279 As Label
+End Class

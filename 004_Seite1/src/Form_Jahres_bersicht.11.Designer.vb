@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_265 As Label
+    Friend WithEvents lbl_275 As Label
+    Friend WithEvents lbl_280 As Label
+    Friend WithEvents lbl_263 As Label
+    Friend WithEvents lbl_253 As Label
+    Friend WithEvents lbl_289 As Label
+    Friend WithEvents lbl_266 As Label
+    Friend WithEvents lbl_276 As Label
+    Friend WithEvents lbl_281 As Label
+    Friend WithEvents lbl_261 As Label
+    Friend WithEvents lbl_255 As Label
+    Friend WithEvents lbl_290 As Label
+    Friend WithEvents lbl_267 As Label
+    Friend WithEvents lbl_274 As Label
+    Friend WithEvents lbl_283 As Label
+    Friend WithEvents lbl_262 As Label
+    Friend WithEvents lbl_258 As Label
+    Friend WithEvents lbl_288 As Label
+    Friend WithEvents lbl_269 As Label
+    Friend WithEvents lbl_271 As Label
+    Friend WithEvents lbl_286 As Label
+    Friend WithEvents lbl_260 As Label
+    Friend WithEvents lbl_256 As Label
+    Friend WithEvents lbl_285 As Label
+    Friend WithEvents lbl_272 As Label
+    Friend WithEvents lbl_273 As Label
+    Friend WithEvents lbl_284 As Label
+    Friend WithEvents lbl_257 As Label
+    Friend WithEvents lbl_254 As Label
+    Friend WithEvents lbl_287 As Label
+    Friend WithEvents lbl_270 As Label
+    Friend WithEvents lbl_268 As Label
+    Friend WithEvents lbl_282 As Label
+    Friend WithEvents lbl_259 As Label
+    Friend WithEvents pan_7 As Panel
+    Friend WithEvents lbl_Tage7 As Label
+    Friend WithEvents lbl_Monat_7 As Label
+    Friend WithEvents lbl_328 As Label
+    Friend WithEvents lbl_341 As Label
+    Friend WithEvents lbl_342 As Label
+    Friend WithEvents lbl_301 As Label
+    Friend WithEvents lbl_314 As Label
+    Friend WithEvents lbl_302 As Label
+    Friend WithEvents lbl_327 As Label
+    Friend WithEvents lbl_329 As Label
+    Friend WithEvents lbl_315 As Label
+    Friend WithEvents lbl_325 As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_330 As Label
+    Friend WithEvents lbl_313 As Label
+    Friend WithEvents lbl_303 As Label
+    Friend WithEvents lbl_339 As Label
+    Friend WithEvents lbl_316 As Label
+    Friend WithEvents lbl_326 As Label
+    Friend WithEvents lbl_331 As Label
+    Friend WithEvents lbl_311 As Label
+    Friend WithEvents lbl_305 As Label
+    Friend WithEvents lbl_340 As Label
+    Friend WithEvents lbl_317 As Label
+    Friend WithEvents lbl_324 As Label
+    Friend WithEvents lbl_333 As Label
+    Friend WithEvents lbl_312 As Label
+    Friend WithEvents lbl_308 As Label
+    Friend WithEvents lbl_338 As Label
+    Friend WithEvents lbl_319 As Label
+    Friend WithEvents lbl_321 As Label
+    Friend WithEvents lbl_336 As Label
+    Friend WithEvents lbl_310 As Label
+    Friend WithEvents lbl_306 As Label
+    Friend WithEvents lbl_335 As Label
+    Friend WithEvents lbl_322 As Label
+    Friend WithEvents lbl_323 As Label
+    Friend WithEvents lbl_334 As Label
+    Friend WithEvents lbl_307 As Label
+    Friend WithEvents lbl_304 As Label
+    Friend WithEvents lbl_337 As Label
+    Friend WithEvents lbl_320 As Label
+    Friend WithEvents lbl_318 As Label
+    Friend WithEvents lbl_332 As Label
+    Friend WithEvents lbl_309 As Label
+    Friend WithEvents pan_8 As Panel
+    Friend WithEvents lbl_Tage8 As Label
+    Friend WithEvents lbl_Monat_8 As Label
+    Friend WithEvents lbl_378 As Label
+    Friend WithEvents lbl_391 As Label
+    Friend WithEvents lbl_392 As Label
+    Friend WithEvents lbl_351 As Label
+    Friend WithEvents lbl_364 As Label
+    Friend WithEvents lbl_352 As Label
+    Friend WithEvents lbl_377 As Label
+    Friend WithEvents lbl_379 As Label
+    Friend WithEvents lbl_365 As Label
+    Friend WithEvents lbl_375 As Label
+    Friend WithEvents lbl_380 As Label
+    Friend WithEvents lbl_363 As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_481 As Label
+    Friend WithEvents lbl_461 As Label
+    Friend WithEvents lbl_455 As Label
+    Friend WithEvents lbl_490 As Label
+    Friend WithEvents lbl_467 As Label
+    Friend WithEvents lbl_474 As Label
+    Friend WithEvents lbl_483 As Label
+    Friend WithEvents lbl_462 As Label
+    Friend WithEvents lbl_458 As Label
+    Friend WithEvents lbl_488 As Label
+    Friend WithEvents lbl_469 As Label
+    Friend WithEvents lbl_471 As Label
+    Friend WithEvents lbl_486 As Label
+    Friend WithEvents lbl_460 As Label
+    Friend WithEvents lbl_456 As Label
+    Friend WithEvents lbl_485 As Label
+    Friend WithEvents lbl_472 As Label
+    Friend WithEvents lbl_473 As Label
+    Friend WithEvents lbl_484 As Label
+    Friend WithEvents lbl_457 As Label
+    Friend WithEvents lbl_454 As Label
+    Friend WithEvents lbl_487 As Label
+    Friend WithEvents lbl_470 As Label
+    Friend WithEvents lbl_468 As Label
+    Friend WithEvents lbl_482 As Label
+    Friend WithEvents lbl_459 As Label
+    Friend WithEvents pan_11 As Panel
+    Friend WithEvents lbl_Tage11 As Label
+    Friend WithEvents lbl_Monat_11 As Label
+    Friend WithEvents lbl_528 As Label
+    Friend WithEvents lbl_541 As Label
+    Friend WithEvents lbl_542 As Label
+    Friend WithEvents lbl_501 As Label
+    Friend WithEvents lbl_514 As Label
+    Friend WithEvents lbl_502 As Label
+    Friend WithEvents lbl_527 As Label
+    Friend WithEvents lbl_529 As Label
+    Friend WithEvents lbl_515 As Label
+    Friend WithEvents lbl_525 As Label
+    Friend WithEvents lbl_530 As Label
+    Friend WithEvents lbl_513 As Label
+    Friend WithEvents lbl_503 As Label
+    Friend WithEvents lbl_539 As Label
+    Friend WithEvents lbl_516 As Label
+    Friend WithEvents lbl_526 As Label
+    Friend WithEvents lbl_531 As Label
+    Friend WithEvents lbl_511 As Label
+End Class

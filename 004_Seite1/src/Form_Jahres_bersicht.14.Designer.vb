@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_505 As Label
+    Friend WithEvents lbl_540 As Label
+    Friend WithEvents lbl_517 As Label
+    Friend WithEvents lbl_524 As Label
+    Friend WithEvents lbl_533 As Label
+    Friend WithEvents lbl_512 As Label
+    Friend WithEvents lbl_508 As Label
+    Friend WithEvents lbl_538 As Label
+    Friend WithEvents lbl_519 As Label
+    Friend WithEvents lbl_521 As Label
+    Friend WithEvents lbl_536 As Label
+    Friend WithEvents lbl_510 As Label
+    Friend WithEvents lbl_506 As Label
+    Friend WithEvents lbl_535 As Label
+    Friend WithEvents lbl_522 As Label
+    Friend WithEvents lbl_523 As Label
+    Friend WithEvents lbl_534 As Label
+    Friend WithEvents lbl_507 As Label
+    Friend WithEvents lbl_504 As Label
+    Friend WithEvents lbl_537 As Label
+    Friend WithEvents lbl_520 As Label
+    Friend WithEvents lbl_518 As Label
+    Friend WithEvents lbl_532 As Label
+    Friend WithEvents lbl_509 As Label
+    Friend WithEvents pan_12 As Panel
+    Friend WithEvents lbl_Tage12 As Label
+    Friend WithEvents lbl_Monat_12 As Label
+    Friend WithEvents lbl_578 As Label
+    Friend WithEvents lbl_591 As Label
+    Friend WithEvents lbl_592 As Label
+    Friend WithEvents lbl_551 As Label
+    Friend WithEvents lbl_564 As Label
+    Friend WithEvents lbl_552 As Label
+    Friend WithEvents lbl_577 As Label
+    Friend WithEvents lbl_579 As Label
+    Friend WithEvents lbl_565 As Label
+    Friend WithEvents lbl_575 As Label
+    Friend WithEvents lbl_580 As Label
+    Friend WithEvents lbl_563 As Label
+    Friend WithEvents lbl_553 As Label
+    Friend WithEvents lbl_589 As Label
+    Friend WithEvents lbl_566 As Label
+    Friend WithEvents lbl_576 As Label
+    Friend WithEvents lbl_581 As Label
+    Friend WithEvents lbl_561 As Label
+    Friend WithEvents lbl_555 As Label
+    Friend WithEvents lbl_590 As Label
+End Class

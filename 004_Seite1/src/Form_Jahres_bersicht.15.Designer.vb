@@ -1,0 +1,49 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_567 As System.Windows.Forms.Label
+    Friend WithEvents lbl_574 As System.Windows.Forms.Label
+    Friend WithEvents lbl_583 As System.Windows.Forms.Label
+    Friend WithEvents lbl_562 As System.Windows.Forms.Label
+    Friend WithEvents lbl_558 As System.Windows.Forms.Label
+    Friend WithEvents lbl_588 As System.Windows.Forms.Label
+    Friend WithEvents lbl_569 As System.Windows.Forms.Label
+    Friend WithEvents lbl_571 As System.Windows.Forms.Label
+    Friend WithEvents lbl_586 As System.Windows.Forms.Label
+    Friend WithEvents lbl_560 As System.Windows.Forms.Label
+    Friend WithEvents lbl_556 As System.Windows.Forms.Label
+    Friend WithEvents lbl_585 As System.Windows.Forms.Label
+    Friend WithEvents lbl_572 As System.Windows.Forms.Label
+    Friend WithEvents lbl_573 As System.Windows.Forms.Label
+    Friend WithEvents lbl_584 As System.Windows.Forms.Label
+    Friend WithEvents lbl_557 As System.Windows.Forms.Label
+    Friend WithEvents lbl_554 As System.Windows.Forms.Label
+    Friend WithEvents lbl_587 As System.Windows.Forms.Label
+    Friend WithEvents lbl_570 As System.Windows.Forms.Label
+    Friend WithEvents lbl_568 As System.Windows.Forms.Label
+    Friend WithEvents lbl_582 As System.Windows.Forms.Label
+    Friend WithEvents lbl_559 As System.Windows.Forms.Label
+    Friend WithEvents pan_Buttons As System.Windows.Forms.Panel
+    Friend WithEvents pic_ZeitlinieStorybeginn As System.Windows.Forms.PictureBox
+    Friend WithEvents tt_Kalender As System.Windows.Forms.ToolTip
+    Friend WithEvents pic_Zeitlinie_Jan As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Feb As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Mrz As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Apr As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Mai As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Jun As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Jul As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Aug As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Sep As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Okt As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Nov As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Zeitlinie_Dez As System.Windows.Forms.PictureBox
+    Friend WithEvents rb_Real1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb_Real2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb_Fiktiv1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rb_Fiktiv2 As System.Windows.Forms.RadioButton
+    Friend WithEvents btn_Create_Kalender As System.Windows.Forms.Button
+    Friend WithEvents btn_Open_Kalender As System.Windows.Forms.Button
+    Friend WithEvents t_CAL_ID As System.Windows.Forms.TextBox
+    Friend WithEvents btn_Cancel As System.Windows.Forms.Button
+End Class

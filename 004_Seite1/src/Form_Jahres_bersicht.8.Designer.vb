@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_78 As System.Windows.Forms.Label
+    Friend WithEvents lbl_91 As System.Windows.Forms.Label
+    Friend WithEvents lbl_92 As System.Windows.Forms.Label
+    Friend WithEvents lbl_51 As System.Windows.Forms.Label
+    Friend WithEvents lbl_64 As System.Windows.Forms.Label
+    Friend WithEvents lbl_52 As System.Windows.Forms.Label
+    Friend WithEvents lbl_77 As System.Windows.Forms.Label
+    Friend WithEvents lbl_79 As System.Windows.Forms.Label
+    Friend WithEvents lbl_65 As System.Windows.Forms.Label
+    Friend WithEvents lbl_75 As System.Windows.Forms.Label
+    Friend WithEvents lbl_80 As System.Windows.Forms.Label
+    Friend WithEvents lbl_63 As System.Windows.Forms.Label
+    Friend WithEvents lbl_53 As System.Windows.Forms.Label
+    Friend WithEvents lbl_89 As System.Windows.Forms.Label
+    Friend WithEvents lbl_66 As System.Windows.Forms.Label
+    Friend WithEvents lbl_76 As System.Windows.Forms.Label
+    Friend WithEvents lbl_81 As System.Windows.Forms.Label
+    Friend WithEvents lbl_61 As System.Windows.Forms.Label
+    Friend WithEvents lbl_55 As System.Windows.Forms.Label
+    Friend WithEvents lbl_90 As System.Windows.Forms.Label
+    Friend WithEvents lbl_67 As System.Windows.Forms.Label
+    Friend WithEvents lbl_74 As System.Windows.Forms.Label
+    Friend WithEvents lbl_83 As System.Windows.Forms.Label
+    Friend WithEvents lbl_62 As System.Windows.Forms.Label
+    Friend WithEvents lbl_58 As System.Windows.Forms.Label
+    Friend WithEvents lbl_88 As System.Windows.Forms.Label
+    Friend WithEvents lbl_69 As System.Windows.Forms.Label
+    Friend WithEvents lbl_71 As System.Windows.Forms.Label
+    Friend WithEvents lbl_86 As System.Windows.Forms.Label
+    Friend WithEvents lbl_60 As System.Windows.Forms.Label
+    Friend WithEvents lbl_56 As System.Windows.Forms.Label
+    Friend WithEvents lbl_85 As System.Windows.Forms.Label
+    Friend WithEvents lbl_72 As System.Windows.Forms.Label
+    Friend WithEvents lbl_73 As System.Windows.Forms.Label
+    Friend WithEvents lbl_84 As System.Windows.Forms.Label
+    Friend WithEvents lbl_57 As System.Windows.Forms.Label
+    Friend WithEvents lbl_54 As System.Windows.Forms.Label
+    Friend WithEvents lbl_87 As System.Windows.Forms.Label
+    Friend WithEvents lbl_70 As System.Windows.Forms.Label
+    Friend WithEvents lbl_68 As System.Windows.Forms.Label
+    Friend WithEvents lbl_82 As System.Windows.Forms.Label
+    Friend WithEvents lbl_59 As System.Windows.Forms.Label
+    Friend WithEvents pan_3 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_Tage3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Monat_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_128 As System.Windows.Forms.Label
+    Friend WithEvents lbl_141 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_142 As Label
+    Friend WithEvents lbl_101 As Label
+    Friend WithEvents lbl_114 As Label
+    Friend WithEvents lbl_102 As Label
+    Friend WithEvents lbl_127 As Label
+    Friend WithEvents lbl_129 As Label
+    Friend WithEvents lbl_115 As Label
+    Friend WithEvents lbl_125 As Label
+    Friend WithEvents lbl_130 As Label
+    Friend WithEvents lbl_113 As Label
+    Friend WithEvents lbl_103 As Label
+    Friend WithEvents lbl_139 As Label
+    Friend WithEvents lbl_116 As Label
+    Friend WithEvents lbl_126 As Label
+    Friend WithEvents lbl_131 As Label
+    Friend WithEvents lbl_111 As Label
+    Friend WithEvents lbl_105 As Label
+    Friend WithEvents lbl_140 As Label
+    Friend WithEvents lbl_117 As Label
+    Friend WithEvents lbl_124 As Label
+    Friend WithEvents lbl_133 As Label
+    Friend WithEvents lbl_112 As Label
+    Friend WithEvents lbl_108 As Label
+    Friend WithEvents lbl_138 As Label
+    Friend WithEvents lbl_119 As Label
+    Friend WithEvents lbl_121 As Label
+    Friend WithEvents lbl_136 As Label
+    Friend WithEvents lbl_110 As Label
+    Friend WithEvents lbl_106 As Label
+    Friend WithEvents lbl_135 As Label
+    Friend WithEvents lbl_122 As Label
+    Friend WithEvents lbl_123 As Label
+    Friend WithEvents lbl_134 As Label
+    Friend WithEvents lbl_107 As Label
+    Friend WithEvents lbl_104 As Label
+    Friend WithEvents lbl_137 As Label
+    Friend WithEvents lbl_120 As Label
+    Friend WithEvents lbl_118 As Label
+    Friend WithEvents lbl_132 As Label
+    Friend WithEvents lbl_109 As Label
+    Friend WithEvents pan_4 As Panel
+    Friend WithEvents lbl_Tage4 As Label
+    Friend WithEvents lbl_Monat_4 As Label
+    Friend WithEvents lbl_178 As Label
+    Friend WithEvents lbl_191 As Label
+    Friend WithEvents lbl_192 As Label
+    Friend WithEvents lbl_151 As Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class Form_Manuskript
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rib_Personen As System.Windows.Forms.Control
+    Friend WithEvents rib_Orte As System.Windows.Forms.Control
+    Friend WithEvents rib_Objekte As System.Windows.Forms.Control
+    Friend WithEvents ToolBar As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbtn_Save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtn_Drucken As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtn_MarkAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbtn_Undo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtn_Redo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtn_Suchen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents pan_Listen As System.Windows.Forms.Panel
+    Friend WithEvents dgv_Charaktere As System.Windows.Forms.DataGridView
+    Friend WithEvents dgv_Orte As System.Windows.Forms.DataGridView
+    Friend WithEvents T11_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents pan_ManObjekte As System.Windows.Forms.Panel
+    Friend WithEvents pan_ManOrte As System.Windows.Forms.Panel
+    Friend WithEvents pan_ManCharaktere As System.Windows.Forms.Panel
+    Friend WithEvents dgv_Objekte As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents pic_Collaps_Objekte As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_AddObjekt As System.Windows.Forms.Label
+    Friend WithEvents lbl_AddOrt As System.Windows.Forms.Label
+    Friend WithEvents pic_Collaps_Charaktere As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_AddPerson As System.Windows.Forms.Label
+    Friend WithEvents pic_Orte As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Objekte As System.Windows.Forms.PictureBox
+    Friend WithEvents cm_Editor As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents pic_Collaps_Orte As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Personen As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_ListPanCollaps As System.Windows.Forms.PictureBox
+    Friend WithEvents tsbtn_Fussnote As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtn_Cut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmItem_Paste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents pic_ListPanExpand As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_Kapitel As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents tt_Manuskript As System.Windows.Forms.ToolTip
+    Friend WithEvents Column1 As DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As DataGridViewTextBoxColumn
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents tsbtn_ControlChars As ToolStripButton
+    Friend WithEvents pan_Notizen As Panel
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents tsbtn_Align_Left As ToolStripButton
+    Friend WithEvents tsbtn_Align_Center As ToolStripButton
+End Class

@@ -1,0 +1,50 @@
+Partial Class Form_Schreibtisch
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btx_Charaktere As System.Windows.Forms.Button
+    Friend WithEvents btx_Orte As System.Windows.Forms.Button
+    Friend WithEvents btx_Objekte As System.Windows.Forms.Button
+    Friend WithEvents pic_Charaktere As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Orte As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Dinge As System.Windows.Forms.PictureBox
+    Friend WithEvents pan_Orte As System.Windows.Forms.Panel
+    Friend WithEvents btn_Create_Ort As System.Windows.Forms.Button
+    Friend WithEvents btn_SortAlpha_Ort As System.Windows.Forms.Button
+    Friend WithEvents btn_SortNumber_Orte As System.Windows.Forms.Button
+    Friend WithEvents dgv_Orte As System.Windows.Forms.DataGridView
+    Friend WithEvents t_Search_Orte As System.Windows.Forms.TextBox
+    Friend WithEvents pan_Trenner2_Orte As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents pan_Trenner1_Orte As System.Windows.Forms.Panel
+    Friend WithEvents pic_Search_Ort As System.Windows.Forms.PictureBox
+    Friend WithEvents t_Search_Objekte As System.Windows.Forms.TextBox
+    Friend WithEvents pan_Trenner2_Objekte As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents pan_Trenner1_Objekte As System.Windows.Forms.Panel
+    Friend WithEvents btn_Create_Objekt As System.Windows.Forms.Button
+    Friend WithEvents btn_SortAlpha_Objekte As System.Windows.Forms.Button
+    Friend WithEvents btn_SortNumber_Objekte As System.Windows.Forms.Button
+    Friend WithEvents pic_Search_Objekte As System.Windows.Forms.PictureBox
+    Friend WithEvents pan_Objekte As System.Windows.Forms.Panel
+    Friend WithEvents dgv_Charaktere As System.Windows.Forms.DataGridView
+    Friend WithEvents t_Search_Charakter As System.Windows.Forms.TextBox
+    Friend WithEvents pan_Trenner2_Charaktere As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents pan_Trenner1_Charaktere As System.Windows.Forms.Panel
+    Friend WithEvents btn_Create_Charakter As System.Windows.Forms.Button
+    Friend WithEvents btn_SortAlpha_Charaktere As System.Windows.Forms.Button
+    Friend WithEvents btn_SortNumber_Charaktere As System.Windows.Forms.Button
+    Friend WithEvents pan_Charaktere As System.Windows.Forms.Panel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents T11_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgv_Objekte As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents t_PRJ_ID As System.Windows.Forms.TextBox
+    Friend WithEvents cm_Notiz As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsm_Löschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cm_Notizen As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsm_Ausblenden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsm_Delete_All As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form_Schreibtisch
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pan_Recherche As System.Windows.Forms.Panel
+    Friend WithEvents dgv_Recherche As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents t_Search_Recherche As System.Windows.Forms.TextBox
+    Friend WithEvents pan_Trenner2_Recherche As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents pan_Trenner1_Recherche As System.Windows.Forms.Panel
+    Friend WithEvents btn_Create_Recherche As System.Windows.Forms.Button
+    Friend WithEvents btn_SortAlpha_Recherche As System.Windows.Forms.Button
+    Friend WithEvents btn_SortNumber_Recherche As System.Windows.Forms.Button
+    Friend WithEvents pic_Search_Recherche As System.Windows.Forms.PictureBox
+    Friend WithEvents tsbtn_Storyboard As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btx_Manuskript As System.Windows.Forms.Button
+    Friend WithEvents pic_Manuskript As System.Windows.Forms.PictureBox
+    Friend WithEvents cm_NotizPanel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsm_Prio_Sehrhoch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsm_Prio_Hoch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsm_Prio_Mittel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsm_Prio_Niedrig As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TxSpellCheck As NorvoZo.Proofing.TXSpellChecker
+    Friend WithEvents pan_Fortschritt As System.Windows.Forms.Panel
+    Friend WithEvents t_CAL_ID As System.Windows.Forms.TextBox
+    Friend WithEvents tsbtn_Hilfe As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lbl_SchnellStart As System.Windows.Forms.Label
+    Friend WithEvents tsbtn_Problem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cm_NotizenPanel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsm_NeueNotiz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotizenEinausblendenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menubtn_Backup_Project As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbl_Projekttitel As System.Windows.Forms.Label
+    Friend WithEvents menubtn_Delete_Project As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pan_DashboardRechts As System.Windows.Forms.Panel
+    Friend WithEvents frm_Toolbox As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_Toolbox As System.Windows.Forms.Label
+    Friend WithEvents pan_DashboardLinks As System.Windows.Forms.Panel
+    Friend WithEvents frm_Projekte As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_Projekte As System.Windows.Forms.Label
+    Friend WithEvents frm_Programm As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_Programm As System.Windows.Forms.Label
+    Friend WithEvents pic_Lizenz As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Report_Problem As System.Windows.Forms.PictureBox
+    Friend WithEvents pic_Hilfe As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_Hilfe As System.Windows.Forms.Label
+    Friend WithEvents lbl_Problem As System.Windows.Forms.Label
+    Friend WithEvents lbl_Lizenz As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_164 As Label
+    Friend WithEvents lbl_152 As Label
+    Friend WithEvents lbl_177 As Label
+    Friend WithEvents lbl_179 As Label
+    Friend WithEvents lbl_165 As Label
+    Friend WithEvents lbl_175 As Label
+    Friend WithEvents lbl_180 As Label
+    Friend WithEvents lbl_163 As Label
+    Friend WithEvents lbl_153 As Label
+    Friend WithEvents lbl_189 As Label
+    Friend WithEvents lbl_166 As Label
+    Friend WithEvents lbl_176 As Label
+    Friend WithEvents lbl_181 As Label
+    Friend WithEvents lbl_161 As Label
+    Friend WithEvents lbl_155 As Label
+    Friend WithEvents lbl_190 As Label
+    Friend WithEvents lbl_167 As Label
+    Friend WithEvents lbl_174 As Label
+    Friend WithEvents lbl_183 As Label
+    Friend WithEvents lbl_162 As Label
+    Friend WithEvents lbl_158 As Label
+    Friend WithEvents lbl_188 As Label
+    Friend WithEvents lbl_169 As Label
+    Friend WithEvents lbl_171 As Label
+    Friend WithEvents lbl_186 As Label
+    Friend WithEvents lbl_160 As Label
+    Friend WithEvents lbl_156 As Label
+    Friend WithEvents lbl_185 As Label
+    Friend WithEvents lbl_172 As Label
+    Friend WithEvents lbl_173 As Label
+    Friend WithEvents lbl_184 As Label
+    Friend WithEvents lbl_157 As Label
+    Friend WithEvents lbl_154 As Label
+    Friend WithEvents lbl_187 As Label
+    Friend WithEvents lbl_170 As Label
+    Friend WithEvents lbl_168 As Label
+    Friend WithEvents lbl_182 As Label
+    Friend WithEvents lbl_159 As Label
+    Friend WithEvents pan_5 As Panel
+    Friend WithEvents lbl_Tage5 As Label
+    Friend WithEvents lbl_Monat_5 As Label
+    Friend WithEvents lbl_228 As Label
+    Friend WithEvents lbl_241 As Label
+    Friend WithEvents lbl_242 As Label
+    Friend WithEvents lbl_201 As Label
+    Friend WithEvents lbl_214 As Label
+    Friend WithEvents lbl_202 As Label
+End Class

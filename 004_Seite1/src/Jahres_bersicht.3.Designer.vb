@@ -1,0 +1,51 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_353 As Label
+    Friend WithEvents lbl_389 As Label
+    Friend WithEvents lbl_366 As Label
+    Friend WithEvents lbl_376 As Label
+    Friend WithEvents lbl_381 As Label
+    Friend WithEvents lbl_361 As Label
+    Friend WithEvents lbl_355 As Label
+    Friend WithEvents lbl_390 As Label
+    Friend WithEvents lbl_367 As Label
+    Friend WithEvents lbl_374 As Label
+    Friend WithEvents lbl_383 As Label
+    Friend WithEvents lbl_362 As Label
+    Friend WithEvents lbl_358 As Label
+    Friend WithEvents lbl_388 As Label
+    Friend WithEvents lbl_369 As Label
+    Friend WithEvents lbl_371 As Label
+    Friend WithEvents lbl_386 As Label
+    Friend WithEvents lbl_360 As Label
+    Friend WithEvents lbl_356 As Label
+    Friend WithEvents lbl_385 As Label
+    Friend WithEvents lbl_372 As Label
+    Friend WithEvents lbl_373 As Label
+    Friend WithEvents lbl_384 As Label
+    Friend WithEvents lbl_357 As Label
+    Friend WithEvents lbl_354 As Label
+    Friend WithEvents lbl_387 As Label
+    Friend WithEvents lbl_370 As Label
+    Friend WithEvents lbl_368 As Label
+    Friend WithEvents lbl_382 As Label
+    Friend WithEvents lbl_359 As Label
+    Friend WithEvents pan_9 As Panel
+    Friend WithEvents lbl_Tage9 As Label
+    Friend WithEvents lbl_Monat_9 As Label
+    Friend WithEvents lbl_428 As Label
+    Friend WithEvents lbl_441 As Label
+    Friend WithEvents lbl_442 As Label
+    Friend WithEvents lbl_401 As Label
+    Friend WithEvents lbl_414 As Label
+    Friend WithEvents lbl_402 As Label
+    Friend WithEvents lbl_427 As Label
+    Friend WithEvents lbl_429 As Label
+    Friend WithEvents lbl_415 As Label
+    Friend WithEvents lbl_425 As Label
+    Friend WithEvents lbl_430 As Label
+    Friend WithEvents lbl_413 As Label
+    Friend WithEvents lbl_403 As Label
+    Friend WithEvents lbl_439 As Label
+End Class

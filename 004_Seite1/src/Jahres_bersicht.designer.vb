@@ -1,0 +1,52 @@
+Partial Class Form_Jahresübersicht
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pan_1 As Panel
+    Friend WithEvents lbl_Tage1 As Label
+    Friend WithEvents lbl_Monat_1 As Label
+    Friend WithEvents lbl_1 As Label
+    Friend WithEvents lbl_14 As Label
+    Friend WithEvents lbl_2 As Label
+    Friend WithEvents lbl_27 As Label
+    Friend WithEvents lbl_29 As Label
+    Friend WithEvents lbl_15 As Label
+    Friend WithEvents lbl_25 As Label
+    Friend WithEvents lbl_30 As Label
+    Friend WithEvents lbl_13 As Label
+    Friend WithEvents lbl_3 As Label
+    Friend WithEvents lbl_39 As Label
+    Friend WithEvents lbl_16 As Label
+    Friend WithEvents lbl_26 As Label
+    Friend WithEvents lbl_31 As Label
+    Friend WithEvents lbl_11 As Label
+    Friend WithEvents lbl_5 As Label
+    Friend WithEvents lbl_40 As Label
+    Friend WithEvents lbl_17 As Label
+    Friend WithEvents lbl_24 As Label
+    Friend WithEvents lbl_33 As Label
+    Friend WithEvents lbl_12 As Label
+    Friend WithEvents lbl_8 As Label
+    Friend WithEvents lbl_38 As Label
+    Friend WithEvents lbl_19 As Label
+    Friend WithEvents lbl_21 As Label
+    Friend WithEvents lbl_36 As Label
+    Friend WithEvents lbl_10 As Label
+    Friend WithEvents lbl_6 As Label
+    Friend WithEvents lbl_35 As Label
+    Friend WithEvents lbl_22 As Label
+    Friend WithEvents lbl_23 As Label
+    Friend WithEvents lbl_34 As Label
+    Friend WithEvents lbl_7 As Label
+    Friend WithEvents lbl_4 As Label
+    Friend WithEvents lbl_37 As Label
+    Friend WithEvents lbl_20 As Label
+    Friend WithEvents lbl_18 As Label
+    Friend WithEvents lbl_32 As Label
+    Friend WithEvents lbl_9 As Label
+    Friend WithEvents lbl_28 As Label
+    Friend WithEvents lbl_41 As Label
+    Friend WithEvents lbl_42 As Label
+    Friend WithEvents pan_2 As Panel
+    Friend WithEvents lbl_Tage2 As Label
+    Friend WithEvents lbl_Monat_2 As Label
+End Class
