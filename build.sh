@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Installs what the build and the tests need (Debian packages, NuGet restore), builds every project
+# of Seite-1.slnx and runs all tests under Mono and Xvfb. Usage: bash build.sh
+set -euo pipefail
+cd "$(dirname "$0")"
+PKGS="mono-complete libgdiplus xvfb xauth openssh-server hunspell-de-de-frami hyphen-de mythes-de"
+missing=$(for p in $PKGS; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
+if [ -n "$missing" ]; then
+  apt-get update -qq
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
+fi
+dotnet build Seite-1.slnx
+log=$(mktemp)
+status=0
+xvfb-run -a dotnet test Seite-1.slnx --no-build 2>&1 | tee "$log" || status=$?
+# One closing line over all test projects.
+awk '/(Passed|Failed)! +-/ { for (i = 1; i <= NF; i++) { if ($i == "Failed:") f += $(i+1); if ($i == "Passed:") p += $(i+1) } }
+     END { printf "%d passed, %d failed\n", p, f }' "$log"
+exit $status
