@@ -597,12 +597,6 @@ internal partial class Module1
         return flags;
     }
 
-    internal static unsafe ᜈ.ak.ᜁ* Assign(ᜈ.ak.ᜁ* flags, ᜈ.ak.ᜁ* other)
-    {
-        *(int*)flags = *(int*)other;
-        return flags;
-    }
-
     internal static unsafe uint And(ᜈ.ak.ᜁ* flags, ᜈ.ak.ᜁ* other)
     {
         return (uint)(*(int*)flags & *(int*)other);

@@ -131,7 +131,7 @@ internal partial class Module1
 	internal unsafe static bool IsSet(ᜇ.aa* holder)
 	{
 		int result;
-		if (*(ᜉ**)holder != rk())
+		if (*(ᜉ**)holder != NullReference())
 		{
 			result = 1;
 		}
@@ -146,7 +146,7 @@ internal partial class Module1
 	internal unsafe static bool IsEmpty(ᜇ.aa* holder)
 	{
 		int result;
-		if (*(ᜉ**)holder == rk())
+		if (*(ᜉ**)holder == NullReference())
 		{
 			result = 1;
 		}
@@ -161,7 +161,7 @@ internal partial class Module1
 	internal unsafe static bool IsSet(ᜇ.ᝄ* holder)
 	{
 		int result;
-		if (*(void**)holder != (void*)rm())
+		if (*(void**)holder != (void*)NullItem())
 		{
 			result = 1;
 		}
@@ -176,7 +176,7 @@ internal partial class Module1
 	internal unsafe static bool IsEmpty(ᜇ.ᝄ* holder)
 	{
 		int result;
-		if (*(void**)holder == (void*)rm())
+		if (*(void**)holder == (void*)NullItem())
 		{
 			result = 1;
 		}
@@ -376,7 +376,7 @@ internal partial class Module1
 	internal unsafe static ᜇ.be* Reset(ᜇ.be* holder, ᜋ* value)
 	{
 		// Same rule as the other Reset: an identical or empty old pointer is not released.
-		if (*(ᜋ**)holder != value && *(ᜋ**)holder != rj())
+		if (*(ᜋ**)holder != value && *(ᜋ**)holder != NullContainer())
 		{
 			Release(*(ᜋ**)holder);
 		}
@@ -395,7 +395,7 @@ internal partial class Module1
 	internal unsafe static bool IsEmpty(ᜇ.be* holder)
 	{
 		int result;
-		if (*(ᜋ**)holder == rj())
+		if (*(ᜋ**)holder == NullContainer())
 		{
 			result = 1;
 		}
@@ -601,7 +601,7 @@ internal partial class Module1
 	internal unsafe static bool IsSet(ᜇ.ᝦ* holder)
 	{
 		int result;
-		if (*(void**)holder != (void*)rn())
+		if (*(void**)holder != (void*)NullTarget())
 		{
 			result = 1;
 		}
@@ -664,7 +664,7 @@ internal partial class Module1
 	internal unsafe static ᜇ.ᝀ* Reset(ᜇ.ᝀ* holder, ᝁ* value)
 	{
 		// Same rule as the other Reset: an identical or empty old pointer is not released.
-		if (*(ᝁ**)holder != value && *(ᝁ**)holder != rl())
+		if (*(ᝁ**)holder != value && *(ᝁ**)holder != NullEntry())
 		{
 			ᜂ((void*)(*(ᝁ**)holder));
 		}
@@ -683,7 +683,7 @@ internal partial class Module1
 	internal unsafe static bool IsSet(ᜇ.ᝀ* holder)
 	{
 		int result;
-		if (*(ᝁ**)holder != rl())
+		if (*(ᝁ**)holder != NullEntry())
 		{
 			result = 1;
 		}
@@ -698,7 +698,7 @@ internal partial class Module1
 	internal unsafe static bool IsEmpty(ᜇ.ᝀ* holder)
 	{
 		int result;
-		if (*(ᝁ**)holder == rl())
+		if (*(ᝁ**)holder == NullEntry())
 		{
 			result = 1;
 		}
@@ -1004,7 +1004,7 @@ internal partial class Module1
 	internal unsafe static bool IsSet(ᜇ.be* holder)
 	{
 		int result;
-		if (*(ᜋ**)holder != rj())
+		if (*(ᜋ**)holder != NullContainer())
 		{
 			result = 1;
 		}

@@ -645,18 +645,6 @@ internal partial class Module1 {
 
     }
 
-    internal static unsafe global::ᜆ.ᜰ* Assign(global::ᜆ.ᜰ* target, global::ᜆ.ᜰ* source)
-    {
-        *(global::System.Int32*)target = *(global::System.Int32*)source;
-        return target;
-    }
-
-    internal static unsafe global::ᜆ.o* Assign(global::ᜆ.o* target, global::ᜆ.o* source)
-    {
-        *(global::System.Int32*)target = *(global::System.Int32*)source;
-        return target;
-    }
-
     internal static unsafe void Redraw(global::ᜋ* control, global::f* rect)
     {
         ᜀ(control, (global::ᜊ*)rect, 2);
@@ -758,13 +746,13 @@ internal partial class Module1 {
     }
 
     /// <summary>
-    /// Elements from begin to end are passed to ᜀ first, and only then is end set back to begin.
+    /// Elements from begin to end are passed to DestroyElements first, and only then is end set back to begin.
     /// Storage and the field at offset 8 are kept for reuse.
     /// </summary>
     internal static unsafe void VectorClear(global::ᜁ.ᝂ* vector)
     {
         ᜀ((global::ᜁ.ᜠ*)vector);
-        ᜀ(vector, (global::f*)*(global::System.Int32*)vector, (global::f*)*(global::System.Int32*)((global::System.Byte*)vector + 4));
+        DestroyElements(vector, (global::f*)*(global::System.Int32*)vector, (global::f*)*(global::System.Int32*)((global::System.Byte*)vector + 4));
         *(global::System.Int32*)((global::System.Byte*)vector + 4) = *(global::System.Int32*)vector;
         return ;
     }
@@ -1449,14 +1437,6 @@ internal partial class Module1 {
         return result;
     }
 
-    internal static unsafe global::ᜈ.ah* Assign(global::ᜈ.ah* target, global::ᜈ.ah* source)
-    {
-        *(global::System.Int32*)target = *(global::System.Int32*)source;
-        global::ᜈ.ah* result;
-        result = target;
-        return result;
-    }
-
     [return: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.U1)]
     internal static unsafe global::System.Boolean HasAnyFlag(global::ᜈ.ah* flags, global::System.UInt32 mask)
     {
@@ -1541,14 +1521,6 @@ internal partial class Module1 {
         global::System.Boolean set;
         set = HasAnyFlag(flags, (global::System.UInt32)640);
         result = set;
-        return result;
-    }
-
-    internal static unsafe global::ᜈ.aj.ᜀ* Assign(global::ᜈ.aj.ᜀ* target, global::ᜈ.aj.ᜀ* source)
-    {
-        *(global::System.Int32*)target = *(global::System.Int32*)source;
-        global::ᜈ.aj.ᜀ* result;
-        result = target;
         return result;
     }
 

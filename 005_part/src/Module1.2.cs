@@ -738,10 +738,10 @@ internal partial class Module1
         }
         else
         {
-            // When the ᜊ.ប 0 check fails and ᜀ also rejects the bytes for the format at offset
+            // When the ᜊ.ប 0 check fails and MatchesFormat also rejects the bytes for the format at offset
             // 540, axc is called with 0. This is the same call AttachDecoder makes with its
             // status.
-            if (!ᜀ(image, (ᜊ.ប)0) && !ᜀ(*(int*)((nint)image + 540), data, size))
+            if (!ᜀ(image, (ᜊ.ប)0) && !MatchesFormat(*(int*)((nint)image + 540), data, size))
             {
                 axc(image, 0);
             }
@@ -750,13 +750,13 @@ internal partial class Module1
             // after attaching, so a decoder that leaves it holding raises the same code.
             if (ᜀ(image, (ᜊ.ប)0))
             {
-                int decoder = ᜀ(data, size, 0);
+                int decoder = DetectFormat(data, size, null);
                 if (decoder == 0)
                 {
                     ᜀ(50528264u);
                     return;
                 }
-                ᜀ(image, decoder);
+                SetFormat(image, decoder);
                 if (ᜀ(image, (ᜊ.ប)0))
                 {
                     ᜀ(50528264u);

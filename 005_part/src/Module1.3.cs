@@ -63,7 +63,7 @@ internal partial class Module1
 	}
 
 	[return: MarshalAs(UnmanagedType.U1)]
-	internal static unsafe bool LoadFromBuffer(ᜌ.ឧ* record, byte* data, uint size)
+	internal static unsafe bool LoadRecordFromBuffer(ᜌ.ឧ* record, byte* data, uint size)
 	{
 		bool loaded;
 		int flag;

@@ -268,7 +268,7 @@ internal partial class Module1 {
     }
 
     /// <summary>
-    /// Codes are BMP 1, TIFF 2, metafile 3, PNG 4, JPEG 5, GIF 6, afj 7, and 0 for unknown. TIFF is
+    /// Codes are BMP 1, TIFF 2, metafile 3, PNG 4, JPEG 5, GIF 6, enhanced metafile 7, and 0 for unknown. TIFF is
     /// tested last, and only when ᜁ also finds nothing, so a match from ᜁ takes priority over the
     /// TIFF signature.
     /// </summary>
@@ -282,7 +282,7 @@ internal partial class Module1 {
             format = 5;
         } else if (IsPng(data, length)) {
             format = 4;
-        } else if (afj(data, length)) {
+        } else if (IsEnhancedMetafileHeader(data, length)) {
             format = 7;
         } else if (IsMetafile(data, length, false)) {
             format = 3;
@@ -322,7 +322,7 @@ internal partial class Module1 {
                 match = IsGif(data, length);
                 break;
             case 6:
-                match = afj(data, length);
+                match = IsEnhancedMetafileHeader(data, length);
                 break;
         }
         bool result = match;
