@@ -108,7 +108,7 @@ If (ISDebug) Then MsgBox("Update für Programm " & Program)
 
                  if (ISDebug) Then MsgBox(Program & "Pfadinitialisierungen...")        'Pfadinitialisierungen 
 
-                InstallDir = "C:\Seite-1\"
+                InstallDir = If(System.Environment.GetEnvironmentVariable("S1_InstallPath"), "C:\Seite-1\")
                 SystemDir = InstallDir & "System\"
 
                 ProgDir = SystemDir & "Bin\"
@@ -485,9 +485,9 @@ Private Sub btn_Start_Click(ByVal sender As System.Object, ByVal e As System.Eve
                                         Catch
                                     End Try
                                     If (ext = "") Then
-                                        di_temp = New DirectoryInfo(UserDataPath & old_Userdir & "/" & curr_Userfile)                                    
+                                        di_temp = New DirectoryInfo(UserDataPath & curr_Userdir & "/" & curr_Userfile)                                    
                                         If Not di_temp.Exists Then
-                                            AddLogLine(" > Unterverzeichnis " & curr_Userfile & " von " & old_Userdir & " wird erzeugt... ")
+                                            AddLogLine(" > Unterverzeichnis " & curr_Userfile & " von " & curr_Userdir & " wird erzeugt... ")
                                             di_temp.Create()
                                         End If 
                                     Else
