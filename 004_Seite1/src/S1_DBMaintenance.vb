@@ -20,6 +20,66 @@ Module S1_DBMaintenance
     '=========================================================================================
     Private Datenbankversion As Integer
 
+    ''' <summary>
+    ''' Runs, in order, the Update_DBVn steps the database lacks (T00_DB_Version + 1 up to DBVersion)
+    ''' and shows their log in Form_UpdateDB. Returns the version reached, or -1 when a step did not
+    ''' get through (it then returns less than its own number).
+    ''' </summary>
+    Public Function Update_Datenbank() As Integer
+        Dim DBRec As New Recordset
+        Dim Schritt As Integer
+
+        Datenbankversion = 0
+        If ACC_ExecSelect("Select * from T00_System", DBRec) > 0 Then
+            Datenbankversion = CInt(DBRec.Fields("T00_DB_Version").Value)
+        End If
+        DBRec.Close()
+        If Datenbankversion >= DBVersion Then Return Datenbankversion
+
+        Form_UpdateDB.Show()
+        AddLine("Datenbank-Version " & Datenbankversion.ToString & " wird auf Version " & DBVersion.ToString & " gebracht")
+        Do While Datenbankversion < DBVersion
+            Schritt = Math.Max(Datenbankversion + 1, 2)
+            Select Case Schritt
+                Case 2 : Datenbankversion = Update_DBV2()
+                Case 3 : Datenbankversion = Update_DBV3()
+                Case 4 : Datenbankversion = Update_DBV4()
+                Case 5 : Datenbankversion = Update_DBV5()
+                Case 6 : Datenbankversion = Update_DBV6()
+                Case 7 : Datenbankversion = Update_DBV7()
+                Case 8 : Datenbankversion = Update_DBV8()
+                Case 9 : Datenbankversion = Update_DBV9()
+                Case 10 : Datenbankversion = Update_DBV10()
+                Case 11 : Datenbankversion = Update_DBV11()
+                Case 12 : Datenbankversion = Update_DBV12()
+                Case 13 : Datenbankversion = Update_DBV13()
+                Case 14 : Datenbankversion = Update_DBV14()
+                Case 15 : Datenbankversion = Update_DBV15()
+                Case 16 : Datenbankversion = Update_DBV16()
+                Case 17 : Datenbankversion = Update_DBV17()
+                Case 18 : Datenbankversion = Update_DBV18()
+                Case 19 : Datenbankversion = Update_DBV19()
+                Case 20 : Datenbankversion = Update_DBV20()
+                Case 21 : Datenbankversion = Update_DBV21()
+                Case 22 : Datenbankversion = Update_DBV22()
+                Case 23 : Datenbankversion = Update_DBV23()
+                Case 24 : Datenbankversion = Update_DBV24()
+                Case 25 : Datenbankversion = Update_DBV25()
+                Case 26 : Datenbankversion = Update_DBV26()
+                Case 27 : Datenbankversion = Update_DBV27()
+                Case 28 : Datenbankversion = Update_DBV28()
+                Case 29 : Datenbankversion = Update_DBV29()
+                Case 30 : Datenbankversion = Update_DBV30()
+                Case 31 : Datenbankversion = Update_DBV31()
+            End Select
+            If Datenbankversion < Schritt Then
+                AddLine("Datenbank-Update auf Version " & Schritt.ToString & " ist fehlgeschlagen !")
+                Return -1
+            End If
+        Loop
+        Return Datenbankversion
+    End Function
+
 
     Public Sub Load_Data()
 
@@ -1805,7 +1865,7 @@ Module S1_DBMaintenance
 
         ' The folder is created before any database work. If creation fails, only an information
         ' box appears and the schema change still runs.
-        Dim VERZdir As New DirectoryInfo("C:\Seite-1\Userdata\Recherchen\PDF-Dokumente")
+        Dim VERZdir As New DirectoryInfo(InstallPath & "Userdata\Recherchen\PDF-Dokumente")
         If VERZdir.Exists = False Then
             Try
                 ' DirectoryInfo.Create also creates any missing parent folders along the path.
@@ -1954,7 +2014,7 @@ Module S1_DBMaintenance
         DBRec.Fields("T00_DB_Version").Value = Datenbankversion
         ' The same DashBoardCol6 value goes into the settings row and into every project below.
         DBRec.Fields("T00_DashBoardFarbe").Value = DashBoardCol6
-        DBRec.Fields("T00_DashBoardBild").Value = "C:\Seite-1\System\Graphics\typewriter.jpg"
+        DBRec.Fields("T00_DashBoardBild").Value = InstallPath & "System\Graphics\typewriter.jpg"
         DBRec.Fields("T00_SidebarColor").Value = 0
         DBRec.Fields("T00_SidebarOpacity").Value = 120
         ' These overwrite the desk size set in Update_DBV8. T00_DeskPosX and T00_DeskPosY come
