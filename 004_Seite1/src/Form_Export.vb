@@ -6,7 +6,7 @@ Public Class Form_Export
     Public ZoomBorder As Single = 10
     Public ExportLoading As Boolean = False
     Public NormFormatting As Boolean = False
-    Private Manuskript_Filter As ECC_Tools.Forms.ScrollPanelMessageFilter
+    Private Manuskript_Filter As BRINENEX_Tools.Forms.ScrollPanelMessageFilter
 
     Private Sub Form_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
@@ -37,7 +37,7 @@ Public Class Form_Export
 
         ' The filter is registered for the whole application, so it must be removed again in
         ' Form_Export_Closing; otherwise it outlives this form.
-        Manuskript_Filter = New ECC_Tools.Forms.ScrollPanelMessageFilter(txc_Export)
+        Manuskript_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(txc_Export)
 
         Application.AddMessageFilter(Manuskript_Filter)
 

@@ -6,11 +6,11 @@ Public Class Form_Hilfe
     Public ZoomSteps As Integer = 0
     Public ZoomBorder As Single = 10
 
-    Private HELP_Filter As ECC_Tools.Forms.ScrollPanelMessageFilter
+    Private HELP_Filter As BRINENEX_Tools.Forms.ScrollPanelMessageFilter
 
     Private Sub Form_Hilfe_Load(sender As Object, e As EventArgs) Handles Me.Load
         'Scrollradmessages auffangen
-        HELP_Filter = New ECC_Tools.Forms.ScrollPanelMessageFilter(pan_Hilfe)
+        HELP_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(pan_Hilfe)
         ' The filter is application-wide; Form_Deactivate removes it.
         Application.AddMessageFilter(HELP_Filter)
     End Sub

@@ -1,18 +1,6 @@
 Partial Public Class Form_Jahresübersicht
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents pan_Buttons As Panel
-    Friend WithEvents rb_Real1 As RadioButton
-    Friend WithEvents rb_Real2 As RadioButton
-    Friend WithEvents rb_Fiktiv1 As RadioButton
-    Friend WithEvents rb_Fiktiv2 As RadioButton
-    Friend WithEvents btn_Create_Kalender As Button
-    Friend WithEvents t_CAL_ID As TextBox
-    Friend WithEvents lbl_Hilfe As Label
-    Friend WithEvents pic_ScrollRight As PictureBox
-    Friend WithEvents pic_ScrollLeft As PictureBox
-    Friend WithEvents Label1 As Label
-    Friend WithEvents tim_MarkEvents As Timer
 
     ' +---------------------------------------------------------------------------------------------------------------------------------------+
     ' ! Das Form dient zur Jahresübersicht über einen bestimmten Kalender.                                                                  !

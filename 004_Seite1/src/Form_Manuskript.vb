@@ -3,7 +3,7 @@ Imports System.IO.Compression
 Imports NorvoZo
 Imports ComponentPro.IO
 Imports ComponentPro.FileSystem
-Imports Seite_1.ECC_Tools.Forms
+Imports Seite_1.BRINENEX_Tools.Forms
 Imports System.Drawing.Printing
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>

@@ -5,7 +5,7 @@ Imports System.ComponentModel
 Public Class Form_RechtschreibOptionen
 #Region "Load"
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim CurCategory As ProgramCategory = S1_Definitions.ProgramCategory
+        Dim CurCategory As Byte = S1_Definitions.ProgramCategory
     End Sub
 #End Region
 

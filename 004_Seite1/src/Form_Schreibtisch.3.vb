@@ -45,6 +45,7 @@ Partial Public Class Form_Schreibtisch
         '-----------------------------------------------------
         ElseIf ProgrammStart() < 0 Then
             Application.Exit()
+            Exit Sub
         End If
 
         '-----------------------------------------------------
@@ -154,25 +155,25 @@ Partial Public Class Form_Schreibtisch
         '-----------------------------------------------------
         ' Scrollbutton im Karteireiter Charaktere und Filter einstellen
         '-----------------------------------------------------
-        DGV_Charaktere_Filter = New ECC_Tools.Forms.ScrollPanelMessageFilter(dgv_Charaktere)
+        DGV_Charaktere_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(dgv_Charaktere)
         ' The message filters are registered for the whole application. Each one must be removed
         ' again in Closing, where all five are unregistered first.
         Application.AddMessageFilter(DGV_Charaktere_Filter)
         dgv_Charaktere.BackgroundColor = Col_Charaktere
 
-        DGV_Orte_Filter = New ECC_Tools.Forms.ScrollPanelMessageFilter(dgv_Orte)
+        DGV_Orte_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(dgv_Orte)
         Application.AddMessageFilter(DGV_Orte_Filter)
         dgv_Orte.BackgroundColor = Col_Orte
 
-        DGV_Objekte_Filter = New ECC_Tools.Forms.ScrollPanelMessageFilter(dgv_Objekte)
+        DGV_Objekte_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(dgv_Objekte)
         Application.AddMessageFilter(DGV_Objekte_Filter)
         dgv_Objekte.BackgroundColor = Col_Dinge
 
-        DGV_Recherche_Filter = New ECC_Tools.Forms.ScrollPanelMessageFilter(dgv_Recherche)
+        DGV_Recherche_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(dgv_Recherche)
         Application.AddMessageFilter(DGV_Recherche_Filter)
         dgv_Recherche.BackgroundColor = Col_Recherche
 
-        DGV_Welt_Filter = New ECC_Tools.Forms.ScrollPanelMessageFilter(dgv_Welt)
+        DGV_Welt_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(dgv_Welt)
         Application.AddMessageFilter(DGV_Welt_Filter)
         dgv_Welt.BackgroundColor = Col_Welt
 

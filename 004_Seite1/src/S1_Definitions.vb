@@ -183,7 +183,7 @@ Module S1_Definitions
     '----------------------------------------------------------------------------
     'Systemorientierte Pfaddefinitionen
     '----------------------------------------------------------------------------
-    Public InstallPath As String = "C:\Seite-1\"
+    Public InstallPath As String = Get_InstallPath("C:\Seite-1\")
     ''' <summary>
     ''' Field initializers run in textual order, so each path must stay below the fields it builds
     ''' on. They are built once from the value InstallPath has at that moment, and changing
@@ -251,6 +251,7 @@ Module S1_Definitions
         MapText = 51
         MapLocation = 52
         MapLine = 53
+        Pinnwand = 60
     End Enum
 
     'Papierformate für Plot

@@ -526,7 +526,6 @@ Module S1_Kapitel
             .ShowLanguage = False,
             .ShowSection = False,
             .ShowSectionCounter = False,
-            .ShowKeyStates = True,
             .ShowZoom = True,
             .ShowZoomTrackBar = True,
             .Height = 26,

@@ -20,7 +20,7 @@ Module S1_Sicherung
         Try
             ' The true flag puts the Userdata folder itself into the archive, which is why
             ' Restore_Complete unpacks into the base directory and not into Userdata.
-            ZipFile.CreateFromDirectory("C:\Seite-1\Userdata", DestPath, CompressionLevel.Fastest, True)
+            ZipFile.CreateFromDirectory(InstallPath & "Userdata", DestPath, CompressionLevel.Fastest, True)
             MsgBox("Komplettsicherung wurde erfolgreich erstellt.", MsgBoxStyle.OkOnly, "Datensicherung abgeschlossen")
         Catch ex As Exception
             MsgBox("Erstellen der Komplettsicherung ist fehlgeschlagen", MsgBoxStyle.OkOnly, ex.Message)
@@ -123,11 +123,11 @@ Module S1_Sicherung
 
     '____________________________________________________________
     Public Sub Restore_Complete(ByVal Filename As String)
-        Dim Userdatadirinfo As DirectoryInfo = New DirectoryInfo("C:\Seite-1\Userdata")
+        Dim Userdatadirinfo As DirectoryInfo = New DirectoryInfo(InstallPath & "Userdata")
         ' The restore stops if Userdata exists, because unpacking fails on files that are already
         ' there.
         If Userdatadirinfo.Exists Then
-            MsgBox("Das Verzeichnis <C:\Seite-1\Userdata> existiert bereits!" & vbCrLf &
+            MsgBox("Das Verzeichnis <" & InstallPath & "Userdata> existiert bereits!" & vbCrLf &
                    " Bitte vor dem Restore umbenennen, verschieben oder löschen.", MsgBoxStyle.OkOnly, "Restore abgebrochen")
             Exit Sub
         End If

@@ -45,6 +45,13 @@ Namespace ComponentPro.Net
             Return Client.ListDirectory(remoteDir).Select(Function(f) f.Name).Where(Function(n) n <> "." AndAlso n <> "..").ToArray()
         End Function
 
+        ' Uploads localFile to remoteFile (an existing remote file is overwritten).
+        Public Sub UploadFile(ByVal localFile As String, ByVal remoteFile As String)
+            Using fs As System.IO.FileStream = System.IO.File.OpenRead(localFile)
+                Client.UploadFile(fs, remoteFile, True)
+            End Using
+        End Sub
+
         Public Sub Disconnect()
             If Client IsNot Nothing Then
                 Client.Dispose()
