@@ -159,10 +159,10 @@ Public Class Form_Projekt
         If cb_Papierformate.SelectedIndex = 0 Then
             pan_UserdefiniedPapersize.Visible = True
             ' Assigning Value raises nud_Breite_ValueChanged and nud_Höhe_ValueChanged, which
-            ' write back into PaperSizes(0). A stored size outside 100 to 320 makes NumericUpDown
-            ' throw.
-            nud_Breite.Value = AktPrjData.T01_Papierbreite
-            nud_Höhe.Value = AktPrjData.T01_Papierhoehe
+            ' write back into PaperSizes(0). PaperSizes(0) holds the project's own size (a new
+            ' project has none yet and takes the preset one).
+            nud_Breite.Value = PaperSizes(0).T42_Breite
+            nud_Höhe.Value = PaperSizes(0).T42_Laenge
         Else
             pan_UserdefiniedPapersize.Visible = False
 
