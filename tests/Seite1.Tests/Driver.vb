@@ -12,7 +12,13 @@ Module Driver
     Sub Main()
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe")
         Seite1 = Assembly.LoadFrom(exe)
-        Ticker.Start()
+        ' S1_DRIVER_JOB names a module of this project whose Start(Seite1) plays the user instead.
+        Dim job = Environment.GetEnvironmentVariable("S1_DRIVER_JOB")
+        If job > "" Then
+            GetType(Driver).Assembly.GetType("Seite1.Tests." & job).GetMethod("Start").Invoke(Nothing, {Seite1})
+        Else
+            Ticker.Start()
+        End If
         AppDomain.CurrentDomain.ExecuteAssembly(exe)
         Console.WriteLine("EXIT")
     End Sub

@@ -1,0 +1,212 @@
+Imports System.Diagnostics
+Imports System.Reflection
+Imports System.Threading
+
+' Chapters and the manuscript editor, from the program's start. The user is Issue15Jobs (run by Driver.vb
+' with S1_DRIVER_JOB=Issue15Jobs in its own process): it clicks through the program's own forms on their
+' UI thread and prints what it sees; S1_JOB picks the job. Message boxes are answered with their first
+' button, or with the answers queued by Answer().
+Module Issue15Jobs
+    Private S1 As Assembly, Desk As Form, Sync As Control
+    Private ReadOnly Answers As New Queue(Of Integer)
+    Const Flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+
+    Sub Start(seite1 As Assembly)
+        S1 = seite1
+        Sync = New Control()
+        Sync.CreateControl()
+        Dim t As New Thread(AddressOf Script) With {.IsBackground = True}
+        t.Start()
+    End Sub
+
+    Private Sub Script()
+        Wait(60000, "Form_Schreibtisch")
+        Desk = Application.OpenForms("Form_Schreibtisch")
+        Wait(3000)
+        Try
+            CallByName(GetType(Issue15Jobs).GetMethod("Job" & Environment.GetEnvironmentVariable("S1_JOB"), Flags), "Invoke", CallType.Method, Nothing, Nothing)
+        Catch ex As Exception
+            Console.WriteLine("FAIL " & ex.ToString())
+        End Try
+        Console.WriteLine("DONE")
+        Go(Sub() Environment.Exit(0))
+    End Sub
+
+    Private Function Ui(f As Func(Of Object)) As Object
+        Return Sync.Invoke(f)
+    End Function
+
+    Private Sub Act(a As Action)
+        Sync.Invoke(a)
+    End Sub
+
+    ' Starts a user action on the UI thread; waits (answering message boxes) until it is done or a form opens.
+    Private Sub Go(a As Action, Optional waitFor As String = Nothing)
+        Dim done As New ManualResetEvent(False)
+        Sync.BeginInvoke(Sub()
+                             Try : a() : Catch ex As Exception : Console.WriteLine("ERROR " & ex.ToString()) : End Try
+                             done.Set()
+                         End Sub)
+        Wait(30000, waitFor, done)
+    End Sub
+
+    Private Sub Wait(ms As Integer, Optional formName As String = Nothing, Optional done As WaitHandle = Nothing)
+        Dim until = Date.Now.AddMilliseconds(ms)
+        Do
+            Thread.Sleep(150)
+            Ui(Function()
+                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.Tag Is Nothing).ToArray()
+                       box.Tag = "answered"
+                       Console.WriteLine("BOX " & CStr(box.GetType().GetField("msgbox_text", Flags).GetValue(box)).Replace(vbCrLf, "|"))
+                       box.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).ElementAt(If(Answers.Count > 0, Answers.Dequeue(), 0)).PerformClick()
+                   Next
+                   Return Nothing
+               End Function)
+            If formName IsNot Nothing Then
+                If CBool(Ui(Function() Application.OpenForms(formName)?.Visible)) Then Return
+            End If
+            If done IsNot Nothing AndAlso done.WaitOne(0) Then Return
+        Loop Until Date.Now > until
+        If formName IsNot Nothing OrElse done IsNot Nothing Then Throw New TimeoutException(formName)
+    End Sub
+
+    ' Answers for the next message boxes: the index of the button, from the left.
+    Private Sub Answer(ParamArray results() As Integer)
+        For Each r In results : Answers.Enqueue(r) : Next
+    End Sub
+
+    ' The program's default instance of a form (My.Forms), a member of it, a module's member.
+    Private Function Frm(name As String) As Form
+        Return Ui(Function()
+                      Dim forms = S1.GetType("Seite_1.My.MyProject").GetProperty("Forms", Flags).GetValue(Nothing)
+                      Return forms.GetType().GetProperty(name).GetValue(forms)
+                  End Function)
+    End Function
+
+    Private Function Mem(o As Object, name As String) As Object
+        Dim t = If(TypeOf o Is Type, DirectCast(o, Type), o.GetType())
+        Dim target = If(TypeOf o Is Type, Nothing, o)
+        Dim p = t.GetProperty(name, Flags)
+        Return If(p IsNot Nothing, p.GetValue(target), t.GetField(name, Flags).GetValue(target))
+    End Function
+
+    Private Function Run(o As Object, name As String, ParamArray args() As Object) As Object
+        Dim t = If(TypeOf o Is Type, DirectCast(o, Type), o.GetType())
+        Return t.GetMethod(name, Flags).Invoke(If(TypeOf o Is Type, Nothing, o), args)
+    End Function
+
+    Private Function Mdl(name As String) As Type
+        Return S1.GetType("Seite_1." & name)
+    End Function
+
+    ' A click as the user makes it: toolbar and menu items are clicked, controls raise their Click.
+    Private Sub Click(form As Object, name As String, Optional waitFor As String = Nothing)
+        Dim c = Mem(form, name)
+        Go(Sub() If TypeOf c Is ToolStripItem Then DirectCast(c, ToolStripItem).PerformClick() Else Run(c, "OnClick", EventArgs.Empty), waitFor)
+    End Sub
+
+    Private Sub Shot(name As String)
+        Dim prefix = Environment.GetEnvironmentVariable("S1_SHOTS")
+        If prefix > "" Then Process.Start("import", "-window root " & prefix & name & ".png").WaitForExit()
+    End Sub
+
+    ' New project, opened through Projektauswahl: leaves the chapter manager open (modal).
+    Private Sub OpenNewProject()
+        Click(Desk, "pic_New_Projekt", "Form_NeuesProjekt")
+        Dim np = Frm("Form_NeuesProjekt")
+        Act(Sub() Mem(np, "t_Projekttitel").Text = "Mein Roman")
+        Click(np, "btn_SaveNewProjekt")
+        Click(Desk, "pic_Open_Projekt", "Form_Projektauswahl")
+        Dim pa = Frm("Form_Projektauswahl")
+        Go(Sub() Run(pa, "dgv_Projektliste_CellMouseUp", Nothing, New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))))
+        Click(pa, "btn_OK", "Form_Kapitelmanager")
+    End Sub
+
+    Private Function Km() As Form
+        Return Frm("Form_Kapitelmanager")
+    End Function
+
+    Private Sub NewChapter(title As String)
+        Click(Km(), "btn_New_Kapitel", "Form_Kapitel")
+        Dim k = Frm("Form_Kapitel")
+        Act(Sub() Mem(k, "t_KapitelTitel").Text = title)
+        Click(k, "btn_Save_KapitelData")
+    End Sub
+
+    Private Sub PrintChapters()
+        Ui(Function()
+               For Each r As DataGridViewRow In Mem(Km(), "dgv_Kapitelliste").Rows
+                   Console.WriteLine("KAP " & r.Cells(1).Value & "|" & r.Cells(2).Value & If(r.Selected, "|selected", ""))
+               Next
+               Return Nothing
+           End Function)
+    End Sub
+
+    Private Sub SelectChapters(ParamArray rows() As Integer)
+        Ui(Function()
+               Dim g As DataGridView = Mem(Km(), "dgv_Kapitelliste")
+               g.ClearSelection()
+               For Each i In rows : g.Rows(i).Selected = True : Next
+               Return Nothing
+           End Function)
+    End Sub
+
+    Sub JobKapitel()
+        OpenNewProject()
+        For Each t In {"Über die Brücke", "Zweites", "Drittes", "Viertes"}
+            NewChapter(t)
+        Next
+        Click(Km(), "btn_New_Kapitel")
+        Shot("kapitel-1")
+        PrintChapters()
+        Console.WriteLine("MOVE")
+        SelectChapters(3)
+        Click(Km(), "pan_UpKapitel")
+        PrintChapters()
+        Console.WriteLine("RENAME")
+        Go(Sub() Run(Km(), "dgv_Kapitelliste_CellDoubleClick", Nothing, New DataGridViewCellEventArgs(2, 1)), "Form_Kapitel")
+        Dim k = Frm("Form_Kapitel")
+        Act(Sub() Mem(k, "t_KapitelTitel").Text = "Die Brücke")
+        Click(k, "btn_Save_KapitelData")
+        Console.WriteLine("DELETE")
+        SelectChapters(2)
+        Answer(0)
+        Click(Km(), "btn_Delete_Kapitel")
+        PrintChapters()
+        Shot("kapitel-2")
+    End Sub
+End Module
+
+Public Class Issue15Tests
+    Implements IDisposable
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i15-" & Guid.NewGuid().ToString("N")) & "/"
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Install, True)
+    End Sub
+
+    Private Function RunJob(job As String) As String()
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        Directory.CreateDirectory(Install & "System/Bin/HyphenationLists")
+        File.Copy("/usr/share/hyphen/hyph_de_DE.dic", Install & "System/Bin/HyphenationLists/hyph_de_DE.dic")
+        psi.EnvironmentVariables("S1_InstallPath") = Install
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue15Jobs"
+        psi.EnvironmentVariables("S1_JOB") = job
+        Using p = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            If Not p.WaitForExit(180000) Then p.Kill()
+            Dim lines = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.DoesNotContain(lines, Function(l) l.StartsWith("FAIL") OrElse l.StartsWith("ERROR"))
+            Assert.Contains("DONE", lines)
+            Return lines
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ChapterManager_CreatesMovesRenamesDeletes_WithTrialLimit()
+        Dim seen = RunJob("Kapitel")
+        Assert.Contains("BOX In der Testversion sind nicht mehr als 5 Kapitel möglich!", seen)
+    End Sub
+End Class
