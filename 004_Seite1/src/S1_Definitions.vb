@@ -225,7 +225,7 @@ Module S1_Definitions
     Public HelpDBPath As String = InstallPath & "System\"
     Public LicensePath As String = InstallPath & "System\License\"
     Public DownloadPath As String = InstallPath & "System\Download\"
-    Public GraphicsPath As String = InstallPath & "System\Graphics\"
+    Public GraphicsPath As String = InstallPath & "System/Graphics/"
     Public ExportPath As String = InstallPath & "Export\"
 
     '----------------------------------------------------------------------------

@@ -470,7 +470,7 @@ Module S1_Kapitel
 
     End Sub
 
-    Function Create_Editor(ByRef EditorPage As TabPage, ByVal Kap_ID As Long, ByVal Kap_Nr As Integer, ByVal KapTitel As String, ByVal Kap_Version As String, ByVal Kap_Fertig As Byte, ByRef Worte As Label) As TextControl
+    Function Create_Editor(ByVal EditorPage As TabPage, ByVal Kap_ID As Long, ByVal Kap_Nr As Integer, ByVal KapTitel As String, ByVal Kap_Version As String, ByVal Kap_Fertig As Byte, ByRef Worte As Label) As TextControl
 
         Dim TE As TextControl
         Dim EditZeile As StatusBar

@@ -116,6 +116,10 @@ Module Issue15Jobs
         Dim np = Frm("Form_NeuesProjekt")
         Act(Sub() Mem(np, "t_Projekttitel").Text = "Mein Roman")
         Click(np, "btn_SaveNewProjekt")
+        OpenProject()
+    End Sub
+
+    Private Sub OpenProject()
         Click(Desk, "pic_Open_Projekt", "Form_Projektauswahl")
         Dim pa = Frm("Form_Projektauswahl")
         Go(Sub() Run(pa, "dgv_Projektliste_CellMouseUp", Nothing, New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))))
@@ -147,6 +151,73 @@ Module Issue15Jobs
                Dim g As DataGridView = Mem(Km(), "dgv_Kapitelliste")
                g.ClearSelection()
                For Each i In rows : g.Rows(i).Selected = True : Next
+               Return Nothing
+           End Function)
+    End Sub
+
+    Private Function Ed() As NorvoZo.TextControl
+        Return Mem(Frm("Form_Manuskript"), "ManEd")
+    End Function
+
+    ' The user types at the caret of the chapter in front (the editor has the focus, as after a click into it).
+    Private Sub Type(text As String)
+        Act(Sub()
+                Ed().Focus()
+                Ed().Selection.Text = text
+            End Sub)
+    End Sub
+
+    Private Sub SelectText(word As String)
+        Act(Sub()
+                Ed().Selection.Start = Ed().Text.IndexOf(word)
+                Ed().Selection.Length = word.Length
+            End Sub)
+    End Sub
+
+    Private Sub PrintTabs()
+        Ui(Function()
+               For Each t As TabPage In Mem(Frm("Form_Manuskript"), "Tab_Kapitel").TabPages
+                   Console.WriteLine("TAB " & t.Text)
+               Next
+               Return Nothing
+           End Function)
+    End Sub
+
+    Private ReadOnly Said As String = ChrW(&H201E) & "Guten Tag" & ChrW(&H201C) & ", sagte Jürgen. Die Straße war weiß."
+
+    Sub JobEditor()
+        OpenNewProject()
+        NewChapter("Über die Brücke")
+        NewChapter("Zweites")
+        SelectChapters(1, 2)
+        Click(Km(), "btn_Open_Kapitel")
+        Type(Said)
+        SelectText("Jürgen")
+        Click(Frm("Form_Manuskript"), "tsbtn_Fett")
+        PrintTabs()
+        Click(Frm("Form_Manuskript"), "tsbtn_Save")
+        PrintTabs()
+        Shot("editor-1")
+        Answer(0)
+        Click(Frm("Form_Manuskript"), "tsbtn_SaveAsNewVersion", "Form_Kapitel")
+        Click(Frm("Form_Kapitel"), "btn_Save_KapitelData")
+        Act(Sub() Mem(Frm("Form_Manuskript"), "Tab_Kapitel").SelectedIndex = 1)
+        Click(Frm("Form_Manuskript"), "cmItem_CloseKapitel")
+        PrintTabs()
+    End Sub
+
+    Sub JobReopen()
+        OpenProject()
+        PrintChapters()
+        SelectChapters(1)
+        Click(Km(), "btn_Open_Kapitel")
+        PrintTabs()
+        Ui(Function()
+               Console.WriteLine("TEXT " & Ed().Text)
+               SelectText("Jürgen")
+               Console.WriteLine("BOLD " & Ed().Selection.Bold)
+               SelectText("sagte")
+               Console.WriteLine("BOLD " & Ed().Selection.Bold)
                Return Nothing
            End Function)
     End Sub
@@ -189,7 +260,10 @@ Public Class Issue15Tests
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
         Directory.CreateDirectory(Install & "System/Bin/HyphenationLists")
-        File.Copy("/usr/share/hyphen/hyph_de_DE.dic", Install & "System/Bin/HyphenationLists/hyph_de_DE.dic")
+        File.Copy("/usr/share/hyphen/hyph_de_DE.dic", Install & "System/Bin/HyphenationLists/hyph_de_DE.dic", True)
+        ' The editor's word counter button shows an installed graphic (the update server delivers them).
+        Directory.CreateDirectory(Install & "System/Graphics")
+        Using b As New Drawing.Bitmap(24, 24) : b.Save(Install & "System/Graphics/Update.png") : End Using
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue15Jobs"
