@@ -206,6 +206,65 @@ Module Issue15Jobs
         PrintTabs()
     End Sub
 
+    Private Sub Tool(name As String, Optional waitFor As String = Nothing)
+        Click(Frm("Form_Manuskript"), name, waitFor)
+    End Sub
+
+    Private Sub Show(what As String, f As Func(Of Object))
+        Console.WriteLine("FMT " & what & " " & CStr(Ui(f)))
+    End Sub
+
+    Private Sub PickColour(button As String, swatch As String)
+        Go(Sub() DirectCast(Mem(Frm("Form_Manuskript"), button), ToolStripSplitButton).ShowDropDown(), "Form_Farbauswahl")
+        Click(Frm("Form_Farbauswahl"), swatch)
+    End Sub
+
+    Sub JobFormat()
+        OpenNewProject()
+        NewChapter("Eins")
+        SelectChapters(0, 1)
+        Click(Km(), "btn_Open_Kapitel")
+        Dim sel = Function() Ed().Selection
+        ' Font and size are offered in the front matter (Titelei), the first tab.
+        Type("Mein Roman")
+        SelectText("Roman")
+        Act(Sub()
+                Mem(Frm("Form_Manuskript"), "tscb_Font").SelectedIndex = 1
+                Mem(Frm("Form_Manuskript"), "tscb_FontSize").SelectedItem = "16"
+            End Sub)
+        Show("font", Function() sel().FontName & " " & sel().FontSize & " " & Mem(Frm("Form_Manuskript"), "tscb_Font").Items.Count)
+        Act(Sub() Mem(Frm("Form_Manuskript"), "Tab_Kapitel").SelectedIndex = 1)
+        Type("Der Hund bellt laut.")
+        SelectText("Hund ")
+        Tool("tsbtn_Cut")
+        Show("cut", Function() Ed().Text & "|" & Clipboard.GetText())
+        Act(Sub() sel().Start = Ed().Text.IndexOf("laut"))
+        Tool("tsbtn_Einfügen")
+        Show("paste", Function() Ed().Text)
+        Tool("tsbtn_Undo")
+        Show("undo", Function() Ed().Text)
+        Tool("tsbtn_Redo")
+        Show("redo", Function() Ed().Text)
+        SelectText("bellt")
+        Tool("tsbtn_Kopieren")
+        Show("copy", Function() Clipboard.GetText())
+        For Each t In {"tsbtn_Fett", "tsbtn_Kursiv", "tsbtn_Underline", "tsbtn_StrikeOut", "tsbtn_Align_Center", "tsbtn_AbsatzeinzugPlus", "tsbtn_Plus_Linespacing"}
+            Tool(t)
+        Next
+        Show("style", Function() sel().Bold & " " & sel().Italic & " " & sel().Underline.ToString() & " " & sel().Strikeout & " " & sel().ParagraphFormat.Alignment.ToString() & " " & sel().ParagraphFormat.LeftIndent & " " & sel().ParagraphFormat.LineSpacing)
+        PickColour("tsbtn_Zeichenfarbe", "L2")
+        PickColour("tsbtn_Hintergrundfarbe", "L20")
+        Show("colour", Function() sel().ForeColor.ToArgb().ToString("X") & " " & sel().TextBackColor.ToArgb().ToString("X"))
+        Act(Sub() sel().Length = 0)
+        Tool("tsbtn_NewPage")
+        Show("page", Function() Ed().Text.Contains(ChrW(12)))
+        Tool("tsbtn_ControlChars")
+        Show("ctrl", Function() Ed().ControlChars)
+        Tool("tsbtn_Fussnote")
+        Tool("tsbtn_Save")
+        Shot("format")
+    End Sub
+
     Sub JobReopen()
         OpenProject()
         PrintChapters()
