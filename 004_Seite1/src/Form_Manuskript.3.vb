@@ -402,7 +402,7 @@ Partial Public Class Form_Manuskript
 
     End Sub
 
-    Private Sub CreateNewEntity(sender As Object, e As EventArgs) Handles cmItem_NeuesEreignis.Click, cmItem_NeuePerson.Click, cmItem_NeuerOrt.Click, cmItem_NeuesObjekt.Click, cmItem_SearchAndOpen.Click
+    Private Sub CreateNewEntity(sender As Object, e As EventArgs) Handles cmItem_NeuesEreignis.Click, cmItem_NeuePerson.Click, cmItem_NeuerOrt.Click, cmItem_NeuesObjekt.Click, cmItem_SearchAndOpen.Click, cmItem_NeueTextnotiz.Click
 
         If Not IsNothing(ManEd) Then
 

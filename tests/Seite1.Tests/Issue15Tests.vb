@@ -162,7 +162,8 @@ Module Issue15Jobs
     ' The user types at the caret of the chapter in front (the editor has the focus, as after a click into it).
     Private Sub Type(text As String)
         Act(Sub()
-                Ed().Focus()
+                ' Without a window manager the X focus may not follow: then the focus event the click gives.
+                If Not Ed().Focus() Then Run(Frm("Form_Manuskript"), "Texteditor_GotFocus", Ed(), EventArgs.Empty)
                 Ed().Selection.Text = text
             End Sub)
     End Sub
@@ -263,6 +264,72 @@ Module Issue15Jobs
         Tool("tsbtn_Fussnote")
         Tool("tsbtn_Save")
         Shot("format")
+    End Sub
+
+    Private Function Db(sql As String) As String
+        Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Datenbank/Seite-1.ecc"), cmd As New Mono.Data.Sqlite.SqliteCommand(sql, con)
+            con.Open()
+            Using r = cmd.ExecuteReader()
+                Dim rows As New List(Of String)
+                While r.Read() : rows.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) r(i).ToString()))) : End While
+                Return String.Join(";", rows)
+            End Using
+        End Using
+    End Function
+
+    ' The note the user right-clicks (its text box), as the note's own mouse handler sees it.
+    Private Sub RightClickNote(i As Integer)
+        Act(Sub()
+                Dim tb = Mem(Frm("Form_Manuskript"), "pan_Notizen").Controls(i).Controls(0)
+                Run(Frm("Form_Manuskript"), "Handle_Notiz_MouseDown", tb, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
+            End Sub)
+    End Sub
+
+    Private Sub Stp(what As String)
+        Show(what, Function() String.Join(",", Ed().SubTextParts.Cast(Of NorvoZo.SubTextPart)().Select(Function(p) p.Start & "+" & p.Length & ":" & p.Data.ToString())))
+    End Sub
+
+    Sub JobNotizen()
+        OpenNewProject()
+        NewChapter("Eins")
+        NewChapter("Zwei")
+        SelectChapters(1, 2)
+        Click(Km(), "btn_Open_Kapitel")
+        Dim ms = Frm("Form_Manuskript")
+        Click(ms, "tsm_NeueNotiz")
+        Act(Sub() Mem(ms, "pan_Notizen").Controls(0).Controls(0).Text = "Jürgen prüfen")
+        RightClickNote(0)
+        Click(ms, "tsm_Prio_Sehrhoch")
+        Click(ms, "tsm_Kopieren")
+        Act(Sub() Mem(ms, "Tab_Kapitel").SelectedIndex = 1)
+        Click(ms, "tsm_NotizEinfügen")
+        Console.WriteLine("NOTES " & Db("select T09_KapitelRef, T09_Text, T09_Prio, T09_Filter from T09_Notiz order by T09_ID"))
+        Click(ms, "tsm_NeueNotiz")
+        RightClickNote(1)
+        Click(ms, "tsm_AlleKapitel")
+        RightClickNote(0)
+        Answer(0)
+        Click(ms, "tsm_Löschen")
+        Console.WriteLine("NOTES " & Db("select T09_KapitelRef, T09_Text, T09_Prio, T09_Filter from T09_Notiz order by T09_ID"))
+        ' A text note on a passage, then text typed before it.
+        Act(Sub() Mem(ms, "Tab_Kapitel").SelectedIndex = 0)
+        Type("Die Straße war weiß.")
+        SelectText("Straße")
+        Click(ms, "cmItem_NeueTextnotiz", "Form_Notiz")
+        Act(Sub() Mem(Frm("Form_Notiz"), "t_Notiz").Text = "Welche Straße?")
+        Click(Frm("Form_Notiz"), "btn_Save_Notiz")
+        Stp("note")
+        Act(Sub()
+                Ed().Selection.Start = 0
+                Ed().Selection.Length = 0
+            End Sub)
+        Type("Heute: ")
+        Stp("moved")
+        PrintTabs()
+        SelectText("Straße")
+        Show("marked", Function() Ed().Selection.TextBackColor.Name)
+        Tool("tsbtn_Save")
+        Shot("notes")
     End Sub
 
     Sub JobReopen()
