@@ -20,6 +20,8 @@ Module Issue15Jobs
     End Sub
 
     Private Sub Script()
+        ' What this thread hands to the UI thread runs in its culture: the program's own (ProgrammStart).
+        Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Wait(60000, "Form_Schreibtisch")
         Desk = Application.OpenForms("Form_Schreibtisch")
         Wait(3000)
@@ -330,6 +332,62 @@ Module Issue15Jobs
         Show("marked", Function() Ed().Selection.TextBackColor.Name)
         Tool("tsbtn_Save")
         Shot("notes")
+    End Sub
+
+    Private Sub NewCard(word As String, item As String, form As String, save As String)
+        SelectText(word)
+        Click(Frm("Form_Manuskript"), item, form)
+        Click(Frm(form), save)
+    End Sub
+
+    Private Sub PrintLists(what As String)
+        Show(what, Function() String.Join(" ", {"dgv_Charaktere", "dgv_Orte", "dgv_Objekte"}.Select(Function(g) String.Join(",", CType(Mem(Frm("Form_Manuskript"), g), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value)))))
+    End Sub
+
+    Private Sub BackAt(what As String, word As String)
+        Show(what, Function()
+                       Dim p = Ed().Text.LastIndexOf(word)
+                       Ed().Selection.Start = p : Ed().Selection.Length = word.Length
+                       Return Ed().Selection.TextBackColor.ToArgb().ToString("X")
+                   End Function)
+    End Sub
+
+    Sub JobKarten()
+        OpenNewProject()
+        NewChapter("Eins")
+        SelectChapters(1)
+        Click(Km(), "btn_Open_Kapitel")
+        Dim ms = Frm("Form_Manuskript")
+        Type("Jürgen ging nach Köln. Dort fand Jürgen den Schlüssel.")
+        NewCard("Jürgen", "cmItem_NeuePerson", "Form_Charaktere", "btn_Save_Charakter")
+        NewCard("Köln", "cmItem_NeuerOrt", "Form_Orte", "btn_Save_Ort")
+        NewCard("Schlüssel", "cmItem_NeuesObjekt", "Form_Objekte", "btn_Save_Objekt")
+        PrintLists("lists")
+        Go(Sub() Run(ms, "dgv_CellMouseUp", Mem(ms, "dgv_Charaktere"), New DataGridViewCellMouseEventArgs(1, 0, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))))
+        BackAt("marked", "Jürgen")
+        Tool("tsbtn_Delete_Karteimarkierungen")
+        BackAt("unmarked", "Jürgen")
+        Go(Sub() Run(ms, "dgv_CellMouseUp", Mem(ms, "dgv_Orte"), New DataGridViewCellMouseEventArgs(1, 0, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))))
+        Tool("tsbtn_Clear_Markierungen")
+        BackAt("cleared", "Köln")
+        Tool("tsbtn_MarkAll")
+        Show("all", Function() Ed().Selection.Length = Ed().Text.Length)
+        Act(Sub() Ed().Selection.Start = Ed().Text.Length)
+        Type(" Maria kam.")
+        Act(Sub() Mem(ms, "dgv_Charaktere").Rows.Clear())
+        Click(ms, "btn_Update_Listen")
+        PrintLists("update")
+        SelectText("Köln")
+        Click(ms, "cmItem_SearchAndOpen")
+        Show("open", Function() Frm("Form_Orte").Visible & " " & Mem(Frm("Form_Orte"), "t_Bezeichnung").Text)
+        Act(Sub() Frm("Form_Orte").Hide())
+        SelectText("Maria")
+        Click(ms, "cmItem_SearchAndOpen")
+        SelectText("Maria")
+        Click(ms, "cmItem_NeuesEreignis", "Form_Ereignis")
+        Show("event", Function() Frm("Form_Ereignis").Text)
+        Act(Sub() Frm("Form_Ereignis").Hide())
+        Shot("karten")
     End Sub
 
     Sub JobReopen()
