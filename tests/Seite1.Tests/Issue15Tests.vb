@@ -161,12 +161,13 @@ Module Issue15Jobs
         Return Mem(Frm("Form_Manuskript"), "ManEd")
     End Function
 
-    ' The user types at the caret of the chapter in front (the editor has the focus, as after a click into it).
+    ' The user types at the caret of the chapter in front (the editor has the focus, as after a click into
+    ' it), key by key.
     Private Sub Type(text As String)
         Act(Sub()
                 ' Without a window manager the X focus may not follow: then the focus event the click gives.
                 If Not Ed().Focus() Then Run(Frm("Form_Manuskript"), "Texteditor_GotFocus", Ed(), EventArgs.Empty)
-                Ed().Selection.Text = text
+                For Each c In text : Ed().Selection.Text = c : Next
             End Sub)
     End Sub
 
@@ -388,6 +389,48 @@ Module Issue15Jobs
         Show("event", Function() Frm("Form_Ereignis").Text)
         Act(Sub() Frm("Form_Ereignis").Hide())
         Shot("karten")
+    End Sub
+
+    Sub JobSuchen()
+        OpenNewProject()
+        NewChapter("Eins")
+        NewChapter("Zwei")
+        SelectChapters(1, 2)
+        Click(Km(), "btn_Open_Kapitel")
+        Dim ms = Frm("Form_Manuskript")
+        Act(Sub() Mem(ms, "Tab_Kapitel").SelectedIndex = 1)
+        Type("Jörg schlief. Jörgs Hut.")
+        Answer(0)
+        Click(ms, "cmItem_CloseKapitel")
+        Act(Sub() Mem(ms, "Tab_Kapitel").SelectedIndex = 0)
+        Type("Jürgen sah Jürgen. Der Jürgensohn lachte.")
+        Act(Sub() Ed().Selection.Length = 0)
+        Tool("tsbtn_Suchen")
+        Dim su = Frm("Form_SuchenImText")
+        Act(Sub()
+                Mem(su, "t_Suchtext").Text = "Jürgen"
+                Mem(su, "ch_WholeWords").Checked = True
+            End Sub)
+        Click(su, "btn_Suchen")
+        Show("found", Function() Ed().Selection.Start & "+" & Ed().Selection.Length & " " & Ed().Selection.TextBackColor.Name)
+        Act(Sub()
+                Mem(su, "ch_Replace").Checked = True
+                Mem(su, "t_ErsetzenDurch").Text = "Jörg"
+            End Sub)
+        Click(su, "btn_Ersetzen")
+        Show("replaced", Function() Ed().Text)
+        Act(Sub() Mem(su, "ch_ReplaceAll").Checked = True)
+        Click(su, "btn_Ersetzen")
+        Show("all", Function() Ed().Text)
+        Act(Sub() su.Hide())
+        NewCard("Jörg", "cmItem_NeuePerson", "Form_Charaktere", "btn_Save_Charakter")
+        Act(Sub() Mem(ms, "dgv_Charaktere").Rows(0).Selected = True)
+        Go(Sub() Run(ms, "dgv_CellMouseUp", Mem(ms, "dgv_Charaktere"), New DataGridViewCellMouseEventArgs(1, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))))
+        Act(Sub() Mem(Frm("Form_Charaktere"), "t_Name").Text = "Georg")
+        Answer(0)
+        Click(Frm("Form_Charaktere"), "btn_Save_Charakter")
+        Show("renamed", Function() Ed().Text)
+        Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Zwei'").Contains("Georg schlief. J\'f6rgs Hut."))
     End Sub
 
     Sub JobReopen()
