@@ -65,12 +65,17 @@ Module Issue15Jobs
                    Return Nothing
                End Function)
             If formName IsNot Nothing Then
-                If CBool(Ui(Function() Application.OpenForms(formName)?.Visible)) Then Return
+                If Opened(formName) IsNot Nothing Then Return
             End If
             If done IsNot Nothing AndAlso done.WaitOne(0) Then Return
         Loop Until Date.Now > until
         If formName IsNot Nothing OrElse done IsNot Nothing Then Throw New TimeoutException(formName)
     End Sub
+
+    ' An open form by its name or its class name.
+    Private Function Opened(name As String) As Form
+        Return Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso (f.Name = name OrElse f.GetType().Name = name)))
+    End Function
 
     ' Answers for the next message boxes: the index of the button, from the left.
     Private Sub Answer(ParamArray results() As Integer)
@@ -118,6 +123,12 @@ Module Issue15Jobs
         Dim np = Frm("Form_NeuesProjekt")
         Act(Sub() Mem(np, "t_Projekttitel").Text = "Mein Roman")
         Click(np, "btn_SaveNewProjekt")
+        ' For printing, margins of 2: the text control takes the project's page values in its PageUnit (cm).
+        If Environment.GetEnvironmentVariable("S1_JOB") = "Drucken" Then
+            For Each f In {"T01_Rand_links", "T01_Rand_rechts", "T01_Rand_oben", "T01_Rand_unten"}
+                Act(Sub() Run(Mdl("S1_Database"), "SetDBTableValue1", "T01_Projekt", 1, f, 2, False))
+            Next
+        End If
         OpenProject()
     End Sub
 
@@ -431,6 +442,26 @@ Module Issue15Jobs
         Click(Frm("Form_Charaktere"), "btn_Save_Charakter")
         Show("renamed", Function() Ed().Text)
         Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Zwei'").Contains("Georg schlief. J\'f6rgs Hut."))
+    End Sub
+
+    Sub JobDrucken()
+        OpenNewProject()
+        NewChapter("Über die Brücke")
+        SelectChapters(1)
+        Click(Km(), "btn_Open_Kapitel")
+        Type(Said)
+        Dim ms = Frm("Form_Manuskript")
+        Dim done As New ManualResetEvent(False)
+        Sync.BeginInvoke(Sub()
+                             Try : DirectCast(Mem(ms, "tsbtn_Drucken"), ToolStripItem).PerformClick() : Catch ex As Exception : Console.WriteLine("ERROR " & ex.ToString()) : End Try
+                             done.Set()
+                         End Sub)
+        Wait(30000, "DialogForm")
+        Dim pd = Opened("DialogForm")
+        Shot("print")
+        Show("printer", Function() CType(pd.Controls(0).Controls.OfType(Of ComboBox)().First(), ComboBox).Text)
+        Act(Sub() pd.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())
+        Wait(30000, Nothing, done)
     End Sub
 
     Sub JobReopen()
