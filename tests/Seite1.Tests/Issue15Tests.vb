@@ -247,7 +247,7 @@ Module Issue15Jobs
                 Mem(Frm("Form_Manuskript"), "tscb_Font").SelectedIndex = 1
                 Mem(Frm("Form_Manuskript"), "tscb_FontSize").SelectedItem = "16"
             End Sub)
-        Show("font", Function() sel().FontName & " " & sel().FontSize & " " & Mem(Frm("Form_Manuskript"), "tscb_Font").Items.Count)
+        Show("font", Function() sel().FontName & " " & sel().FontSize)
         Act(Sub() Mem(Frm("Form_Manuskript"), "Tab_Kapitel").SelectedIndex = 1)
         Type("Der Hund bellt laut.")
         SelectText("Hund ")
@@ -536,9 +536,85 @@ Public Class Issue15Tests
         End Using
     End Function
 
+    Private Shared Function After(seen As String(), marker As String) As String()
+        Return seen.SkipWhile(Function(l) l <> marker).SkipWhile(Function(l) Not l.StartsWith("KAP")).TakeWhile(Function(l) l.StartsWith("KAP")).ToArray()
+    End Function
+
     <Fact>
     Public Sub ChapterManager_CreatesMovesRenamesDeletes_WithTrialLimit()
         Dim seen = RunJob("Kapitel")
         Assert.Contains("BOX In der Testversion sind nicht mehr als 5 Kapitel möglich!", seen)
+        Assert.Equal({"KAP 0|Titelei (Vorschaltseiten)", "KAP 1|Über die Brücke", "KAP 2|Drittes|selected", "KAP 3|Zweites", "KAP 4|Viertes"}, After(seen, "MOVE"))
+        Assert.Equal({"KAP 0|Titelei (Vorschaltseiten)", "KAP 1|Die Brücke", "KAP 2|Zweites", "KAP 3|Viertes"}, After(seen, "DELETE"))
+    End Sub
+
+    ' Write, bold, save, save as a new version, close a tab; after a new start the text and its bold word are back
+    ' (the project's quote style 1 turns „ “ into straight quotes as the chapter loads).
+    <Fact>
+    Public Sub Editor_SavesTextAndFormat_VersionAndClose_SameAfterRestart()
+        Dim seen = RunJob("Editor")
+        Assert.Contains("BOX Kapitel wurde als neue Version gespeichert.", seen)
+        Assert.Equal({"TAB 1. Über die Brücke      ", "TAB      +     "}, seen.Where(Function(l) l.StartsWith("TAB")).Skip(6))
+        seen = RunJob("Reopen")
+        Assert.Equal(2, seen.Count(Function(l) l = "KAP 1|Über die Brücke"))
+        Assert.Contains("TEXT ""Guten Tag"", sagte Jürgen. Die Straße war weiß.", seen)
+        Assert.Equal({"BOLD True", "BOLD False"}, seen.Where(Function(l) l.StartsWith("BOLD")))
+    End Sub
+
+    <Fact>
+    Public Sub FormattingCommands_ChangeTheSelection()
+        Dim seen = RunJob("Format")
+        Assert.Equal({"FMT font DejaVu Serif 320", "FMT cut Der bellt laut.|Hund ", "FMT paste Der bellt Hund laut.", "FMT undo Der bellt laut.",
+                      "FMT redo Der bellt Hund laut.", "FMT copy bellt", "FMT style True True Single True Center 170 152",
+                      "FMT colour FFFF0000 FFFFFF00", "FMT page True", "FMT ctrl True"}, seen.Where(Function(l) l.StartsWith("FMT")))
+        Assert.Contains("BOX Die Funktion|>> Fußnote einfügen << | ist noch nicht implementiert", seen)
+    End Sub
+
+    ' Chapter notes: new, priority, copy and paste into chapter 2, for all chapters (-1), delete; a text note keeps
+    ' its passage when text is typed before it.
+    <Fact>
+    Public Sub Notes_ChapterNotesAndTextNoteOnItsPassage()
+        Dim seen = RunJob("Notizen")
+        Assert.Contains("NOTES 2|Jürgen prüfen|3|0;3|Jürgen prüfen|3|1;-1||1|0", seen)
+        Assert.Equal({"FMT note 4+6:Welche Straße?", "FMT moved 11+6:Welche Straße?", "FMT marked Cyan"}, seen.Where(Function(l) l.StartsWith("FMT")))
+    End Sub
+
+    <Fact>
+    Public Sub Cards_FromSelectedWords_MarkedInTheText_FoundAndOpened()
+        Dim seen = RunJob("Karten")
+        Assert.Equal({"FMT lists Jürgen Köln Schlüssel", "FMT marked FF5EA4C9", "FMT unmarked FFFFFF", "FMT cleared FFFFFF", "FMT all True",
+                      "FMT update Jürgen Köln Schlüssel", "FMT open True Köln", "FMT event Neues Ereignis anlegen"}, seen.Where(Function(l) l.StartsWith("FMT")))
+        Assert.Contains("BOX ""Maria"" ist keine Karteikarte dieses Projekts.", seen)
+    End Sub
+
+    ' Whole words only: "Jürgensohn" and "Jörgs" stay; the rename counts the open chapter and the stored one.
+    <Fact>
+    Public Sub FindReplace_AndRenameAcrossChapters_CountWholeWords()
+        Dim seen = RunJob("Suchen")
+        Assert.Contains("FMT found 0+6 Magenta", seen)
+        Assert.Contains("BOX ""Jürgen"" wurde 1-mal ersetzt.", seen)
+        Assert.Contains("FMT all Jörg sah Jörg. Der Jürgensohn lachte.", seen)
+        Assert.Contains("BOX Der Name ""Jörg"" wurde im Manuskript 3-mal durch ""Georg"" ersetzt.", seen)
+        Assert.Contains("FMT renamed Georg sah Georg. Der Jürgensohn lachte.", seen)
+        Assert.Contains("STORED True", seen)
+    End Sub
+
+    ' Needs the CUPS queue FilePrinter (cups-pdf, the default printer), which writes PDFs to ~/PDF.
+    <Fact>
+    Public Sub Print_ChapterGoesToTheFilePrinter()
+        Dim pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim before = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Length, 0)
+        Assert.Contains("FMT printer FilePrinter", RunJob("Drucken"))
+        Dim text = ""
+        For i = 1 To 60
+            Threading.Thread.Sleep(500)
+            Dim newest = If(Directory.Exists(pdfs), New DirectoryInfo(pdfs).GetFiles().OrderBy(Function(f) f.LastWriteTime).LastOrDefault(), Nothing)
+            If newest Is Nothing OrElse Directory.GetFiles(pdfs).Length = before Then Continue For
+            Using p = Process.Start(New ProcessStartInfo("pdftotext", """" & newest.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                text = p.StandardOutput.ReadToEnd()
+            End Using
+            If text.Contains("Jürgen") Then Exit For
+        Next
+        Assert.Contains("sagte Jürgen. Die Straße war weiß.", text)
     End Sub
 End Class
