@@ -73,11 +73,6 @@ Module Issue15Jobs
         Return Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso (f.Name = name OrElse f.GetType().Name = name)))
     End Function
 
-    ' The answer to the next message box: the index of its button, from the left.
-    Private Sub Answer(i As Integer)
-        Answers.Enqueue(i)
-    End Sub
-
     ' The program's default instance of a form (My.Forms); a member of an object or (by Type) of a module.
     Private Function Fm(name As String) As Form
         Return Ui(Function()
@@ -101,6 +96,10 @@ Module Issue15Jobs
         Dim c = M(form, name)
         Go(Sub() If TypeOf c Is ToolStripItem Then DirectCast(c, ToolStripItem).PerformClick() Else Run(c, "OnClick", EventArgs.Empty), waitFor)
     End Sub
+
+    Private Function Km() As Form
+        Return Fm("Form_Kapitelmanager")
+    End Function
 
     Private Function Ms() As Form
         Return Fm("Form_Manuskript")
@@ -126,8 +125,8 @@ Module Issue15Jobs
         Return M(Ms(), name)
     End Function
 
-    Private Function MouseUp(g As DataGridView, row As Integer, b As MouseButtons) As Action
-        Return Sub() Run(Ms(), "dgv_CellMouseUp", g, New DataGridViewCellMouseEventArgs(1, row, 1, 1, New MouseEventArgs(b, 1, 1, 1, 0)))
+    Private Function MouseUp(g As String, b As MouseButtons) As Action
+        Return Sub() Run(Ms(), "dgv_CellMouseUp", Grid(g), New DataGridViewCellMouseEventArgs(1, 0, 1, 1, New MouseEventArgs(b, 1, 1, 1, 0)))
     End Function
 
     ' A new project, opened through Projektauswahl; leaves the chapter manager open with the chapters, and
@@ -142,13 +141,13 @@ Module Issue15Jobs
         Next
         OpenProject()
         For Each t In chapters
-            Click(Fm("Form_Kapitelmanager"), "btn_New_Kapitel", "Form_Kapitel")
+            Click(Km(), "btn_New_Kapitel", "Form_Kapitel")
             Act(Sub() M(Fm("Form_Kapitel"), "t_KapitelTitel").Text = t)
             Click(Fm("Form_Kapitel"), "btn_Save_KapitelData")
         Next
         If open.Length = 0 Then Return
         SelectChapters(open)
-        Click(Fm("Form_Kapitelmanager"), "btn_Open_Kapitel")
+        Click(Km(), "btn_Open_Kapitel")
     End Sub
 
     Private Sub OpenProject()
@@ -158,12 +157,12 @@ Module Issue15Jobs
     End Sub
 
     Private Sub Chapters(what As String)
-        P(what, Function() String.Join(";", CType(M(Fm("Form_Kapitelmanager"), "dgv_Kapitelliste"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(2).Value & "|" & r.Cells(3).Value)))
+        P(what, Function() String.Join(";", CType(M(Km(), "dgv_Kapitelliste"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value & "|" & r.Cells(2).Value & "|" & r.Cells(3).Value)))
     End Sub
 
     Private Sub SelectChapters(rows() As Integer)
         Act(Sub()
-                Dim g As DataGridView = M(Fm("Form_Kapitelmanager"), "dgv_Kapitelliste")
+                Dim g As DataGridView = M(Km(), "dgv_Kapitelliste")
                 g.ClearSelection()
                 For Each i In rows : g.Rows(i).Selected = True : Next
             End Sub)
@@ -191,16 +190,16 @@ Module Issue15Jobs
 
     Sub JobKapitel()
         Project({"Über die Brücke", "Zweites", "Drittes", "Viertes"})
-        Click(Fm("Form_Kapitelmanager"), "btn_New_Kapitel")
+        Click(Km(), "btn_New_Kapitel")
         SelectChapters({3})
-        Click(Fm("Form_Kapitelmanager"), "pan_UpKapitel")
+        Click(Km(), "pan_UpKapitel")
         Chapters("MOVED")
-        Go(Sub() Run(Fm("Form_Kapitelmanager"), "dgv_Kapitelliste_CellDoubleClick", Nothing, New DataGridViewCellEventArgs(2, 1)), "Form_Kapitel")
+        Go(Sub() Run(Km(), "dgv_Kapitelliste_CellDoubleClick", Nothing, New DataGridViewCellEventArgs(2, 1)), "Form_Kapitel")
         Act(Sub() M(Fm("Form_Kapitel"), "t_KapitelTitel").Text = "Die Brücke")
         Click(Fm("Form_Kapitel"), "btn_Save_KapitelData")
         SelectChapters({2})
-        Answer(0)
-        Click(Fm("Form_Kapitelmanager"), "btn_Delete_Kapitel")
+        Answers.Enqueue(0)
+        Click(Km(), "btn_Delete_Kapitel")
         Chapters("DELETED")
     End Sub
 
@@ -210,7 +209,7 @@ Module Issue15Jobs
         Sel("Jürgen")
         Tool("tsbtn_Fett")
         Tool("tsbtn_Save")
-        Answer(0)
+        Answers.Enqueue(0)
         Tool("tsbtn_SaveAsNewVersion", "Form_Kapitel")
         Click(Fm("Form_Kapitel"), "btn_Save_KapitelData")
         Tab(1)
@@ -222,7 +221,7 @@ Module Issue15Jobs
         OpenProject()
         Chapters("LIST")
         SelectChapters({1})
-        Click(Fm("Form_Kapitelmanager"), "btn_Open_Kapitel")
+        Click(Km(), "btn_Open_Kapitel")
         P("TEXT", Function() Ed().Text)
         Sel("Jürgen")
         P("BOLD", Function() Ed().Selection.Bold)
@@ -303,7 +302,7 @@ Module Issue15Jobs
         RightClickNote(1)
         Tool("tsm_AlleKapitel")
         RightClickNote(0)
-        Answer(0)
+        Answers.Enqueue(0)
         Tool("tsm_Löschen")
         Console.WriteLine("NOTES " & Db("select T09_KapitelRef, T09_Text, T09_Prio, T09_Filter from T09_Notiz order by T09_ID"))
         Tab(0)
@@ -342,11 +341,11 @@ Module Issue15Jobs
         NewCard("Köln", "cmItem_NeuerOrt", "Form_Orte", "btn_Save_Ort")
         NewCard("Schlüssel", "cmItem_NeuesObjekt", "Form_Objekte", "btn_Save_Objekt")
         Lists("lists")
-        Go(MouseUp(Grid("dgv_Charaktere"), 0, MouseButtons.Right))
+        Go(MouseUp("dgv_Charaktere", MouseButtons.Right))
         BackAt("marked", "Jürgen")
         Tool("tsbtn_Delete_Karteimarkierungen")
         BackAt("unmarked", "Jürgen")
-        Go(MouseUp(Grid("dgv_Orte"), 0, MouseButtons.Right))
+        Go(MouseUp("dgv_Orte", MouseButtons.Right))
         Tool("tsbtn_Clear_Markierungen")
         BackAt("cleared", "Köln")
         Tool("tsbtn_MarkAll")
@@ -368,7 +367,7 @@ Module Issue15Jobs
         Project({"Eins", "Zwei"}, 1, 2)
         Tab(1)
         Type("Jörg schlief. Jörgs Hut.")
-        Answer(0)
+        Answers.Enqueue(0)
         Tool("cmItem_CloseKapitel")
         Tab(0)
         Type("Jürgen sah Jürgen. Der Jürgensohn lachte.")
@@ -392,9 +391,9 @@ Module Issue15Jobs
         P("all", Function() Ed().Text)
         NewCard("Jörg", "cmItem_NeuePerson", "Form_Charaktere", "btn_Save_Charakter")
         Act(Sub() Grid("dgv_Charaktere").Rows(0).Selected = True)
-        Go(MouseUp(Grid("dgv_Charaktere"), 0, MouseButtons.Left))
+        Go(MouseUp("dgv_Charaktere", MouseButtons.Left))
         Act(Sub() M(Fm("Form_Charaktere"), "t_Name").Text = "Georg")
-        Answer(0)
+        Answers.Enqueue(0)
         Click(Fm("Form_Charaktere"), "btn_Save_Charakter")
         P("renamed", Function() Ed().Text)
         Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Zwei'").Contains("Georg schlief. J\'f6rgs Hut."))
