@@ -3,12 +3,16 @@
 # of Seite-1.slnx and runs all tests under Mono and Xvfb. Usage: bash build.sh
 set -euo pipefail
 cd "$(dirname "$0")"
-PKGS="mono-complete libgdiplus xvfb xauth openssh-server hunspell-de-de-frami hyphen-de mythes-de fonts-dejavu-core"
+PKGS="mono-complete libgdiplus xvfb xauth openssh-server hunspell-de-de-frami hyphen-de mythes-de fonts-dejavu-core cups printer-driver-cups-pdf poppler-utils"
 missing=$(for p in $PKGS; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 if [ -n "$missing" ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
 fi
+# The file printer the print jobs print to: a CUPS-PDF queue FilePrinter (PDFs in ~/PDF), made the default.
+pgrep -x cupsd >/dev/null || cupsd
+lpstat -p FilePrinter >/dev/null 2>&1 || lpadmin -p FilePrinter -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
+lpadmin -d FilePrinter
 dotnet build Seite-1.slnx
 log=$(mktemp)
 status=0
