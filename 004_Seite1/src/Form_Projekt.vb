@@ -339,7 +339,7 @@ Public Class Form_Projekt
     '-----------------------------------------------------------------------------------------------------------
     ' Rechtschreibung und Silbentrennung
     Private Sub btn_Optionen_Click(sender As Object, e As EventArgs) Handles btn_Optionen.Click
-        Form_Schreibtisch.TxSpellCheck.OptionsDialog()
+        OpenDialog_Rechtschreibung()
     End Sub
 
     '-----------------------------------------------------------------------------------------------------------

@@ -21,7 +21,7 @@ Module S1_RechtschreibungsOptionen
     Public Function OpenDialog_Rechtschreibung() As Boolean
         Dim returnValue As Boolean = False
         Use_RechtschreibOptionen(Form_Schreibtisch.TxSpellCheck)
-        Form_Schreibtisch.TxSpellCheck.OptionsDialog()
+        Form_RechtschreibOptionen.ShowDialog()
         Return returnValue
     End Function
     Private Sub _RechtschreibOptionen(ByVal PRJ_ID As String)

@@ -1031,6 +1031,12 @@ Namespace NorvoZo
 
         Protected Overrides Sub WndProc(ByRef m As Message)
             MyBase.WndProc(m)
+            If m.Msg = &HF AndAlso suppress = 0 Then
+                Try
+                    DrawBackColors()
+                Catch ex As Exception
+                End Try
+            End If
             If m.Msg = &HF AndAlso IsSpellCheckingEnabled AndAlso SpellChecker IsNot Nothing AndAlso suppress = 0 Then
                 Try
                     DrawSpellingMarks()
@@ -1040,6 +1046,30 @@ Namespace NorvoZo
         End Sub
 
         ''' <summary>Red wavy lines under the unknown words in the visible part of the text.</summary>
+        ''' <summary>Text backgrounds (TextBackColor): Mono's RichTextBox keeps but does not paint them, so they are painted here, with the characters on top.</summary>
+        Private Sub DrawBackColors()
+            If ops.Count > 0 OrElse fullRender OrElse MyBase.TextLength = 0 Then Return
+            Dim first = GetCharIndexFromPosition(New Point(0, 0))
+            Dim last = Math.Min(GetCharIndexFromPosition(New Point(ClientSize.Width, ClientSize.Height)), Model.Length - 1)
+            Dim t = Model.GetText()
+            Using g = CreateGraphics()
+                For Each run In Model.Runs(first, last - first + 1)
+                    If Not run.Item3.HasBack Then Continue For
+                    Using br As New SolidBrush(run.Item3.BackColor)
+                        For i = run.Item1 To run.Item1 + run.Item2 - 1
+                            If i >= t.Length OrElse t(i) = vbLf OrElse t(i) = vbCr Then Continue For
+                            Dim p1 = GetPositionFromCharIndex(i)
+                            Dim p2 = GetPositionFromCharIndex(i + 1)
+                            Dim fnt = FontFor(run.Item3)
+                            Dim w = If(p2.Y = p1.Y AndAlso p2.X > p1.X, p2.X - p1.X, TextRenderer.MeasureText(t(i).ToString, fnt, Size.Empty, TextFormatFlags.NoPadding).Width)
+                            g.FillRectangle(br, p1.X, p1.Y, w, fnt.Height)
+                            TextRenderer.DrawText(g, t(i).ToString, fnt, p1, run.Item3.ForeColor, TextFormatFlags.NoPadding)
+                        Next
+                    End Using
+                Next
+            End Using
+        End Sub
+
         Private Sub DrawSpellingMarks()
             If ops.Count > 0 OrElse fullRender OrElse MyBase.TextLength = 0 Then Return
             Dim first = GetCharIndexFromPosition(New Point(0, 0))
