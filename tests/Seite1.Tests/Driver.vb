@@ -29,6 +29,9 @@ Module Driver
         If desk Is Nothing OrElse Not desk.Visible OrElse Reported OrElse boxes.Length > 0 Then Return
 
         Reported = True
+        ' S1_DRIVER_JOB names a class of these tests whose Shared Sub Run plays further steps on the desk first.
+        Dim job = Environment.GetEnvironmentVariable("S1_DRIVER_JOB")
+        If job IsNot Nothing Then GetType(Driver).Assembly.GetType(job).GetMethod("Run").Invoke(Nothing, Nothing)
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
