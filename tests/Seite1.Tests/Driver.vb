@@ -12,13 +12,10 @@ Module Driver
     Sub Main()
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe")
         Seite1 = Assembly.LoadFrom(exe)
-        ' S1_DRIVER_JOB names a module of this project whose Start(Seite1) plays the user instead.
-        Dim job = Environment.GetEnvironmentVariable("S1_DRIVER_JOB")
-        If job > "" Then
-            GetType(Driver).Assembly.GetType("Seite1.Tests." & job).GetMethod("Start").Invoke(Nothing, {Seite1})
-        Else
-            Ticker.Start()
-        End If
+        ' S1_DRIVER_JOB names a class or module of these tests that plays the user: its Start(Seite1) instead of this
+        ' driver, or else its Run (with or without Seite1) once the desk is up.
+        Dim start = Job()?.GetMethod("Start")
+        If start IsNot Nothing Then start.Invoke(Nothing, {Seite1}) Else Ticker.Start()
         AppDomain.CurrentDomain.ExecuteAssembly(exe)
         Console.WriteLine("EXIT")
     End Sub
@@ -35,12 +32,16 @@ Module Driver
         If desk Is Nothing OrElse Not desk.Visible OrElse Reported OrElse boxes.Length > 0 Then Return
 
         Reported = True
-        ' S1_DRIVER_JOB names a class of these tests whose Shared Sub Run plays further steps on the desk first.
-        Dim job = Environment.GetEnvironmentVariable("S1_DRIVER_JOB")
-        If job IsNot Nothing Then GetType(Driver).Assembly.GetType(job).GetMethod("Run").Invoke(Nothing, Nothing)
+        Dim run = Job()?.GetMethod("Run")
+        If run IsNot Nothing Then run.Invoke(Nothing, If(run.GetParameters().Length = 1, {Seite1}, Nothing))
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
         desk.Close()
     End Sub
+
+    Private Function Job() As Type
+        Dim name = Environment.GetEnvironmentVariable("S1_DRIVER_JOB")
+        Return If(name > "", GetType(Driver).Assembly.GetType("Seite1.Tests." & name), Nothing)
+    End Function
 End Module

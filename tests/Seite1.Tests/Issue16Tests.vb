@@ -30,7 +30,7 @@ Public Class Issue16Tests
             .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Encoding.UTF8}
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Seite1.Tests.Issue16Jobs"
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue16Jobs"
         psi.EnvironmentVariables("S1_JOB16") = job
         psi.EnvironmentVariables("S1_JOB16_TEXT") = text
         Using p = Process.Start(psi)
