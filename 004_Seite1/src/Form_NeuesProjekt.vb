@@ -6,6 +6,6 @@ Public Class Form_NeuesProjekt
             Form_Manuskript.BringToFront()
         End If
         ' Hides whether or not the save succeeded.
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class
