@@ -12,7 +12,7 @@ Public Class Form_ProjektKopieren
     End Sub
 
     Private Sub btn_Cancel_Click(sender As Object, e As EventArgs) Handles btn_Cancel.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_OK_Click(sender As Object, e As EventArgs) Handles btn_OK.Click
@@ -59,7 +59,7 @@ Public Class Form_ProjektKopieren
 
         End If
 
-        Me.Hide()
+        Me.Close()
         Load_ProjekteListe(Form_Projektauswahl.dgv_Projektliste)
         LastHelp_ID = GlobalHelp_ID
         GlobalHelp_ID = 8

@@ -53,8 +53,7 @@ Public Class Form_Projektauswahl
     End Sub
 
     Private Sub btn_Delete_Kapitel_Click(sender As Object, e As EventArgs) Handles btn_Delete_Projekt.Click
-        ' Deletes whatever AKtPrjData holds, then hides the form instead of closing it, leaving
-        ' DialogResult unset.
+        ' Deletes whatever AKtPrjData holds, then closes the form without an OK result.
         Call Delete_Projekt(AKtPrjData.T01_ID)
 
         Form_Projekt.t_ProtokollLöschung.Text = ""
@@ -62,7 +61,7 @@ Public Class Form_Projektauswahl
         Form_Projekt.Text = "Skriptmanager"
 
         ProjectSelected = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btn_OK_Click(sender As Object, e As EventArgs) Handles btn_OK.Click

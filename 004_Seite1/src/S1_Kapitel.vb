@@ -1172,6 +1172,7 @@ Module S1_Kapitel
 
         SetDBTableValue1("T00_System", 1, "T00_LastProjekt", CInt(Form_Schreibtisch.t_PRJ_ID.Text), False)
         Form_Schreibtisch.tsbtn_Open_LastProject.Enabled = True
+        Form_Schreibtisch.tsbtn_Open_LastProject.Tag = Form_Schreibtisch.t_PRJ_ID.Text
         If ACC_ExecSelect("Select * from T02_Kapitel where T02_ProjektRef = " + CLng(Val(Form_Schreibtisch.t_PRJ_ID.Text)).ToString + " order by T02_KapitelNr asc", rs) > 0 Then
             If Not Form_Kapitelmanager.dgv_Kapitelliste.Rows.Count = 0 Then
                 Dim listItem As ty_KapitelListItem
