@@ -321,6 +321,7 @@ Public Class Form_Kapitelmanager
         End If
         ' The desk button label shows whether the manuscript editor or the chapter selection is
         ' reached from it.
+        DialogResult = DialogResult.OK
         If Form_Manuskript.Visible Then
             Me.Hide()
             Form_Schreibtisch.pic_Manuskript.Visible = True
