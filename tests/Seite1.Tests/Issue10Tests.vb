@@ -30,9 +30,9 @@ Public Module Issue10Job
                 Click(C(desk, "pic_New_Projekt"))
             Case "open"         ' Projektauswahl: the row with this title, OK; the chapter manager opens
                 OnShow("Form_Projektauswahl", Sub(d)
-                                                  Handler(d, "dgv_Projektliste_CellMouseUp", New DataGridViewCellMouseEventArgs(1, Row(d, arg), 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
-                                                  Press(d, "btn_OK")
-                                              End Sub)
+                    Handler(d, "dgv_Projektliste_CellMouseUp", New DataGridViewCellMouseEventArgs(1, Row(d, arg), 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
+                    Press(d, "btn_OK")
+                End Sub)
                 SeeChapterManager()
                 Click(C(desk, "pic_Open_Projekt"))
             Case "last"         ' Letztes Projekt öffnen
@@ -40,38 +40,34 @@ Public Module Issue10Job
                 CType(C(desk, "tsbtn_Open_LastProject"), ToolStripItem).PerformClick()
             Case "copy"         ' Projekt kopieren (source>title) with every part; the project list comes up after
                 OnShow("Form_ProjektKopieren", Sub(d)
-                                                   Handler(d, "dgv_Projektliste_RowEnter", New DataGridViewCellEventArgs(1, Row(d, a(0))))
-                                                   For Each ch In {"ch_Charaktere", "ch_Orte", "ch_Dinge", "ch_Plotboards", "ch_Recherche"}
-                                                       CType(C(d, ch), CheckBox).Checked = True
-                                                   Next
-                                                   Type(d, "t_Projekttitel", a(1), "btn_OK")
-                                                   If d.Visible Then Press(d, "btn_Cancel")
-                                               End Sub)
+                    Handler(d, "dgv_Projektliste_RowEnter", New DataGridViewCellEventArgs(1, Row(d, a(0))))
+                    For Each ch In {"ch_Charaktere", "ch_Orte", "ch_Dinge", "ch_Plotboards", "ch_Recherche"}
+                        CType(C(d, ch), CheckBox).Checked = True
+                    Next
+                    Type(d, "t_Projekttitel", a(1), "btn_OK")
+                    If d.Visible Then Press(d, "btn_Cancel")
+                End Sub)
                 OnShow("Form_Projektauswahl", Sub(d) Press(d, "btn_Cancel"))
                 Click(C(desk, "pic_Copy_Projekt"))
             Case "close"
                 Click(C(desk, "pic_Close_Projekt"))
             Case "delete"       ' Projekte > Projekt löschen (the open one)
                 CType(C(desk, "menubtn_Delete_Project"), ToolStripItem).PerformClick()
-            Case "backup"       ' the open project to this folder (what Form_Sicherung_Auswahl calls)
-                Call_("Backup_Projekt", Prj("T01_ID"), Prj("T01_Bezeichnung"), arg)
-            Case "restore"      ' a project backup (zip)
-                Call_("Restore_Projekt", arg)
-            Case "backupall"    ' the whole user data to this folder
-                Call_("Backup_Complete", arg)
-            Case "restoreall"   ' from a complete backup (ends the program when done)
-                Call_("Restore_Complete", arg)
             Case "move"         ' the user moves a folder away (from>to)
                 Directory.Move(a(0), a(1))
+            Case "Backup_Projekt"   ' S1_Sicherung as Form_Sicherung_Auswahl calls it: the open project to a folder
+                Call_(name, Prj("T01_ID"), Prj("T01_Bezeichnung"), arg)
+            Case Else           ' Restore_Projekt (zip), Backup_Complete (folder), Restore_Complete (zip; ends the program)
+                Call_(name, arg)
         End Select
         Console.WriteLine("SEEN desk " & C(desk, "t_PRJ_ID").Text & "|" & Prj("T01_ID").ToString)
     End Sub
 
     Private Sub SeeChapterManager()
         OnShow("Form_Kapitelmanager", Sub(d)
-                                          Console.WriteLine("SEEN chapters " & C(d, "t_Projekttitel").Text)
-                                          d.Close()
-                                      End Sub)
+            Console.WriteLine("SEEN chapters " & C(d, "t_Projekttitel").Text)
+            d.Close()
+        End Sub)
     End Sub
 
     Private Sub OnShow(formName As String, act As Action(Of Form))
@@ -94,7 +90,7 @@ Public Module Issue10Job
         Next
     End Sub
 
-    ' The program's default form instances (My.Forms), their controls and handlers, S1_Sicherung and AKtPrjData.
+    ' The program's default forms (My.Forms), their controls and handlers, S1_Sicherung and AKtPrjData.
     Private Function F(name As String) As Form
         Dim forms = Seite1.GetType("Seite_1.My.MyProject").GetProperty("Forms", Flags).GetValue(Nothing)
         Return CType(forms.GetType().GetProperty(name, Flags).GetValue(forms), Form)
@@ -135,23 +131,19 @@ Public Module Issue10Job
     End Sub
 End Module
 
-' The project jobs from the program's start, each run a user at the desk (Issue10Job) in a fresh install folder.
+' The project jobs from the program's start, in a fresh install folder each.
 Public Class Issue10Tests
     Implements IDisposable
     Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-prj-" & Guid.NewGuid().ToString("N")) & "/"
-    Private ReadOnly Saved As String = Install & "Sicherung"
-
-    Public Sub New()
-        Directory.CreateDirectory(Saved)
-    End Sub
+    Private ReadOnly Saved As String = Directory.CreateDirectory(Install & "Sicherung").FullName
+    Private Const Source As String = "Holm,Berg/Hafen/Schlüssel/Schiffe/wohnt am/Akt 1/Ankunft"
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Install, True)
     End Sub
 
     Private Function Run(steps As String) As String()
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("S1_TestJob") = "Issue10Job"
@@ -168,36 +160,26 @@ Public Class Issue10Tests
     Private Function Sql(query As String) As String
         Using con As New SqliteConnection("Data Source=" & Install & "Userdata/Datenbank/Seite-1.ecc"), cmd As New SqliteCommand(query, con)
             con.Open()
-            Using r = cmd.ExecuteReader()
-                Dim rows As New List(Of String)
-                While r.Read()
-                    rows.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) r(i).ToString())))
-                End While
-                Return String.Join(";", rows)
-            End Using
+            Return String.Join(";", cmd.ExecuteScalar())
         End Using
     End Function
 
-    ' A project "Quelle" with two characters, a place, an object, a relationship, a plot board and a research note.
+    ' Project 1 "Quelle": two characters, a place, an object, a relationship, a plot board and a research note.
     Private Sub MakeSource()
         Run("new=Quelle")
-        Sql("insert into T10_Person (T10_ProjektRef, T10_Name) values (1, 'Holm'), (1, 'Berg');" &
-            "insert into T20_Ort (T20_ProjektRef, T20_Bezeichnung) values (1, 'Hafen');" &
-            "insert into T30_Objekt (T30_ProjektRef, T30_Bezeichnung) values (1, 'Schlüssel');" &
-            "insert into T07_Beziehung (T07_FromTyp, T07_FromRef, T07_ToTyp, T07_ToRef, T07_Beschreibung) values (0, 2, 1, 1, 'wohnt am');" &
-            "insert into T45_Plotboard (T45_ProjektRef, T45_Bezeichnung) values (1, 'Akt 1');" &
-            "insert into T46_Plotspalte (T46_BoardRef, T46_Bezeichnung) values (1, 'Anfang');" &
-            "insert into T47_Plotkarte (T47_SpalteRef, T47_Bezeichnung) values (1, 'Ankunft');" &
-            "insert into T35_Recherche (T35_ProjektRef, T35_Bezeichnung, T35_Recherchen) values (1, 'Schiffe', '" & Install & "Userdata/Recherchen/Schiffe.rtf')")
         File.WriteAllText(Install & "Userdata/Recherchen/Schiffe.rtf", "{\rtf1 Schiffe}")
+        Sql("insert into T10_Person (T10_ProjektRef, T10_Name) values (1, 'Holm'), (1, 'Berg'); insert into T20_Ort (T20_ProjektRef, T20_Bezeichnung) values (1, 'Hafen');" &
+            "insert into T30_Objekt (T30_ProjektRef, T30_Bezeichnung) values (1, 'Schlüssel'); insert into T07_Beziehung (T07_FromRef, T07_ToTyp, T07_ToRef, T07_Beschreibung) values (2, 1, 1, 'wohnt am');" &
+            "insert into T45_Plotboard (T45_ProjektRef, T45_Bezeichnung) values (1, 'Akt 1'); insert into T46_Plotspalte (T46_BoardRef) values (1); insert into T47_Plotkarte (T47_SpalteRef, T47_Bezeichnung) values (1, 'Ankunft');" &
+            "insert into T35_Recherche (T35_ProjektRef, T35_Bezeichnung, T35_Recherchen) values (1, 'Schiffe', '" & Install & "Userdata/Recherchen/Schiffe.rtf')")
     End Sub
 
-    ' What project 2 holds: characters, place, object, relationship (mapped to the new keys), board, card, research.
+    ' What a project holds; the relationship must join its own character and place.
     Private Function Contents(prj As Integer) As String
-        Return Sql("select group_concat(T10_Name) from T10_Person where T10_ProjektRef = " & prj & " and T10_Filter = 0") & "/" &
-               Sql("select T20_Bezeichnung || T30_Bezeichnung || T35_Bezeichnung from T20_Ort, T30_Objekt, T35_Recherche where T20_ProjektRef = " & prj & " and T30_ProjektRef = " & prj & " and T35_ProjektRef = " & prj) & "/" &
-               Sql("select T07_Beschreibung from T07_Beziehung, T10_Person, T20_Ort where T07_FromRef = T10_ID and T10_Name = 'Berg' and T07_ToRef = T20_ID and T20_ProjektRef = " & prj) & "/" &
-               Sql("select T45_Bezeichnung || T47_Bezeichnung from T45_Plotboard, T46_Plotspalte, T47_Plotkarte where T46_BoardRef = T45_ID and T47_SpalteRef = T46_ID and T45_ProjektRef = " & prj)
+        Return Sql("select (select group_concat(T10_Name) from T10_Person where T10_Filter = 0 and T10_ProjektRef = " & prj & ") || '/' || T20_Bezeichnung || '/' || T30_Bezeichnung || '/' || T35_Bezeichnung || '/' ||
+            (select T07_Beschreibung from T07_Beziehung, T10_Person where T07_FromRef = T10_ID and T10_Name = 'Berg' and T10_ProjektRef = T20_ProjektRef and T07_ToRef = T20_ID) || '/' ||
+            (select T45_Bezeichnung || '/' || T47_Bezeichnung from T45_Plotboard, T46_Plotspalte, T47_Plotkarte where T46_BoardRef = T45_ID and T47_SpalteRef = T46_ID and T45_ProjektRef = T20_ProjektRef)
+            from T20_Ort, T30_Objekt, T35_Recherche where T20_ProjektRef = " & prj & " and T30_ProjektRef = " & prj & " and T35_ProjektRef = " & prj)
     End Function
 
     <Fact>
@@ -207,7 +189,7 @@ Public Class Issue10Tests
         Assert.Contains("SEEN chapters Roman", seen)
         Assert.Contains("SEEN desk 1|1", seen)
         Assert.Contains("BOX TESTVERSION-Limitierung: In der Testversion kann nur mit EINEM eigenen Projekt gearbeitet werden!", seen)
-        Assert.Equal("1|Roman;2|Zweites", Sql("select T01_ID, T01_Bezeichnung from T01_Projekt"))
+        Assert.Equal("1Roman,2Zweites", Sql("select group_concat(T01_ID || T01_Bezeichnung) from T01_Projekt"))
     End Sub
 
     <Fact>
@@ -215,9 +197,7 @@ Public Class Issue10Tests
         Run("new=Roman")
         Sql("update T00_System set T00_LastProjekt = 1")
 
-        Dim seen = Run("last")
-
-        Assert.Equal({"SEEN chapters Roman", "SEEN desk 1|1"}, seen.Where(Function(l) l.StartsWith("SEEN")))
+        Assert.Equal({"SEEN chapters Roman", "SEEN desk 1|1"}, Run("last").Where(Function(l) l.StartsWith("SEEN")))
     End Sub
 
     <Fact>
@@ -227,8 +207,8 @@ Public Class Issue10Tests
         Dim seen = Run("copy=Quelle>Kopie;copy=Quelle>")
 
         Assert.Contains("BOX  + INFORMATION +: Du musst zuerst einen neuen Projekttitel eintragen", seen)
-        Assert.Equal("1|Quelle;2|Kopie", Sql("select T01_ID, T01_Bezeichnung from T01_Projekt"))
-        Assert.Equal("Holm,Berg/HafenSchlüsselSchiffe/wohnt am/Akt 1Ankunft", Contents(2))
+        Assert.Equal("1Quelle,2Kopie", Sql("select group_concat(T01_ID || T01_Bezeichnung) from T01_Projekt"))
+        Assert.Equal(Source, Contents(2))
     End Sub
 
     <Fact>
@@ -238,7 +218,7 @@ Public Class Issue10Tests
         Dim seen = Run("open=Quelle;close;open=Quelle;delete")
 
         Assert.Equal({"SEEN desk 1|1", "SEEN desk 0|0", "SEEN desk 1|1", "SEEN desk 0|0"}, seen.Where(Function(l) l.StartsWith("SEEN desk")))
-        Assert.Equal("1|1|1|1|1|1", Sql("select T01_Filter, T10_Filter, T20_Filter, T30_Filter, T35_Filter, T07_Filter from T01_Projekt, T10_Person, T20_Ort, T30_Objekt, T35_Recherche, T07_Beziehung where T10_Name = 'Berg'"))
+        Assert.Equal("1|1|1|1|1|1", Sql("select T01_Filter || '|' || T10_Filter || '|' || T20_Filter || '|' || T30_Filter || '|' || T35_Filter || '|' || T07_Filter from T01_Projekt, T10_Person, T20_Ort, T30_Objekt, T35_Recherche, T07_Beziehung where T10_Name = 'Berg'"))
     End Sub
 
     <Fact>
@@ -246,24 +226,24 @@ Public Class Issue10Tests
         MakeSource()
         File.WriteAllText(Saved & "/kaputt.zip", "kein Zip")
 
-        Dim seen = Run("open=Quelle;backup=" & Saved & ";restore=" & Saved & "/S1_Projektbackup_" & Today.ToString("dd.MM.yyyy") & "_Quelle.zip;restore=" & Saved & "/kaputt.zip")
+        Dim seen = Run("open=Quelle;Backup_Projekt=" & Saved & ";Restore_Projekt=" & Saved & "/S1_Projektbackup_" & Today.ToString("dd.MM.yyyy") & "_Quelle.zip;Restore_Projekt=" & Saved & "/kaputt.zip")
 
         Assert.Contains("BOX Backup von Projekt: Quelle: Projektbackup erfolgreich abgeschlossen", seen)
-        Assert.Contains(seen, Function(l) l.StartsWith("BOX ") AndAlso l.EndsWith(": Entpacken der Projektdatei ist fehlgeschlagen"))
-        Assert.Equal("1|Quelle;2|Quelle", Sql("select T01_ID, T01_Bezeichnung from T01_Projekt"))
-        Assert.Equal(Contents(1), Contents(2))
+        Assert.Contains(seen, Function(l) l.EndsWith(": Entpacken der Projektdatei ist fehlgeschlagen"))
+        Assert.Equal("1Quelle,2Quelle", Sql("select group_concat(T01_ID || T01_Bezeichnung) from T01_Projekt"))
+        Assert.Equal(Source, Contents(2))
     End Sub
 
     <Fact>
     Public Sub CompleteBackup_RestoresTheUserData_OnlyWhereNoneIs()
         MakeSource()
-
-        Run("backupall=" & Saved)
+        Run("Backup_Complete=" & Saved)
         Dim zip = Directory.GetFiles(Saved, "Seite1_Backup_*.zip").Single()
-        Dim seen = Run("restoreall=" & zip & ";move=" & Install & "Userdata>" & Install & "Alt;restoreall=" & zip)
+
+        Dim seen = Run("Restore_Complete=" & zip & ";move=" & Install & "Userdata>" & Install & "Alt;Restore_Complete=" & zip)
 
         Assert.Contains("BOX Restore abgebrochen: Das Verzeichnis <" & Install & "Userdata> existiert bereits!| Bitte vor dem Restore umbenennen, verschieben oder löschen.", seen)
-        Assert.Equal("Holm,Berg/HafenSchlüsselSchiffe/wohnt am/Akt 1Ankunft", Contents(1))
+        Assert.Equal(Source, Contents(1))
         Assert.True(File.Exists(Install & "Userdata/Recherchen/Schiffe.rtf"))
     End Sub
 End Class
