@@ -85,8 +85,15 @@ Public Module Issue10Job
         Next
         If open.Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
         For Each w In open.Where(Function(x) Pending.ContainsKey(x.Name))
-            w.BeginInvoke(Pending(w.Name), w)
+            Dim act = Pending(w.Name)
             Pending.Remove(w.Name)
+            w.BeginInvoke(New Action(Sub()
+                Try
+                    act(w)
+                Catch ex As Exception
+                    Console.WriteLine("ERROR " & w.Name & " " & If(ex.InnerException, ex).ToString().Replace(vbLf, "|"))
+                End Try
+            End Sub))
         Next
     End Sub
 
