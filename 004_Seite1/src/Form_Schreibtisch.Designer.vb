@@ -847,7 +847,6 @@ Partial Class Form_Schreibtisch
         Me.t_PRJ_ID.Size = New System.Drawing.Size(72, 27)
         Me.t_PRJ_ID.TabIndex = 115
         Me.t_PRJ_ID.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.t_PRJ_ID.Text = "0"
         '
         'cm_Notiz
         '

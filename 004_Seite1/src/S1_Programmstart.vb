@@ -116,8 +116,9 @@ Module S1_Programmstart
         ProgramCategory = CByte(GetDBTableValue("T00_System", 1, "T00_Category"))
         If Not S1_Lock.IsRegistered Then ProgramCategory = MyCategory.TESTVERSION
 
-        ' Noch kein Projekt geladen
+        ' Noch kein Projekt und kein Kalender geladen
         Form_Schreibtisch.t_PRJ_ID.Text = "0"
+        Form_Schreibtisch.t_CAL_ID.Text = "0"
 
         ' Zuletzt bearbeitetes Projekt (noch vorhanden und nicht gelöscht)
         LastProjekt = CLng(Val(GetDBTableValue("T00_System", 1, "T00_LastProjekt").ToString))

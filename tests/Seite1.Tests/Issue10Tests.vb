@@ -2,7 +2,7 @@ Imports System.Diagnostics
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' The user at the desk for the project jobs (Driver.vb runs it with S1_TestJob=Issue10Job). S1_Steps: "step=arg;..."
+' The user at the desk for the project jobs (Driver.vb runs it with S1_DRIVER_JOB=Issue10Job). S1_Steps: "step=arg;..."
 ' done in order through the desk's buttons and dialogs; each dialog is answered when it shows. Prints "SEEN ...".
 Public Module Issue10Job
     Private ReadOnly Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
@@ -153,7 +153,7 @@ Public Class Issue10Tests
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        psi.EnvironmentVariables("S1_TestJob") = "Issue10Job"
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue10Job"
         psi.EnvironmentVariables("S1_Steps") = steps
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEndAsync()
