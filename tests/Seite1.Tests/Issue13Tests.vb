@@ -1,0 +1,173 @@
+Imports System.Reflection
+
+' Issue 13's user (started by Driver.vb with S1_TestJob=Seite1.Tests.Issue13Jobs): on the open desk it creates a
+' project, its characters and a calendar, then does the steps of the plan S1_TestPlan names, through the forms'
+' own controls and handlers; a step runs only while no message box is open (Driver answers those). It reports
+' "J13 ..." lines on stdout and ends the program after the last step.
+Public Module Issue13Jobs
+    Private WithEvents Steps As New Timer With {.Interval = 150}
+    Private ReadOnly Todo As New Queue(Of Action)
+    Private Busy As Boolean
+    Private S1 As Assembly
+    Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+
+    Public Sub Run(seite1 As Assembly)
+        S1 = seite1
+        Dim desk = Frm("Form_Schreibtisch")
+        ' "0" is the desk's "no project, no calendar" (the code tests for it); its designer leaves both boxes empty.
+        C(desk, "t_PRJ_ID").Text = "0"
+        C(desk, "t_CAL_ID").Text = "0"
+        ' Projekte > Neues Projekt
+        Todo.Enqueue(Sub() Raise(C(desk, "pic_New_Projekt"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         C(Frm("Form_NeuesProjekt"), "t_Projekttitel").Text = "Roman"
+                         C(Frm("Form_NeuesProjekt"), "btn_SaveNewProjekt").PerformClick()
+                     End Sub)
+        ' Projektauswahl: the first project, OK, then the chapter manager's OK
+        Todo.Enqueue(Sub() Raise(C(desk, "pic_Open_Projekt"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim f = Frm("Form_Projektauswahl")
+                         Raise(C(f, "dgv_Projektliste"), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+                         C(f, "btn_OK").PerformClick()
+                     End Sub)
+        Todo.Enqueue(Sub() C(Frm("Form_Kapitelmanager"), "btn_OK").PerformClick())
+        ' two characters through the character card (desk "Charaktere" shows the list and its "Neu")
+        Todo.Enqueue(Sub() Raise(C(desk, "btx_Charaktere"), "OnClick", EventArgs.Empty))
+        For Each name In {"Anna Berg", "Bert Klee"}
+            Todo.Enqueue(Sub() Raise(C(desk, "btn_Create_Charakter"), "OnClick", EventArgs.Empty))
+            Todo.Enqueue(Sub()
+                             C(Frm("Form_Charaktere"), "t_Name").Text = name
+                             Raise(C(Frm("Form_Charaktere"), "btn_Save_Charakter"), "OnClick", EventArgs.Empty)
+                         End Sub)
+        Next
+        Todo.Enqueue(Sub() Say("PROJECT " & C(desk, "t_PRJ_ID").Text))
+        Dim plan = Environment.GetEnvironmentVariable("S1_TestPlan")
+        GetType(Issue13Jobs).GetMethod(plan).Invoke(Nothing, Nothing)
+        Steps.Start()
+    End Sub
+
+    ' ---- plans ----
+
+    Public Sub Kalender()
+        KalenderAnlegen()
+        Todo.Enqueue(AddressOf Done)
+    End Sub
+
+    Sub KalenderAnlegen()
+        Dim desk = Frm("Form_Schreibtisch")
+        ' desk "Kalender": no calendar yet -> question (Yes) -> Form_Kalender
+        Todo.Enqueue(Sub() Raise(C(desk, "pic_Kalender"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim k = Frm("Form_Kalender")
+                         C(k, "t_Name").Text = "Romanzeit"
+                         C(k, "dt_Beginn").Value = New Date(1990, 1, 1)
+                         C(k, "dt_Ende").Value = New Date(1995, 12, 31)
+                         Shot("kalender")
+                         C(k, "btn_Save_Kalender").PerformClick()
+                     End Sub)
+        Todo.Enqueue(Sub()
+                         Say("CAL " & C(desk, "t_CAL_ID").Text)
+                         Shot("jahr")
+                     End Sub)
+    End Sub
+
+    ' Year overview -> day 5.3.1990 -> day text saved -> click on 14:00 -> new event with both characters and chapter 0
+    Public Sub Ereignis()
+        KalenderAnlegen()
+        Todo.Enqueue(Sub() Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 5)), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim t = Frm("Form_Terminkalender")
+                         C(t, "t_Beschreibung").Text = "Regen in der Stadt"
+                         Raise(C(t, "btn_Save_Kalendertag"), "OnClick", EventArgs.Empty)
+                         Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 5)), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub()
+                         Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text)
+                         Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR14"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub()
+                         Dim f = Frm("Form_Ereignis")
+                         C(f, "t_Ereignis").Text = "Treffen am Hafen"
+                         For Each r As DataGridViewRow In C(f, "dgv_Charaktere").Rows : r.Selected = True : Next
+                         For Each r As DataGridViewRow In C(f, "dgv_Kapitelliste").Rows : r.Selected = True : Next
+                         Shot("ereignis-neu")
+                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Shot("tag"))
+        Todo.Enqueue(AddressOf Done)
+    End Sub
+
+    ' ---- helpers ----
+
+    ' the control under root whose Tag is tag
+    Function Tagged(root As Control, tag As Object) As Control
+        For Each c As Control In root.Controls
+            If tag.Equals(c.Tag) Then Return c
+            Dim inner = Tagged(c, tag)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+
+    Private Sub Done()
+        Say("END")
+        Console.Out.Flush()
+        Environment.Exit(0)
+    End Sub
+
+    Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
+        If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible) Then Return
+        If Todo.Count = 0 OrElse Busy Then Return
+        Dim s = Todo.Dequeue()
+        Busy = True
+        ' Posted, not run inside the tick: a step that opens a dialog must leave this timer free for the next one.
+        Frm("Form_Schreibtisch").BeginInvoke(Sub()
+                                                 Try
+                                                     ' a dialog the step opens lets the next step run once it is up
+                                                     BeginInvokeDone()
+                                                     s()
+                                                 Catch ex As Exception
+                                                     Say("ERR " & ex.ToString().Replace(vbLf, "|"))
+                                                 End Try
+                                             End Sub)
+    End Sub
+
+    ' Busy ends when the posted step has started and the message loop (the dialog's, if it opened one) idles again.
+    Private Sub BeginInvokeDone()
+        Dim h As EventHandler = Nothing
+        h = Sub()
+                RemoveHandler Application.Idle, h
+                Busy = False
+            End Sub
+        AddHandler Application.Idle, h
+    End Sub
+
+    Function Frm(name As String) As Form
+        Dim forms = S1.GetType("Seite_1.My.MyProject").GetProperty("Forms", BF).GetValue(Nothing)
+        Return forms.GetType().GetProperty(name, BF).GetValue(forms)
+    End Function
+
+    Function C(owner As Object, name As String) As Object
+        Return owner.GetType().GetProperty(name, BF).GetValue(owner)
+    End Function
+
+    Function Call1(moduleName As String, method As String, ParamArray args() As Object) As Object
+        Return S1.GetType("Seite_1." & moduleName).GetMethods(BF).First(Function(m) m.Name = method AndAlso m.GetParameters().Length = args.Length).Invoke(Nothing, args)
+    End Function
+
+    Sub Raise(ctl As Object, method As String, arg As Object)
+        ctl.GetType().GetMethod(method, BF, Nothing, {arg.GetType()}, Nothing).Invoke(ctl, {arg})
+    End Sub
+
+    Sub Say(text As String)
+        Console.WriteLine("J13 " & text)
+    End Sub
+
+    Sub Shot(name As String)
+        Dim dir = Environment.GetEnvironmentVariable("S1_Shots")
+        If dir Is Nothing Then Return
+        Application.DoEvents()
+        Process.Start("import", "-window root " & dir & "issue13-" & name & ".png").WaitForExit()
+    End Sub
+End Module
