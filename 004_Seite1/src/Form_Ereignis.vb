@@ -12,9 +12,15 @@ Public Class Form_Ereignis
     End Sub
 
     Private Sub Form_Ereignis_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        ' Mono's ShowDialog disables every open form, this one too once the callers have shown and hidden it, and
+        ' enables them again only when the dialog is closed; the callers end it with Hide (Save_Ereignis).
         If Visible Then
+            Enabled = True
             lbl_LoopHinweise.Visible = Lernmodus
         Else
+            For Each OpenForm As Form In Application.OpenForms
+                OpenForm.Enabled = True
+            Next
             WinPos_Ereignis = Me.Location
         End If
     End Sub

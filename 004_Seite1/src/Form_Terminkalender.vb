@@ -198,6 +198,22 @@ Partial Public Class Form_Terminkalender
 
     End Sub
 
+    Private Sub tsbtn_Create_Ereignis_Click(sender As Object, e As System.EventArgs) Handles tsbtn_Create_Ereignis.Click
+
+        If TypeOf cm_Termine.SourceControl.Tag Is S1_Kalender.ty_Timeslot Then pan_Zeitraum_Click(cm_Termine.SourceControl, e)
+
+    End Sub
+
+    Private Sub tsbtn_Delete_Ereignis_Click(sender As Object, e As System.EventArgs) Handles tsbtn_Delete_Ereignis.Click
+
+        If TypeOf cm_Termine.SourceControl.Tag Is S1_Kalender.ty_Ereignis Then
+            Dim Ereignis As S1_Kalender.ty_Ereignis = CType(cm_Termine.SourceControl.Tag, S1_Kalender.ty_Ereignis)
+            Delete_Ereignis(Ereignis.T05EreignisRef, Ereignis.T06LoopRef)
+            Load_Terminkalender(dt_Kalendertag.Value)
+        End If
+
+    End Sub
+
     Private Sub btn_Delete_Ereignisse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Delete_Ereignisse.Click
 
         NotImplemented("Löschen aller Termine eines Tages")

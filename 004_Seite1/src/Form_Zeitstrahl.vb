@@ -169,6 +169,14 @@ Public Class Form_Zeitstrahl
         Call Load_Handlungsstrang(CH_ID.ToString, CDate("01.01." & AktJahr.ToString), MousePos, 0)
     End Sub
 
+    Private Sub tsmItem_Karteikarte_Click(sender As Object, e As EventArgs) Handles tsmItem_Karteikarte.Click
+        Call Load_Charaktere(CLng(cms_Beteiligte.SourceControl.Tag).ToString)
+    End Sub
+
+    Private Sub tsmItem_Handlungsstrang_Click(sender As Object, e As EventArgs) Handles tsmItem_Handlungsstrang.Click
+        ChHSIcon_Click(cms_Beteiligte.SourceControl, e)
+    End Sub
+
     Public Sub Ort_Click(sender As Object, e As EventArgs)
         Dim OR_Titel As String
 

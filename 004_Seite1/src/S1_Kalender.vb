@@ -883,6 +883,7 @@ Module S1_Kalender
 
                 EPanel.BorderStyle = BorderStyle.FixedSingle
                 EPanel.AutoScroll = True
+                EPanel.ContextMenuStrip = .cm_Termine
 
                 .pan_Uhrzeiten.Controls.Add(EPanel)
                 AddHandler EPanel.Click, AddressOf Form_Terminkalender.pan_Zeitraum_Click
@@ -1274,6 +1275,7 @@ Module S1_Kalender
         ER.Text = ER.Text & Get_BeteiligteAsText(ERDaten.T05EreignisRef.ToString, False)
         ER.Tag = ERDaten
         ER.Enabled = True
+        ER.ContextMenuStrip = Form_Terminkalender.cm_Termine
 
         AddHandler ER.Click, AddressOf Ereignis_Click
         AddHandler ER.MouseHover, AddressOf Ereignis_MouseHover

@@ -961,6 +961,7 @@ Module S1_Zeitstrahl
                             .Text = RS.Fields("T10_Name").Value.ToString
                             .TextAlign = ContentAlignment.MiddleLeft
                             .Tag = CLng(RS.Fields("T10_ID").Value)
+                            .ContextMenuStrip = Form_Zeitstrahl.cms_Beteiligte
                             .Visible = True
                             ev_lbl_top_Bet = ev_lbl_top_Bet + .Height
                             ' *** Panelhöhe kopieren ***

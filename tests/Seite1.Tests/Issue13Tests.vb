@@ -83,6 +83,9 @@ Public Module Issue13Jobs
                      End Sub)
         Todo.Enqueue(Sub()
                          Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text)
+                         Say("DBG modal: " & String.Join(",", Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).Select(Function(x) x.Name & ":" & x.Visible)))
+                         Frm("Form_Ereignis").Show() : Say("DBG after Show " & Frm("Form_Ereignis").Enabled)
+                         Frm("Form_Ereignis").Hide() : Say("DBG after Hide " & Frm("Form_Ereignis").Enabled)
                          Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR14"), "OnClick", EventArgs.Empty)
                      End Sub)
         Todo.Enqueue(Sub()
@@ -93,11 +96,69 @@ Public Module Issue13Jobs
                          Shot("ereignis-neu")
                          Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
                      End Sub)
-        Todo.Enqueue(Sub() Shot("tag"))
+        Todo.Enqueue(Sub() Return) ' the editor's dialog loop ends
+        ' day view context "Neues Ereignis" on 10:00: weekly, ends after 5 times
+        Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR10"), "tsbtn_Create_Ereignis"))
+        Todo.Enqueue(Sub()
+                         Dim f = Frm("Form_Ereignis")
+                         C(f, "t_Ereignis").Text = "Training"
+                         C(f, "ch_Loop").Checked = True
+                         C(f, "rb_wöchentlich").Checked = True
+                         C(f, "rb_EndeNach").Checked = True
+                         C(f, "nud_LoopCt").Value = 5
+                         Shot("ereignis-loop")
+                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Return)
+        ' the 14:00 event opened from its block: now multi-day to 7.3.
+        Todo.Enqueue(Sub() Raise(Block("Hafen"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim f = Frm("Form_Ereignis")
+                         C(f, "rb_mehrtägig").Checked = True
+                         C(f, "dt_EndDatum").Value = New Date(1990, 3, 7)
+                         Shot("ereignis-edit")
+                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub()
+                         Shot("tag")
+                         Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 19)), "OnClick", EventArgs.Empty)
+                     End Sub)
+        ' context "Ereignis löschen" on the repetition of 19.3.: Yes = the event and all its repetitions
+        Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
+        Todo.Enqueue(AddressOf Done)
+    End Sub
+
+    Public Sub Probe()
+        Todo.Enqueue(Sub()
+                         Frm("Form_Ereignis").Show() : Frm("Form_Ereignis").Hide() : Frm("Form_Ereignis").ShowDialog()
+                     End Sub)
+        Todo.Enqueue(Sub()
+                         Say("DBG in dialog: " & Frm("Form_Ereignis").Enabled & " handle enabled")
+                         Frm("Form_Ereignis").Hide()
+                     End Sub)
+        Todo.Enqueue(Sub() Say("DBG after: " & Frm("Form_Ereignis").Enabled))
         Todo.Enqueue(AddressOf Done)
     End Sub
 
     ' ---- helpers ----
+
+    ' right click on ctl opens the form's context menu, then its item
+    Sub Menu(f As Form, menuName As String, ctl As Control, item As String)
+        Dim m As ContextMenuStrip = C(f, menuName)
+        ' as Mono's right click does: the menu learns its source control, then shows
+        m.GetType().GetMethod("SetSourceControl", BF).Invoke(m, {ctl})
+        m.Show(ctl, 5, 5)
+        Raise(C(f, item), "OnClick", EventArgs.Empty)
+        m.Close()
+    End Sub
+
+    ' the day view's event block whose text holds text
+    Function Block(text As String) As Control
+        Return CType(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Control).Controls.Cast(Of Control)().FirstOrDefault(Function(x) TypeOf x Is Label AndAlso x.Text.Contains(text))
+    End Function
 
     ' the control under root whose Tag is tag
     Function Tagged(root As Control, tag As Object) As Control
@@ -126,6 +187,7 @@ Public Module Issue13Jobs
                                                  Try
                                                      ' a dialog the step opens lets the next step run once it is up
                                                      BeginInvokeDone()
+                                                     Say("DBG step " & String.Join(",", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.Name & ":" & x.Visible & "/" & x.Enabled)))
                                                      s()
                                                  Catch ex As Exception
                                                      Say("ERR " & ex.ToString().Replace(vbLf, "|"))
