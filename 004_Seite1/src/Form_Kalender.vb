@@ -30,8 +30,10 @@ Public Class Form_Kalender
                   "Sicherheitsnachfrage") = MsgBoxResult.Yes Then
             ' t_CAL_ID must hold a number here, because CLng throws on empty or non-numeric text.
             S1_Kalender.Delete_Kalender(CLng(t_CAL_ID.Text))
-            If Form_Jahresübersicht.Visible Then Form_Jahresübersicht.Close()
+            ' Closed first: Mono enables the forms this dialog disabled only when it closes, and ignores Close on a
+            ' disabled form.
             Me.Close()
+            If Form_Jahresübersicht.Visible Then Form_Jahresübersicht.Close()
         End If
     End Sub
 

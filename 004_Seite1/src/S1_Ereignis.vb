@@ -2,6 +2,8 @@ Imports ADODB
 Module S1_Ereignis
 
     Public EreignisLoading As Boolean = False
+    ' T48_Tabelle of an event's links: 1 character, 2 place, 3 chapter (en_Beziehung.Kapitel), as the timeline
+    ' and the storyline read them.
 
     ''' <summary>
     ''' Resets the mask for a new event with the given description. IDs of "0" mark it as new, which
@@ -89,10 +91,10 @@ Module S1_Ereignis
             While Not TS_Beteiligte.EOF
                 lngReferenzID = CLng(TS_Beteiligte.Fields("T48_ReferenzID").Value)
                 Select Case CByte(TS_Beteiligte.Fields("T48_Tabelle").Value)
-                    Case CByte(en_Beziehung.Charakter)
+                    Case CByte(1)
                         strValue = GetDBTableValue("T10_Person", lngReferenzID, "T10_Name").ToString
                         Result = Result & strValue & ", "
-                    Case CByte(en_Beziehung.Ort)
+                    Case CByte(2)
                         strValue = GetDBTableValue("T20_Ort", lngReferenzID, "T20_Bezeichnung").ToString
                         ' Rows come sorted by T48_Tabelle, so the place follows the characters.
                         ' This drops the ", " after the last name before the place line is added.
@@ -196,7 +198,7 @@ Module S1_Ereignis
                     lngAuswahlID = CLng(DS_Cross.Fields("T48_ReferenzID").Value)
                     bytTable = DS_Cross.Fields("T48_Tabelle").Value
                     Select Case bytTable
-                        Case CByte(en_Beziehung.Charakter)
+                        Case CByte(1)
                             CTRL_index = .dgv_Charaktere.RowCount - 1
                             For i = 0 To CTRL_index
                                 ' Cell 0 holds the record ID loaded by the list query, and rows
@@ -206,7 +208,7 @@ Module S1_Ereignis
                                     Exit For
                                 End If
                             Next
-                        Case CByte(en_Beziehung.Ort)
+                        Case CByte(2)
                             CTRL_index = .dgv_Orte.RowCount - 1
                             For i = 0 To CTRL_index
                                 If lngAuswahlID = CLng(.dgv_Orte.Rows(i).Cells(0).Value) Then
@@ -355,10 +357,10 @@ Module S1_Ereignis
                     lngAuswahlID = CLng(DS_Ereignis.Fields("T48_ReferenzID").Value)
                     bytTable = CByte(DS_Ereignis.Fields("T48_Tabelle").Value)
                     Select Case bytTable
-                        Case CByte(en_Beziehung.Charakter)
+                        Case CByte(1)
                             Anzeigetext = GetDBTableValue("T10_Person", lngAuswahlID, "T10_Name").ToString
                             .dgv_Beteiligte.Rows.Add(lngAuswahlID, Anzeigetext)
-                        Case CByte(en_Beziehung.Ort)
+                        Case CByte(2)
                             Anzeigetext = GetDBTableValue("T20_Ort", lngAuswahlID, "T20_Bezeichnung").ToString
                             .t_Ort_ID.Text = lngAuswahlID.ToString
                             .t_EreignisOrt.Text = Anzeigetext
@@ -681,7 +683,7 @@ Module S1_Ereignis
             While Not DS_Ereignis.EOF
                 bytTable = DS_Ereignis.Fields("T48_Tabelle").Value
                 Select Case bytTable
-                    Case CByte(en_Beziehung.Charakter) ' Beteiligte
+                    Case CByte(1) ' Beteiligte
                         Beteiligte(idxBeteiligte) = CLng(DS_Ereignis.Fields("T48_ReferenzID").Value)
                         bolFound = False
                         For idx = 0 To Form_Ereignis.dgv_Beteiligte.RowCount - 1
@@ -692,7 +694,7 @@ Module S1_Ereignis
                         Next
                         If Not bolFound Then DS_Ereignis.Fields("T48_Filter").Value = 1
                         idxBeteiligte += 1
-                    Case CByte(en_Beziehung.Ort) ' Ort
+                    Case CByte(2) ' Ort
                         ' The place row is kept and repointed to t_Ort_ID, also when that is "0".
                         DS_Ereignis.Fields("T48_ReferenzID").Value = CLng(Form_Ereignis.t_Ort_ID.Text)
                     Case CByte(en_Beziehung.Kapitel) ' Kapitel
@@ -726,7 +728,7 @@ Module S1_Ereignis
                         Exit For
                     End If
                 Next
-                If Not bolExists Then Create_CrossRefEreignisRec(ER_ID, CByte(en_Beziehung.Charakter), lngEreignisBeteiligter)
+                If Not bolExists Then Create_CrossRefEreignisRec(ER_ID, CByte(1), lngEreignisBeteiligter)
             Next
             Dim lngKapitel As Long
             For FormIdx = 0 To Form_Ereignis.dgv_Kapitel.RowCount - 1
@@ -745,10 +747,10 @@ Module S1_Ereignis
             ' chapter are created fresh.
             Dim FormIdx As Integer
             For FormIdx = 0 To Form_Ereignis.dgv_Beteiligte.RowCount - 1
-                Create_CrossRefEreignisRec(ER_ID, CByte(en_Beziehung.Charakter), CLng(Form_Ereignis.dgv_Beteiligte.Rows(FormIdx).Cells(0).Value))
+                Create_CrossRefEreignisRec(ER_ID, CByte(1), CLng(Form_Ereignis.dgv_Beteiligte.Rows(FormIdx).Cells(0).Value))
             Next
             If Form_Ereignis.t_Ort_ID.Text > "0" Then
-                Create_CrossRefEreignisRec(ER_ID, CByte(en_Beziehung.Ort), CLng(Form_Ereignis.t_Ort_ID.Text))
+                Create_CrossRefEreignisRec(ER_ID, CByte(2), CLng(Form_Ereignis.t_Ort_ID.Text))
             End If
             For FormIdx = 0 To Form_Ereignis.dgv_Kapitel.RowCount - 1
                 Create_CrossRefEreignisRec(ER_ID, CByte(en_Beziehung.Kapitel), CLng(Form_Ereignis.dgv_Kapitel.Rows(FormIdx).Cells(0).Value))
@@ -968,9 +970,9 @@ Module S1_Ereignis
                 bytTable = TFRead_Byte("T48_Tabelle", TF, 0)
                 lngRef = TFRead_Integer("T48_ReferenzID", TF, 0)
                 Select Case bytTable
-                    Case CByte(en_Beziehung.Charakter)
+                    Case CByte(1)
                         lngNewRef = Find_IndexElement(en_Beziehung.Charakter, lngRef)
-                    Case CByte(en_Beziehung.Ort)
+                    Case CByte(2)
                         lngNewRef = Find_IndexElement(en_Beziehung.Ort, lngRef)
                     Case CByte(en_Beziehung.Kapitel)
                         lngNewRef = Find_IndexElement(en_Beziehung.Kapitel, lngRef)

@@ -72,8 +72,7 @@ Public Module Issue13Jobs
     End Sub
 
     ' Year overview -> day 5.3.1990 -> day text saved -> click on 14:00 -> new event with both characters and chapter 0
-    Public Sub Ereignis()
-        KalenderAnlegen()
+    Sub EreignisAnlegen()
         Todo.Enqueue(Sub() Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 5)), "OnClick", EventArgs.Empty))
         Todo.Enqueue(Sub()
                          Dim t = Frm("Form_Terminkalender")
@@ -83,9 +82,6 @@ Public Module Issue13Jobs
                      End Sub)
         Todo.Enqueue(Sub()
                          Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text)
-                         Say("DBG modal: " & String.Join(",", Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).Select(Function(x) x.Name & ":" & x.Visible)))
-                         Frm("Form_Ereignis").Show() : Say("DBG after Show " & Frm("Form_Ereignis").Enabled)
-                         Frm("Form_Ereignis").Hide() : Say("DBG after Hide " & Frm("Form_Ereignis").Enabled)
                          Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR14"), "OnClick", EventArgs.Empty)
                      End Sub)
         Todo.Enqueue(Sub()
@@ -97,6 +93,11 @@ Public Module Issue13Jobs
                          Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
                      End Sub)
         Todo.Enqueue(Sub() Return) ' the editor's dialog loop ends
+    End Sub
+
+    Public Sub Ereignis()
+        KalenderAnlegen()
+        EreignisAnlegen()
         ' day view context "Neues Ereignis" on 10:00: weekly, ends after 5 times
         Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR10"), "tsbtn_Create_Ereignis"))
         Todo.Enqueue(Sub()
@@ -131,19 +132,93 @@ Public Module Issue13Jobs
         Todo.Enqueue(AddressOf Done)
     End Sub
 
-    Public Sub Probe()
+    ' the calendar renamed and made longer through the year overview's "Bearbeiten", then deleted there
+    Public Sub KalenderBearbeiten()
+        KalenderAnlegen()
+        EreignisAnlegen()
+        Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR10"), "tsbtn_Create_Ereignis"))
         Todo.Enqueue(Sub()
-                         Frm("Form_Ereignis").Show() : Frm("Form_Ereignis").Hide() : Frm("Form_Ereignis").ShowDialog()
+                         Dim f = Frm("Form_Ereignis")
+                         C(f, "t_Ereignis").Text = "Training"
+                         C(f, "ch_Loop").Checked = True
+                         C(f, "rb_X_Tage").Checked = True
+                         C(f, "nud_X_Tage").Value = 3
+                         C(f, "rb_NoEnd").Checked = True
+                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Raise(C(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim k = Frm("Form_Kalender")
+                         Say("EDIT " & C(k, "t_Name").Text & " " & CDate(C(k, "dt_Ende").Value).Year)
+                         C(k, "t_Name").Text = "Romanzeit II"
+                         C(k, "dt_Ende").Value = New Date(1996, 12, 31)
+                         Raise(C(k, "btn_Save_Kalender"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub()
+                         Say("TITLE " & Frm("Form_Jahresübersicht").Text)
+                         Raise(C(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Raise(C(Frm("Form_Kalender"), "btn_Delete_Kalender"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Say("AFTER " & Frm("Form_Jahresübersicht").Visible & " " & C(Frm("Form_Schreibtisch"), "t_CAL_ID").Text))
+        Todo.Enqueue(AddressOf Done)
+    End Sub
+
+    ' the year overview after the event: its day marked; 1991 and back to 1990 through the year buttons
+    Public Sub Jahr()
+        KalenderAnlegen()
+        EreignisAnlegen()
+        Todo.Enqueue(Sub() YearButton("Jahr_1991"))
+        Todo.Enqueue(Sub()
+                         Say("YEAR " & Tip(New Date(1991, 3, 5)))
+                         Shot("jahr-1991")
+                         YearButton("Jahr_1990")
+                     End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub()
+                         Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6)))
+                         Shot("jahr-1990")
+                     End Sub)
+        Todo.Enqueue(AddressOf Done)
+    End Sub
+
+    ' the timeline from the desk with the event's year; a character's storyline from its context item and from the card
+    Public Sub Zeitstrahl()
+        KalenderAnlegen()
+        EreignisAnlegen()
+        Todo.Enqueue(Sub() Raise(C(Frm("Form_Schreibtisch"), "pic_Zeitstrahl"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim z = Frm("Form_Zeitstrahl")
+                         Say("ZEITSTRAHL " & z.Visible & " " & z.Text)
+                         Shot("zeitstrahl")
+                         Dim anna = Named(z, "Anna Berg")
+                         Say("ANNA " & If(anna Is Nothing, "-", anna.Text))
+                         Menu(z, "cms_Beteiligte", anna, "tsmItem_Handlungsstrang")
                      End Sub)
         Todo.Enqueue(Sub()
-                         Say("DBG in dialog: " & Frm("Form_Ereignis").Enabled & " handle enabled")
-                         Frm("Form_Ereignis").Hide()
+                         Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
+                         Shot("handlungsstrang")
+                         Frm("Form_Handlungsstrang").Hide()
+                         Menu(Frm("Form_Zeitstrahl"), "cms_Beteiligte", Named(Frm("Form_Zeitstrahl"), "Bert Klee"), "tsmItem_Karteikarte")
                      End Sub)
-        Todo.Enqueue(Sub() Say("DBG after: " & Frm("Form_Ereignis").Enabled))
+        Todo.Enqueue(Sub()
+                         Say("KARTE " & Frm("Form_Charaktere").Visible & " " & C(Frm("Form_Charaktere"), "t_Name").Text)
+                         Raise(C(Frm("Form_Charaktere"), "btn_Handlungsstrang"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub()
+                         Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
+                         Shot("handlungsstrang2")
+                     End Sub)
         Todo.Enqueue(AddressOf Done)
     End Sub
 
     ' ---- helpers ----
+
+    Sub YearButton(name As String)
+        Raise(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls(name), "OnClick", EventArgs.Empty)
+    End Sub
 
     ' right click on ctl opens the form's context menu, then its item
     Sub Menu(f As Form, menuName As String, ctl As Control, item As String)
@@ -158,6 +233,21 @@ Public Module Issue13Jobs
     ' the day view's event block whose text holds text
     Function Block(text As String) As Control
         Return CType(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Control).Controls.Cast(Of Control)().FirstOrDefault(Function(x) TypeOf x Is Label AndAlso x.Text.Contains(text))
+    End Function
+
+    ' the year overview's tooltip (its event marks) on a day
+    Function Tip(day As Date) As String
+        Return CType(C(Frm("Form_Jahresübersicht"), "tt_Kalender"), ToolTip).GetToolTip(Tagged(Frm("Form_Jahresübersicht"), day)).Replace(vbCrLf, "|")
+    End Function
+
+    ' the label under root with this text
+    Function Named(root As Control, text As String) As Control
+        For Each x As Control In root.Controls
+            If TypeOf x Is Label AndAlso x.Text = text Then Return x
+            Dim inner = Named(x, text)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
     End Function
 
     ' the control under root whose Tag is tag
@@ -187,7 +277,6 @@ Public Module Issue13Jobs
                                                  Try
                                                      ' a dialog the step opens lets the next step run once it is up
                                                      BeginInvokeDone()
-                                                     Say("DBG step " & String.Join(",", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.Name & ":" & x.Visible & "/" & x.Enabled)))
                                                      s()
                                                  Catch ex As Exception
                                                      Say("ERR " & ex.ToString().Replace(vbLf, "|"))
