@@ -570,9 +570,10 @@ Module S1_Ereignis
                     ' loopcount checken und ggf anpassen:
                     '------------------------------------
                     dtStartdate = CDate(datumVon)
-                    ' Counts interval steps from the start until dtEnddate is reached or passed.
-                    ' The counter begins at the -1 marker.
+                    ' Counts the dates from the start that lie before dtEnddate, the start included,
+                    ' as a count given for "Ende nach" does.
                     If intLoopcount = -1 Then
+                        intLoopcount = 0
                         While dtStartdate < dtEnddate
                             intLoopcount += 1
                             Select Case intInterval

@@ -214,6 +214,42 @@ Public Module Issue13Jobs
         Todo.Enqueue(AddressOf Done)
     End Sub
 
+    ' series from the day view of 5.3.1990 (hour slot, title, interval, count; 0 = no end, up to the calendar's end), and
+    ' an event whose end (15:00) lies before its start (16:00)
+    Public Sub Serien()
+        KalenderAnlegen()
+        EreignisAnlegen()
+        Serie(8, "Täglich", "rb_täglich", 3)
+        Serie(9, "Monatlich", "rb_monatlich", 3)
+        Serie(11, "Jährlich", "rb_jährlich", 0)
+        Serie(12, "Alle 10 Tage", "rb_X_Tage", 3)
+        Todo.Enqueue(Sub() Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR16"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim f = Frm("Form_Ereignis")
+                         C(f, "t_Ereignis").Text = "Verkehrt"
+                         C(f, "cb_ZeitBis").SelectedIndex = 15
+                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Say("BLOCK " & Block("Verkehrt").Height & " " & Block("Verkehrt").Text.Replace(vbCrLf, "|")))
+        Todo.Enqueue(AddressOf Done)
+    End Sub
+
+    Sub Serie(hour As Integer, title As String, interval As String, count As Integer)
+        Todo.Enqueue(Sub() Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR" & hour), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub()
+                         Dim f = Frm("Form_Ereignis")
+                         C(f, "t_Ereignis").Text = title
+                         C(f, "ch_Loop").Checked = True
+                         C(f, interval).Checked = True
+                         C(f, "nud_X_Tage").Value = 10
+                         C(f, If(count = 0, "rb_NoEnd", "rb_EndeNach")).Checked = True
+                         C(f, "nud_LoopCt").Value = count
+                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
+                     End Sub)
+        Todo.Enqueue(Sub() Return)
+    End Sub
+
     ' ---- helpers ----
 
     Sub YearButton(name As String)
