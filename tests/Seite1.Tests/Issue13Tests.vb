@@ -62,13 +62,9 @@ Public Module Issue13Jobs
                          C(k, "t_Name").Text = "Romanzeit"
                          C(k, "dt_Beginn").Value = New Date(1990, 1, 1)
                          C(k, "dt_Ende").Value = New Date(1995, 12, 31)
-                         Shot("kalender")
                          C(k, "btn_Save_Kalender").PerformClick()
                      End Sub)
-        Todo.Enqueue(Sub()
-                         Say("CAL " & C(desk, "t_CAL_ID").Text)
-                         Shot("jahr")
-                     End Sub)
+        Todo.Enqueue(Sub() Say("CAL " & C(desk, "t_CAL_ID").Text))
     End Sub
 
     ' Year overview -> day 5.3.1990 -> day text saved -> click on 14:00 -> new event with both characters and chapter 0
@@ -89,7 +85,6 @@ Public Module Issue13Jobs
                          C(f, "t_Ereignis").Text = "Treffen am Hafen"
                          For Each r As DataGridViewRow In C(f, "dgv_Charaktere").Rows : r.Selected = True : Next
                          For Each r As DataGridViewRow In C(f, "dgv_Kapitelliste").Rows : r.Selected = True : Next
-                         Shot("ereignis-neu")
                          Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
                      End Sub)
         Todo.Enqueue(Sub() Return) ' the editor's dialog loop ends
@@ -98,6 +93,7 @@ Public Module Issue13Jobs
     Public Sub Ereignis()
         KalenderAnlegen()
         EreignisAnlegen()
+        Todo.Enqueue(Sub() Say("BLOCK " & Block("Hafen").Text.Replace(vbCrLf, "|")))
         ' day view context "Neues Ereignis" on 10:00: weekly, ends after 5 times
         Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR10"), "tsbtn_Create_Ereignis"))
         Todo.Enqueue(Sub()
@@ -107,7 +103,6 @@ Public Module Issue13Jobs
                          C(f, "rb_wöchentlich").Checked = True
                          C(f, "rb_EndeNach").Checked = True
                          C(f, "nud_LoopCt").Value = 5
-                         Shot("ereignis-loop")
                          Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
                      End Sub)
         Todo.Enqueue(Sub() Return)
@@ -117,14 +112,10 @@ Public Module Issue13Jobs
                          Dim f = Frm("Form_Ereignis")
                          C(f, "rb_mehrtägig").Checked = True
                          C(f, "dt_EndDatum").Value = New Date(1990, 3, 7)
-                         Shot("ereignis-edit")
                          Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
                      End Sub)
         Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub()
-                         Shot("tag")
-                         Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 19)), "OnClick", EventArgs.Empty)
-                     End Sub)
+        Todo.Enqueue(Sub() Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 19)), "OnClick", EventArgs.Empty))
         ' context "Ereignis löschen" on the repetition of 19.3.: Yes = the event and all its repetitions
         Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
         Todo.Enqueue(Sub() Return)
@@ -173,14 +164,10 @@ Public Module Issue13Jobs
         Todo.Enqueue(Sub() YearButton("Jahr_1991"))
         Todo.Enqueue(Sub()
                          Say("YEAR " & Tip(New Date(1991, 3, 5)))
-                         Shot("jahr-1991")
                          YearButton("Jahr_1990")
                      End Sub)
         Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub()
-                         Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6)))
-                         Shot("jahr-1990")
-                     End Sub)
+        Todo.Enqueue(Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
         Todo.Enqueue(AddressOf Done)
     End Sub
 
@@ -192,14 +179,12 @@ Public Module Issue13Jobs
         Todo.Enqueue(Sub()
                          Dim z = Frm("Form_Zeitstrahl")
                          Say("ZEITSTRAHL " & z.Visible & " " & z.Text)
-                         Shot("zeitstrahl")
                          Dim anna = Named(z, "Anna Berg")
                          Say("ANNA " & If(anna Is Nothing, "-", anna.Text))
                          Menu(z, "cms_Beteiligte", anna, "tsmItem_Handlungsstrang")
                      End Sub)
         Todo.Enqueue(Sub()
                          Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
-                         Shot("handlungsstrang")
                          Frm("Form_Handlungsstrang").Hide()
                          Menu(Frm("Form_Zeitstrahl"), "cms_Beteiligte", Named(Frm("Form_Zeitstrahl"), "Bert Klee"), "tsmItem_Karteikarte")
                      End Sub)
@@ -207,10 +192,7 @@ Public Module Issue13Jobs
                          Say("KARTE " & Frm("Form_Charaktere").Visible & " " & C(Frm("Form_Charaktere"), "t_Name").Text)
                          Raise(C(Frm("Form_Charaktere"), "btn_Handlungsstrang"), "OnClick", EventArgs.Empty)
                      End Sub)
-        Todo.Enqueue(Sub()
-                         Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
-                         Shot("handlungsstrang2")
-                     End Sub)
+        Todo.Enqueue(Sub() Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text))
         Todo.Enqueue(AddressOf Done)
     End Sub
 
@@ -339,10 +321,6 @@ Public Module Issue13Jobs
         Return owner.GetType().GetProperty(name, BF).GetValue(owner)
     End Function
 
-    Function Call1(moduleName As String, method As String, ParamArray args() As Object) As Object
-        Return S1.GetType("Seite_1." & moduleName).GetMethods(BF).First(Function(m) m.Name = method AndAlso m.GetParameters().Length = args.Length).Invoke(Nothing, args)
-    End Function
-
     Sub Raise(ctl As Object, method As String, arg As Object)
         ctl.GetType().GetMethod(method, BF, Nothing, {arg.GetType()}, Nothing).Invoke(ctl, {arg})
     End Sub
@@ -350,11 +328,110 @@ Public Module Issue13Jobs
     Sub Say(text As String)
         Console.WriteLine("J13 " & text)
     End Sub
-
-    Sub Shot(name As String)
-        Dim dir = Environment.GetEnvironmentVariable("S1_Shots")
-        If dir Is Nothing Then Return
-        Application.DoEvents()
-        Process.Start("import", "-window root " & dir & "issue13-" & name & ".png").WaitForExit()
-    End Sub
 End Module
+
+' Issue 13's jobs from the program's start (Issue13Jobs plays the user); each plan runs once in a fresh install folder.
+Public Class Issue13Tests
+    Private Shared ReadOnly Runs As New Dictionary(Of String, String())
+    Private Shared ReadOnly Folders As New Dictionary(Of String, String)
+
+    Private Shared Function Run(plan As String) As String()
+        SyncLock Runs
+            If Not Runs.ContainsKey(plan) Then
+                Dim install = Path.Combine(Path.GetTempPath(), "s1-i13-" & Guid.NewGuid().ToString("N")) & "/"
+                Dim psi As New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
+                    .UseShellExecute = False, .RedirectStandardOutput = True}
+                psi.EnvironmentVariables("S1_InstallPath") = install
+                psi.EnvironmentVariables("MONO_IOMAP") = "all"
+                psi.EnvironmentVariables("S1_TestJob") = "Seite1.Tests.Issue13Jobs"
+                psi.EnvironmentVariables("S1_TestPlan") = plan
+                Using p = Diagnostics.Process.Start(psi)
+                    Dim output = p.StandardOutput.ReadToEndAsync()
+                    If Not p.WaitForExit(180000) Then p.Kill()
+                    Runs(plan) = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+                End Using
+                Folders(plan) = install
+            End If
+            Return Runs(plan)
+        End SyncLock
+    End Function
+
+    ' rows of a query on the plan's database, each as "a|b|c"
+    Private Shared Function Rows(plan As String, sql As String) As String()
+        Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Folders(plan) & "Userdata/Datenbank/Seite-1.ecc")
+            con.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, con), r = cmd.ExecuteReader()
+                Dim result As New List(Of String)
+                While r.Read()
+                    result.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(TypeOf r.GetValue(i) Is Date, CDate(r.GetValue(i)).ToString("yyyy-MM-dd HH:mm:ss"), r.GetValue(i).ToString()))))
+                End While
+                Return result.ToArray()
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Calendar_CreatedEditedAndDeleted()
+        Dim seen = Run("KalenderBearbeiten")
+        Assert.Contains("J13 CAL 1", seen)
+        Assert.Contains("J13 EDIT Romanzeit 1995", seen)
+        Assert.Contains("J13 TITLE Jahresübersicht des Kalenders 'Romanzeit II'", seen)
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Der Kalender 'Romanzeit II' mit:||   2 Ereignis(sen)|"))
+        Assert.Contains("J13 AFTER False 1", seen)
+        Assert.Equal({"1"}, Rows("KalenderBearbeiten", "select T04_Filter from T04_Kalender"))
+        Assert.Equal({"1|1"}, Rows("KalenderBearbeiten", "select distinct T05_Filter, (select min(T06_Filter) from T06_Wiederholung) from T05_Ereignis"))
+    End Sub
+
+    <Fact>
+    Public Sub YearOverview_MarksTheEventsDays_InEachYear()
+        Dim seen = Run("Jahr")
+        Assert.Equal({"J13 YEAR ", "J13 YEAR 14:00-14:30  Treffen am Hafen|/"}, seen.Where(Function(l) l.StartsWith("J13 YEAR")))
+    End Sub
+
+    <Fact>
+    Public Sub DayView_SavesItsText_AndShowsTheDaysEvent()
+        Dim seen = Run("Ereignis")
+        Assert.Contains("J13 TAG Regen in der Stadt", seen)
+        Assert.Contains("J13 BLOCK 14:00  -  14:30|Treffen am Hafen|Beteiligte: Anna Berg, Bert Klee, 0 Titelei (Vorschaltseiten)", seen)
+        Assert.Equal({"1990-03-05 00:00:00|Regen in der Stadt"}, Rows("Ereignis", "select T43_Datum, T43_BeschreibungNeu from T43_Kalendertag"))
+    End Sub
+
+    <Fact>
+    Public Sub EventEditor_CreatesEditsAndDeletes_WithParticipantsAndChapters()
+        Dim seen = Run("Ereignis")
+        Assert.DoesNotContain(seen, Function(l) l.StartsWith("J13 ERR"))
+        Assert.Equal({"1|Treffen am Hafen|3|1990-03-05 14:00:00|1990-03-07 14:30:00|0", "2|Training|1|1990-03-05 10:00:00|1990-03-05 10:30:00|1"},
+                     Rows("Ereignis", "select T05_ID, T05_Beschreibung, T05_Dauer, T05_DatumVon, T05_DatumBis, T05_Filter from T05_Ereignis"))
+        Assert.Equal({"1|1", "1|2", "3|1"}, Rows("Ereignis", "select T48_Tabelle, T48_ReferenzID from T48_CrossRefEreignis where T48_EreignisRef = 1 order by 1, 2"))
+        Assert.Equal({"1990-03-12 10:00:00|1", "1990-03-19 10:00:00|1", "1990-03-26 10:00:00|1", "1990-04-02 10:00:00|1"},
+                     Rows("Ereignis", "select T06_Datum, T06_Filter from T06_Wiederholung where T06_EreignisRef = 2"))
+        Assert.Contains("BOX Möchtest Du das Ursprungs-Ereignis und ALLE Wiederholungen löschen (=JA) oder|nur DIESE eine Terminwiederholung (=Nein) ?", seen)
+        Assert.Contains("J13 AFTERDELETE True", seen)
+    End Sub
+
+    <Fact>
+    Public Sub Timeline_ListsTheParticipants_AndOpensTheirStorylineAndCard()
+        Dim seen = Run("Zeitstrahl")
+        Assert.Contains("J13 ZEITSTRAHL True Zeitstrahl des Kalenders 'Romanzeit'", seen)
+        Assert.Contains("J13 ANNA Anna Berg", seen)
+        Assert.Equal(2, seen.Count(Function(l) l = "J13 HANDLUNGSSTRANG True Handlungsstrang"))
+        Assert.Contains("J13 KARTE True Bert Klee", seen)
+    End Sub
+
+    ' daily, monthly, every 10 days ending after 3 dates; yearly without end up to the calendar's last year
+    <Fact>
+    Public Sub Series_DatesFollowTheirInterval_AndEndAfterNTimesOrAtTheCalendarsEnd()
+        Run("Serien")
+        Assert.Equal({"2|1990-03-06,1990-03-07", "3|1990-04-05,1990-05-05", "4|1991-03-05,1992-03-05,1993-03-05,1994-03-05,1995-03-05", "5|1990-03-15,1990-03-25"},
+                     Rows("Serien", "select T06_EreignisRef, group_concat(substr(T06_Datum, 1, 10)) from T06_Wiederholung group by 1"))
+        Assert.Equal({"1|3", "3|3", "4|-1", "20|3"}, Rows("Serien", "select T05_Interval, T05_LoopCount from T05_Ereignis where T05_Looped = 1"))
+    End Sub
+
+    ' stored as entered; the day view draws it with the least height from its start
+    <Fact>
+    Public Sub EventEndingBeforeItsStart_IsShownAsAShortBlock()
+        Dim seen = Run("Serien")
+        Assert.Contains("J13 BLOCK 15 16:00  -  15:30|Verkehrt", seen)
+        Assert.Equal({"1990-03-05 16:00:00|1990-03-05 15:30:00"}, Rows("Serien", "select T05_DatumVon, T05_DatumBis from T05_Ereignis where T05_Beschreibung = 'Verkehrt'"))
+    End Sub
+End Class
