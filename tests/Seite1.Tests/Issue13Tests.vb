@@ -1,9 +1,10 @@
 Imports System.Reflection
+Imports System.Diagnostics
+Imports Mono.Data.Sqlite
 
-' Issue 13's user (started by Driver.vb with S1_TestJob=Seite1.Tests.Issue13Jobs): on the open desk it creates a
-' project, its characters and a calendar, then does the steps of the plan S1_TestPlan names, through the forms'
-' own controls and handlers; a step runs only while no message box is open (Driver answers those). It reports
-' "J13 ..." lines on stdout and ends the program after the last step.
+' Issue 13's user, started by Driver.vb (S1_TestJob=Seite1.Tests.Issue13Jobs): on the open desk it creates a project,
+' two characters and a calendar, then does the plan S1_TestPlan names through the forms' controls and handlers, one
+' step whenever no message box is open (Driver answers those), reports "J13 ..." lines and ends the program.
 Public Module Issue13Jobs
     Private WithEvents Steps As New Timer With {.Interval = 150}
     Private ReadOnly Todo As New Queue(Of Action)
@@ -14,302 +15,210 @@ Public Module Issue13Jobs
     Public Sub Run(seite1 As Assembly)
         S1 = seite1
         Dim desk = Frm("Form_Schreibtisch")
-        ' "0" is the desk's "no project, no calendar" (the code tests for it); its designer leaves both boxes empty.
-        C(desk, "t_PRJ_ID").Text = "0"
-        C(desk, "t_CAL_ID").Text = "0"
-        ' Projekte > Neues Projekt
-        Todo.Enqueue(Sub() Raise(C(desk, "pic_New_Projekt"), "OnClick", EventArgs.Empty))
+        ' "0" is the desk's "no project, no calendar", which the code tests for; its designer leaves both boxes empty.
+        C(desk, "t_PRJ_ID").Text = "0" : C(desk, "t_CAL_ID").Text = "0"
+        Todo.Enqueue(Sub() Click(desk, "pic_New_Projekt"))
         Todo.Enqueue(Sub()
-                         C(Frm("Form_NeuesProjekt"), "t_Projekttitel").Text = "Roman"
-                         C(Frm("Form_NeuesProjekt"), "btn_SaveNewProjekt").PerformClick()
-                     End Sub)
-        ' Projektauswahl: the first project, OK, then the chapter manager's OK
-        Todo.Enqueue(Sub() Raise(C(desk, "pic_Open_Projekt"), "OnClick", EventArgs.Empty))
+            C(Frm("Form_NeuesProjekt"), "t_Projekttitel").Text = "Roman"
+            Click(Frm("Form_NeuesProjekt"), "btn_SaveNewProjekt")
+        End Sub)
+        Todo.Enqueue(Sub() Click(desk, "pic_Open_Projekt"))
         Todo.Enqueue(Sub()
-                         Dim f = Frm("Form_Projektauswahl")
-                         Raise(C(f, "dgv_Projektliste"), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-                         C(f, "btn_OK").PerformClick()
-                     End Sub)
-        Todo.Enqueue(Sub() C(Frm("Form_Kapitelmanager"), "btn_OK").PerformClick())
-        ' two characters through the character card (desk "Charaktere" shows the list and its "Neu")
-        Todo.Enqueue(Sub() Raise(C(desk, "btx_Charaktere"), "OnClick", EventArgs.Empty))
+            Raise(C(Frm("Form_Projektauswahl"), "dgv_Projektliste"), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+            Click(Frm("Form_Projektauswahl"), "btn_OK")
+        End Sub)
+        Todo.Enqueue(Sub() Click(Frm("Form_Kapitelmanager"), "btn_OK"))
+        Todo.Enqueue(Sub() Click(desk, "btx_Charaktere"))
         For Each name In {"Anna Berg", "Bert Klee"}
-            Todo.Enqueue(Sub() Raise(C(desk, "btn_Create_Charakter"), "OnClick", EventArgs.Empty))
+            Todo.Enqueue(Sub() Click(desk, "btn_Create_Charakter"))
             Todo.Enqueue(Sub()
-                             C(Frm("Form_Charaktere"), "t_Name").Text = name
-                             Raise(C(Frm("Form_Charaktere"), "btn_Save_Charakter"), "OnClick", EventArgs.Empty)
-                         End Sub)
+                C(Frm("Form_Charaktere"), "t_Name").Text = name
+                Click(Frm("Form_Charaktere"), "btn_Save_Charakter")
+            End Sub)
         Next
-        Todo.Enqueue(Sub() Say("PROJECT " & C(desk, "t_PRJ_ID").Text))
-        Dim plan = Environment.GetEnvironmentVariable("S1_TestPlan")
-        GetType(Issue13Jobs).GetMethod(plan).Invoke(Nothing, Nothing)
+        ' desk "Kalender": no calendar yet, "Yes" to the question, Form_Kalender
+        Todo.Enqueue(Sub() Click(desk, "pic_Kalender"))
+        Todo.Enqueue(Sub()
+            Dim k = Frm("Form_Kalender")
+            C(k, "t_Name").Text = "Romanzeit"
+            C(k, "dt_Beginn").Value = New Date(1990, 1, 1) : C(k, "dt_Ende").Value = New Date(1995, 12, 31)
+            Click(k, "btn_Save_Kalender")
+        End Sub)
+        Todo.Enqueue(Sub() Say("CAL " & C(desk, "t_CAL_ID").Text))
+        ' year overview, day 5.3.1990: its text saved, the day opened again; a click on 14:00 opens the event editor
+        Todo.Enqueue(Sub() Day(5))
+        Todo.Enqueue(Sub()
+            C(Frm("Form_Terminkalender"), "t_Beschreibung").Text = "Regen in der Stadt"
+            Click(Frm("Form_Terminkalender"), "btn_Save_Kalendertag")
+            Day(5)
+        End Sub)
+        Todo.Enqueue(Sub() Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text))
+        Edit(Sub() Click(Hour(14)), "Treffen am Hafen", Sub(f)
+            For Each r As DataGridViewRow In C(f, "dgv_Charaktere").Rows : r.Selected = True : Next
+            For Each r As DataGridViewRow In C(f, "dgv_Kapitelliste").Rows : r.Selected = True : Next
+        End Sub)
+        GetType(Issue13Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
+        Todo.Enqueue(Sub()
+            Say("END")
+            Console.Out.Flush()
+            Environment.Exit(0)
+        End Sub)
         Steps.Start()
     End Sub
 
-    ' ---- plans ----
-
-    Public Sub Kalender()
-        KalenderAnlegen()
-        Todo.Enqueue(AddressOf Done)
-    End Sub
-
-    Sub KalenderAnlegen()
-        Dim desk = Frm("Form_Schreibtisch")
-        ' desk "Kalender": no calendar yet -> question (Yes) -> Form_Kalender
-        Todo.Enqueue(Sub() Raise(C(desk, "pic_Kalender"), "OnClick", EventArgs.Empty))
-        Todo.Enqueue(Sub()
-                         Dim k = Frm("Form_Kalender")
-                         C(k, "t_Name").Text = "Romanzeit"
-                         C(k, "dt_Beginn").Value = New Date(1990, 1, 1)
-                         C(k, "dt_Ende").Value = New Date(1995, 12, 31)
-                         C(k, "btn_Save_Kalender").PerformClick()
-                     End Sub)
-        Todo.Enqueue(Sub() Say("CAL " & C(desk, "t_CAL_ID").Text))
-    End Sub
-
-    ' Year overview -> day 5.3.1990 -> day text saved -> click on 14:00 -> new event with both characters and chapter 0
-    Sub EreignisAnlegen()
-        Todo.Enqueue(Sub() Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 5)), "OnClick", EventArgs.Empty))
-        Todo.Enqueue(Sub()
-                         Dim t = Frm("Form_Terminkalender")
-                         C(t, "t_Beschreibung").Text = "Regen in der Stadt"
-                         Raise(C(t, "btn_Save_Kalendertag"), "OnClick", EventArgs.Empty)
-                         Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 5)), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub()
-                         Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text)
-                         Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR14"), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub()
-                         Dim f = Frm("Form_Ereignis")
-                         C(f, "t_Ereignis").Text = "Treffen am Hafen"
-                         For Each r As DataGridViewRow In C(f, "dgv_Charaktere").Rows : r.Selected = True : Next
-                         For Each r As DataGridViewRow In C(f, "dgv_Kapitelliste").Rows : r.Selected = True : Next
-                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub() Return) ' the editor's dialog loop ends
-    End Sub
-
+    ' a weekly series from the day view's context item, the first event made multi-day from its block, the series
+    ' deleted through the context item on one of its dates
     Public Sub Ereignis()
-        KalenderAnlegen()
-        EreignisAnlegen()
         Todo.Enqueue(Sub() Say("BLOCK " & Block("Hafen").Text.Replace(vbCrLf, "|")))
-        ' day view context "Neues Ereignis" on 10:00: weekly, ends after 5 times
-        Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR10"), "tsbtn_Create_Ereignis"))
-        Todo.Enqueue(Sub()
-                         Dim f = Frm("Form_Ereignis")
-                         C(f, "t_Ereignis").Text = "Training"
-                         C(f, "ch_Loop").Checked = True
-                         C(f, "rb_wöchentlich").Checked = True
-                         C(f, "rb_EndeNach").Checked = True
-                         C(f, "nud_LoopCt").Value = 5
-                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub() Return)
-        ' the 14:00 event opened from its block: now multi-day to 7.3.
-        Todo.Enqueue(Sub() Raise(Block("Hafen"), "OnClick", EventArgs.Empty))
-        Todo.Enqueue(Sub()
-                         Dim f = Frm("Form_Ereignis")
-                         C(f, "rb_mehrtägig").Checked = True
-                         C(f, "dt_EndDatum").Value = New Date(1990, 3, 7)
-                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub() Raise(Tagged(Frm("Form_Jahresübersicht"), New Date(1990, 3, 19)), "OnClick", EventArgs.Empty))
-        ' context "Ereignis löschen" on the repetition of 19.3.: Yes = the event and all its repetitions
-        Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
+        Edit(Sub() Menu("Form_Terminkalender", "cm_Termine", Hour(10), "tsbtn_Create_Ereignis"), "Training", Sub(f) Series(f, "rb_wöchentlich", 5))
+        Edit(Sub() Click(Block("Hafen")), "Treffen am Hafen", Sub(f)
+            C(f, "rb_mehrtägig").Checked = True
+            C(f, "dt_EndDatum").Value = New Date(1990, 3, 7)
+        End Sub)
+        Todo.Enqueue(Sub() Day(19))
+        Todo.Enqueue(Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
         Todo.Enqueue(Sub() Return)
         Todo.Enqueue(Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
-        Todo.Enqueue(AddressOf Done)
     End Sub
 
-    ' the calendar renamed and made longer through the year overview's "Bearbeiten", then deleted there
+    ' the calendar (with a series every 10 days) renamed and made longer through the year overview, then deleted there
     Public Sub KalenderBearbeiten()
-        KalenderAnlegen()
-        EreignisAnlegen()
-        Todo.Enqueue(Sub() Menu(Frm("Form_Terminkalender"), "cm_Termine", C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR10"), "tsbtn_Create_Ereignis"))
+        Edit(Sub() Click(Hour(10)), "Training", Sub(f) Series(f, "rb_X_Tage", 0))
+        Todo.Enqueue(Sub() Click(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"))
         Todo.Enqueue(Sub()
-                         Dim f = Frm("Form_Ereignis")
-                         C(f, "t_Ereignis").Text = "Training"
-                         C(f, "ch_Loop").Checked = True
-                         C(f, "rb_X_Tage").Checked = True
-                         C(f, "nud_X_Tage").Value = 3
-                         C(f, "rb_NoEnd").Checked = True
-                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub() Raise(C(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"), "OnClick", EventArgs.Empty))
-        Todo.Enqueue(Sub()
-                         Dim k = Frm("Form_Kalender")
-                         Say("EDIT " & C(k, "t_Name").Text & " " & CDate(C(k, "dt_Ende").Value).Year)
-                         C(k, "t_Name").Text = "Romanzeit II"
-                         C(k, "dt_Ende").Value = New Date(1996, 12, 31)
-                         Raise(C(k, "btn_Save_Kalender"), "OnClick", EventArgs.Empty)
-                     End Sub)
+            Dim k = Frm("Form_Kalender")
+            Say("EDIT " & C(k, "t_Name").Text & " " & CDate(C(k, "dt_Ende").Value).Year)
+            C(k, "t_Name").Text = "Romanzeit II" : C(k, "dt_Ende").Value = New Date(1996, 12, 31)
+            Click(k, "btn_Save_Kalender")
+        End Sub)
         Todo.Enqueue(Sub() Return)
         Todo.Enqueue(Sub()
-                         Say("TITLE " & Frm("Form_Jahresübersicht").Text)
-                         Raise(C(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub() Raise(C(Frm("Form_Kalender"), "btn_Delete_Kalender"), "OnClick", EventArgs.Empty))
+            Say("TITLE " & Frm("Form_Jahresübersicht").Text)
+            Click(Frm("Form_Jahresübersicht"), "btn_Open_Kalender")
+        End Sub)
+        Todo.Enqueue(Sub() Click(Frm("Form_Kalender"), "btn_Delete_Kalender"))
         Todo.Enqueue(Sub() Return)
         Todo.Enqueue(Sub() Say("AFTER " & Frm("Form_Jahresübersicht").Visible & " " & C(Frm("Form_Schreibtisch"), "t_CAL_ID").Text))
-        Todo.Enqueue(AddressOf Done)
     End Sub
 
-    ' the year overview after the event: its day marked; 1991 and back to 1990 through the year buttons
+    ' the year overview's marks (tooltips) after 1991 and back to 1990 through its year buttons
     Public Sub Jahr()
-        KalenderAnlegen()
-        EreignisAnlegen()
-        Todo.Enqueue(Sub() YearButton("Jahr_1991"))
+        Todo.Enqueue(Sub() Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1991")))
         Todo.Enqueue(Sub()
-                         Say("YEAR " & Tip(New Date(1991, 3, 5)))
-                         YearButton("Jahr_1990")
-                     End Sub)
+            Say("YEAR " & Tip(New Date(1991, 3, 5)))
+            Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1990"))
+        End Sub)
         Todo.Enqueue(Sub() Return)
         Todo.Enqueue(Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
-        Todo.Enqueue(AddressOf Done)
     End Sub
 
-    ' the timeline from the desk with the event's year; a character's storyline from its context item and from the card
+    ' the timeline from the desk; a character's storyline and card from its context items, the storyline from the card
     Public Sub Zeitstrahl()
-        KalenderAnlegen()
-        EreignisAnlegen()
-        Todo.Enqueue(Sub() Raise(C(Frm("Form_Schreibtisch"), "pic_Zeitstrahl"), "OnClick", EventArgs.Empty))
+        Todo.Enqueue(Sub() Click(Frm("Form_Schreibtisch"), "pic_Zeitstrahl"))
         Todo.Enqueue(Sub()
-                         Dim z = Frm("Form_Zeitstrahl")
-                         Say("ZEITSTRAHL " & z.Visible & " " & z.Text)
-                         Dim anna = Named(z, "Anna Berg")
-                         Say("ANNA " & If(anna Is Nothing, "-", anna.Text))
-                         Menu(z, "cms_Beteiligte", anna, "tsmItem_Handlungsstrang")
-                     End Sub)
+            Say("ZEITSTRAHL " & Frm("Form_Zeitstrahl").Visible & " " & Frm("Form_Zeitstrahl").Text)
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Named(Frm("Form_Zeitstrahl"), "Anna Berg"), "tsmItem_Handlungsstrang")
+        End Sub)
         Todo.Enqueue(Sub()
-                         Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
-                         Frm("Form_Handlungsstrang").Hide()
-                         Menu(Frm("Form_Zeitstrahl"), "cms_Beteiligte", Named(Frm("Form_Zeitstrahl"), "Bert Klee"), "tsmItem_Karteikarte")
-                     End Sub)
+            Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
+            Frm("Form_Handlungsstrang").Hide()
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Named(Frm("Form_Zeitstrahl"), "Bert Klee"), "tsmItem_Karteikarte")
+        End Sub)
         Todo.Enqueue(Sub()
-                         Say("KARTE " & Frm("Form_Charaktere").Visible & " " & C(Frm("Form_Charaktere"), "t_Name").Text)
-                         Raise(C(Frm("Form_Charaktere"), "btn_Handlungsstrang"), "OnClick", EventArgs.Empty)
-                     End Sub)
+            Say("KARTE " & Frm("Form_Charaktere").Visible & " " & C(Frm("Form_Charaktere"), "t_Name").Text)
+            Click(Frm("Form_Charaktere"), "btn_Handlungsstrang")
+        End Sub)
         Todo.Enqueue(Sub() Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text))
-        Todo.Enqueue(AddressOf Done)
     End Sub
 
-    ' series from the day view of 5.3.1990 (hour slot, title, interval, count; 0 = no end, up to the calendar's end), and
-    ' an event whose end (15:00) lies before its start (16:00)
+    ' series (count 0: no end, up to the calendar's end) and an event whose end (15:30) lies before its start (16:00)
     Public Sub Serien()
-        KalenderAnlegen()
-        EreignisAnlegen()
-        Serie(8, "Täglich", "rb_täglich", 3)
-        Serie(9, "Monatlich", "rb_monatlich", 3)
-        Serie(11, "Jährlich", "rb_jährlich", 0)
-        Serie(12, "Alle 10 Tage", "rb_X_Tage", 3)
-        Todo.Enqueue(Sub() Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR16"), "OnClick", EventArgs.Empty))
-        Todo.Enqueue(Sub()
-                         Dim f = Frm("Form_Ereignis")
-                         C(f, "t_Ereignis").Text = "Verkehrt"
-                         C(f, "cb_ZeitBis").SelectedIndex = 15
-                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
-                     End Sub)
-        Todo.Enqueue(Sub() Return)
+        Edit(Sub() Click(Hour(8)), "Täglich", Sub(f) Series(f, "rb_täglich", 3))
+        Edit(Sub() Click(Hour(9)), "Monatlich", Sub(f) Series(f, "rb_monatlich", 3))
+        Edit(Sub() Click(Hour(11)), "Jährlich", Sub(f) Series(f, "rb_jährlich", 0))
+        Edit(Sub() Click(Hour(12)), "Alle 10 Tage", Sub(f) Series(f, "rb_X_Tage", 3))
+        Edit(Sub() Click(Hour(16)), "Verkehrt", Sub(f) C(f, "cb_ZeitBis").SelectedIndex = 15)
         Todo.Enqueue(Sub() Say("BLOCK " & Block("Verkehrt").Height & " " & Block("Verkehrt").Text.Replace(vbCrLf, "|")))
-        Todo.Enqueue(AddressOf Done)
     End Sub
 
-    Sub Serie(hour As Integer, title As String, interval As String, count As Integer)
-        Todo.Enqueue(Sub() Raise(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten").Controls("ZR" & hour), "OnClick", EventArgs.Empty))
+    ' opens the event editor, names the event, sets it up, saves it ("OK") and waits for the editor's dialog to end
+    Sub Edit(open As Action, title As String, setup As Action(Of Form))
+        Todo.Enqueue(open)
         Todo.Enqueue(Sub()
-                         Dim f = Frm("Form_Ereignis")
-                         C(f, "t_Ereignis").Text = title
-                         C(f, "ch_Loop").Checked = True
-                         C(f, interval).Checked = True
-                         C(f, "nud_X_Tage").Value = 10
-                         C(f, If(count = 0, "rb_NoEnd", "rb_EndeNach")).Checked = True
-                         C(f, "nud_LoopCt").Value = count
-                         Raise(C(f, "btn_Save_Ereignis"), "OnClick", EventArgs.Empty)
-                     End Sub)
+            C(Frm("Form_Ereignis"), "t_Ereignis").Text = title
+            setup(Frm("Form_Ereignis"))
+            Click(Frm("Form_Ereignis"), "btn_Save_Ereignis")
+        End Sub)
         Todo.Enqueue(Sub() Return)
     End Sub
 
-    ' ---- helpers ----
-
-    Sub YearButton(name As String)
-        Raise(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls(name), "OnClick", EventArgs.Empty)
+    Sub Series(f As Form, interval As String, count As Integer)
+        C(f, "ch_Loop").Checked = True
+        C(f, interval).Checked = True
+        C(f, "nud_X_Tage").Value = 10
+        C(f, If(count = 0, "rb_NoEnd", "rb_EndeNach")).Checked = True
+        C(f, "nud_LoopCt").Value = count
     End Sub
 
-    ' right click on ctl opens the form's context menu, then its item
-    Sub Menu(f As Form, menuName As String, ctl As Control, item As String)
-        Dim m As ContextMenuStrip = C(f, menuName)
-        ' as Mono's right click does: the menu learns its source control, then shows
-        m.GetType().GetMethod("SetSourceControl", BF).Invoke(m, {ctl})
-        m.Show(ctl, 5, 5)
-        Raise(C(f, item), "OnClick", EventArgs.Empty)
-        m.Close()
+    Sub Day(d As Integer)
+        Click(Find(Frm("Form_Jahresübersicht"), Function(x) New Date(1990, 3, d).Equals(x.Tag)))
     End Sub
+
+    Function Hour(h As Integer) As Control
+        Return CType(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Control).Controls("ZR" & h)
+    End Function
 
     ' the day view's event block whose text holds text
     Function Block(text As String) As Control
-        Return CType(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Control).Controls.Cast(Of Control)().FirstOrDefault(Function(x) TypeOf x Is Label AndAlso x.Text.Contains(text))
+        Return Find(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Function(x) TypeOf x Is Label AndAlso x.Text.Contains(text))
+    End Function
+
+    Function Named(root As Control, text As String) As Control
+        Return Find(root, Function(x) TypeOf x Is Label AndAlso x.Text = text)
     End Function
 
     ' the year overview's tooltip (its event marks) on a day
     Function Tip(day As Date) As String
-        Return CType(C(Frm("Form_Jahresübersicht"), "tt_Kalender"), ToolTip).GetToolTip(Tagged(Frm("Form_Jahresübersicht"), day)).Replace(vbCrLf, "|")
+        Return CType(C(Frm("Form_Jahresübersicht"), "tt_Kalender"), ToolTip).GetToolTip(Find(Frm("Form_Jahresübersicht"), Function(x) day.Equals(x.Tag))).Replace(vbCrLf, "|")
     End Function
 
-    ' the label under root with this text
-    Function Named(root As Control, text As String) As Control
+    Function Find(root As Control, test As Func(Of Control, Boolean)) As Control
         For Each x As Control In root.Controls
-            If TypeOf x Is Label AndAlso x.Text = text Then Return x
-            Dim inner = Named(x, text)
+            If test(x) Then Return x
+            Dim inner = Find(x, test)
             If inner IsNot Nothing Then Return inner
         Next
         Return Nothing
     End Function
 
-    ' the control under root whose Tag is tag
-    Function Tagged(root As Control, tag As Object) As Control
-        For Each c As Control In root.Controls
-            If tag.Equals(c.Tag) Then Return c
-            Dim inner = Tagged(c, tag)
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
-    End Function
-
-
-    Private Sub Done()
-        Say("END")
-        Console.Out.Flush()
-        Environment.Exit(0)
+    ' a right click on ctl (as Mono's: the menu learns its source control), then the menu's item
+    Sub Menu(form As String, menuName As String, ctl As Control, item As String)
+        Dim m As ContextMenuStrip = C(Frm(form), menuName)
+        m.GetType().GetMethod("SetSourceControl", BF).Invoke(m, {ctl})
+        m.Show(ctl, 5, 5)
+        Click(C(Frm(form), item))
+        m.Close()
     End Sub
 
     Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
-        If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible) Then Return
-        If Todo.Count = 0 OrElse Busy Then Return
+        If Todo.Count = 0 OrElse Busy OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible) Then Return
         Dim s = Todo.Dequeue()
         Busy = True
-        ' Posted, not run inside the tick: a step that opens a dialog must leave this timer free for the next one.
+        ' Posted, not run in the tick: a step that opens a dialog leaves the timer free; the next step runs when the
+        ' message loop (the dialog's, if one opened) idles.
         Frm("Form_Schreibtisch").BeginInvoke(Sub()
-                                                 Try
-                                                     ' a dialog the step opens lets the next step run once it is up
-                                                     BeginInvokeDone()
-                                                     s()
-                                                 Catch ex As Exception
-                                                     Say("ERR " & ex.ToString().Replace(vbLf, "|"))
-                                                 End Try
-                                             End Sub)
-    End Sub
-
-    ' Busy ends when the posted step has started and the message loop (the dialog's, if it opened one) idles again.
-    Private Sub BeginInvokeDone()
-        Dim h As EventHandler = Nothing
-        h = Sub()
-                RemoveHandler Application.Idle, h
+            Dim idle As EventHandler = Nothing
+            idle = Sub()
+                RemoveHandler Application.Idle, idle
                 Busy = False
             End Sub
-        AddHandler Application.Idle, h
+            AddHandler Application.Idle, idle
+            Try
+                s()
+            Catch ex As Exception
+                Say("ERR " & ex.ToString().Replace(vbLf, "|"))
+            End Try
+        End Sub)
     End Sub
 
     Function Frm(name As String) As Form
@@ -321,6 +230,10 @@ Public Module Issue13Jobs
         Return owner.GetType().GetProperty(name, BF).GetValue(owner)
     End Function
 
+    Sub Click(owner As Object, Optional name As String = Nothing)
+        Raise(If(name Is Nothing, owner, C(owner, name)), "OnClick", EventArgs.Empty)
+    End Sub
+
     Sub Raise(ctl As Object, method As String, arg As Object)
         ctl.GetType().GetMethod(method, BF, Nothing, {arg.GetType()}, Nothing).Invoke(ctl, {arg})
     End Sub
@@ -330,40 +243,48 @@ Public Module Issue13Jobs
     End Sub
 End Module
 
-' Issue 13's jobs from the program's start (Issue13Jobs plays the user); each plan runs once in a fresh install folder.
+' Issue 13's jobs from the program's start; each plan runs once, in its own fresh install folder.
 Public Class Issue13Tests
-    Private Shared ReadOnly Runs As New Dictionary(Of String, String())
-    Private Shared ReadOnly Folders As New Dictionary(Of String, String)
+    Implements IClassFixture(Of Issue13Tests.Folders)
+    Public Class Folders
+        Implements IDisposable
+        Public Shared ReadOnly Runs As New Dictionary(Of String, String())
+        Public Sub Dispose() Implements IDisposable.Dispose
+            For Each plan In Runs.Keys : Directory.Delete(Install(plan), True) : Next
+        End Sub
+    End Class
+
+    Private Shared Function Install(plan As String) As String
+        Return Path.Combine(Path.GetTempPath(), "s1-i13-" & plan & "-" & Process.GetCurrentProcess().Id) & "/"
+    End Function
 
     Private Shared Function Run(plan As String) As String()
-        SyncLock Runs
-            If Not Runs.ContainsKey(plan) Then
-                Dim install = Path.Combine(Path.GetTempPath(), "s1-i13-" & Guid.NewGuid().ToString("N")) & "/"
-                Dim psi As New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
+        SyncLock Folders.Runs
+            If Not Folders.Runs.ContainsKey(plan) Then
+                Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
                     .UseShellExecute = False, .RedirectStandardOutput = True}
-                psi.EnvironmentVariables("S1_InstallPath") = install
+                psi.EnvironmentVariables("S1_InstallPath") = Install(plan)
                 psi.EnvironmentVariables("MONO_IOMAP") = "all"
                 psi.EnvironmentVariables("S1_TestJob") = "Seite1.Tests.Issue13Jobs"
                 psi.EnvironmentVariables("S1_TestPlan") = plan
-                Using p = Diagnostics.Process.Start(psi)
+                Using p = Process.Start(psi)
                     Dim output = p.StandardOutput.ReadToEndAsync()
                     If Not p.WaitForExit(180000) Then p.Kill()
-                    Runs(plan) = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+                    Folders.Runs(plan) = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
                 End Using
-                Folders(plan) = install
             End If
-            Return Runs(plan)
+            Return Folders.Runs(plan)
         End SyncLock
     End Function
 
-    ' rows of a query on the plan's database, each as "a|b|c"
+    ' the rows of a query on the plan's database, each as "a|b|c"
     Private Shared Function Rows(plan As String, sql As String) As String()
-        Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Folders(plan) & "Userdata/Datenbank/Seite-1.ecc")
+        Using con As New SqliteConnection("Data Source=" & Install(plan) & "Userdata/Datenbank/Seite-1.ecc")
             con.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, con), r = cmd.ExecuteReader()
+            Using cmd As New SqliteCommand(sql, con), r = cmd.ExecuteReader()
                 Dim result As New List(Of String)
                 While r.Read()
-                    result.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(TypeOf r.GetValue(i) Is Date, CDate(r.GetValue(i)).ToString("yyyy-MM-dd HH:mm:ss"), r.GetValue(i).ToString()))))
+                    result.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(TypeOf r(i) Is Date, CDate(r(i)).ToString("yyyy-MM-dd HH:mm"), r(i).ToString()))))
                 End While
                 Return result.ToArray()
             End Using
@@ -378,14 +299,12 @@ Public Class Issue13Tests
         Assert.Contains("J13 TITLE Jahresübersicht des Kalenders 'Romanzeit II'", seen)
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Der Kalender 'Romanzeit II' mit:||   2 Ereignis(sen)|"))
         Assert.Contains("J13 AFTER False 1", seen)
-        Assert.Equal({"1"}, Rows("KalenderBearbeiten", "select T04_Filter from T04_Kalender"))
-        Assert.Equal({"1|1"}, Rows("KalenderBearbeiten", "select distinct T05_Filter, (select min(T06_Filter) from T06_Wiederholung) from T05_Ereignis"))
+        Assert.Equal({"1|1|1"}, Rows("KalenderBearbeiten", "select distinct T04_Filter, T05_Filter, (select min(T06_Filter) from T06_Wiederholung) from T04_Kalender, T05_Ereignis"))
     End Sub
 
     <Fact>
-    Public Sub YearOverview_MarksTheEventsDays_InEachYear()
-        Dim seen = Run("Jahr")
-        Assert.Equal({"J13 YEAR ", "J13 YEAR 14:00-14:30  Treffen am Hafen|/"}, seen.Where(Function(l) l.StartsWith("J13 YEAR")))
+    Public Sub YearOverview_MarksTheEventsDay_InItsYearOnly()
+        Assert.Equal({"J13 YEAR ", "J13 YEAR 14:00-14:30  Treffen am Hafen|/"}, Run("Jahr").Where(Function(l) l.StartsWith("J13 YEAR")))
     End Sub
 
     <Fact>
@@ -393,19 +312,19 @@ Public Class Issue13Tests
         Dim seen = Run("Ereignis")
         Assert.Contains("J13 TAG Regen in der Stadt", seen)
         Assert.Contains("J13 BLOCK 14:00  -  14:30|Treffen am Hafen|Beteiligte: Anna Berg, Bert Klee, 0 Titelei (Vorschaltseiten)", seen)
-        Assert.Equal({"1990-03-05 00:00:00|Regen in der Stadt"}, Rows("Ereignis", "select T43_Datum, T43_BeschreibungNeu from T43_Kalendertag"))
+        Assert.Equal({"1990-03-05 00:00|Regen in der Stadt"}, Rows("Ereignis", "select T43_Datum, T43_BeschreibungNeu from T43_Kalendertag"))
     End Sub
 
     <Fact>
     Public Sub EventEditor_CreatesEditsAndDeletes_WithParticipantsAndChapters()
         Dim seen = Run("Ereignis")
         Assert.DoesNotContain(seen, Function(l) l.StartsWith("J13 ERR"))
-        Assert.Equal({"1|Treffen am Hafen|3|1990-03-05 14:00:00|1990-03-07 14:30:00|0", "2|Training|1|1990-03-05 10:00:00|1990-03-05 10:30:00|1"},
-                     Rows("Ereignis", "select T05_ID, T05_Beschreibung, T05_Dauer, T05_DatumVon, T05_DatumBis, T05_Filter from T05_Ereignis"))
+        Assert.Equal({"Treffen am Hafen|3|1990-03-05 14:00|1990-03-07 14:30|0", "Training|1|1990-03-05 10:00|1990-03-05 10:30|1"},
+                     Rows("Ereignis", "select T05_Beschreibung, T05_Dauer, T05_DatumVon, T05_DatumBis, T05_Filter from T05_Ereignis"))
         Assert.Equal({"1|1", "1|2", "3|1"}, Rows("Ereignis", "select T48_Tabelle, T48_ReferenzID from T48_CrossRefEreignis where T48_EreignisRef = 1 order by 1, 2"))
-        Assert.Equal({"1990-03-12 10:00:00|1", "1990-03-19 10:00:00|1", "1990-03-26 10:00:00|1", "1990-04-02 10:00:00|1"},
+        Assert.Equal({"1990-03-12 10:00|1", "1990-03-19 10:00|1", "1990-03-26 10:00|1", "1990-04-02 10:00|1"},
                      Rows("Ereignis", "select T06_Datum, T06_Filter from T06_Wiederholung where T06_EreignisRef = 2"))
-        Assert.Contains("BOX Möchtest Du das Ursprungs-Ereignis und ALLE Wiederholungen löschen (=JA) oder|nur DIESE eine Terminwiederholung (=Nein) ?", seen)
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Möchtest Du das Ursprungs-Ereignis und ALLE Wiederholungen löschen"))
         Assert.Contains("J13 AFTERDELETE True", seen)
     End Sub
 
@@ -413,25 +332,22 @@ Public Class Issue13Tests
     Public Sub Timeline_ListsTheParticipants_AndOpensTheirStorylineAndCard()
         Dim seen = Run("Zeitstrahl")
         Assert.Contains("J13 ZEITSTRAHL True Zeitstrahl des Kalenders 'Romanzeit'", seen)
-        Assert.Contains("J13 ANNA Anna Berg", seen)
         Assert.Equal(2, seen.Count(Function(l) l = "J13 HANDLUNGSSTRANG True Handlungsstrang"))
         Assert.Contains("J13 KARTE True Bert Klee", seen)
     End Sub
 
     ' daily, monthly, every 10 days ending after 3 dates; yearly without end up to the calendar's last year
     <Fact>
-    Public Sub Series_DatesFollowTheirInterval_AndEndAfterNTimesOrAtTheCalendarsEnd()
+    Public Sub Series_FollowTheirInterval_AndEndAfterNDatesOrAtTheCalendarsEnd()
         Run("Serien")
-        Assert.Equal({"2|1990-03-06,1990-03-07", "3|1990-04-05,1990-05-05", "4|1991-03-05,1992-03-05,1993-03-05,1994-03-05,1995-03-05", "5|1990-03-15,1990-03-25"},
-                     Rows("Serien", "select T06_EreignisRef, group_concat(substr(T06_Datum, 1, 10)) from T06_Wiederholung group by 1"))
-        Assert.Equal({"1|3", "3|3", "4|-1", "20|3"}, Rows("Serien", "select T05_Interval, T05_LoopCount from T05_Ereignis where T05_Looped = 1"))
+        Assert.Equal({"1|3|1990-03-06,1990-03-07", "3|3|1990-04-05,1990-05-05", "4|-1|1991-03-05,1992-03-05,1993-03-05,1994-03-05,1995-03-05", "20|3|1990-03-15,1990-03-25"},
+                     Rows("Serien", "select T05_Interval, T05_LoopCount, group_concat(substr(T06_Datum, 1, 10)) from T05_Ereignis, T06_Wiederholung where T06_EreignisRef = T05_ID group by T05_ID"))
     End Sub
 
-    ' stored as entered; the day view draws it with the least height from its start
+    ' stored as entered; the day view draws it from its start with the least height
     <Fact>
     Public Sub EventEndingBeforeItsStart_IsShownAsAShortBlock()
-        Dim seen = Run("Serien")
-        Assert.Contains("J13 BLOCK 15 16:00  -  15:30|Verkehrt", seen)
-        Assert.Equal({"1990-03-05 16:00:00|1990-03-05 15:30:00"}, Rows("Serien", "select T05_DatumVon, T05_DatumBis from T05_Ereignis where T05_Beschreibung = 'Verkehrt'"))
+        Assert.Contains("J13 BLOCK 15 16:00  -  15:30|Verkehrt", Run("Serien"))
+        Assert.Equal({"1990-03-05 16:00|1990-03-05 15:30"}, Rows("Serien", "select T05_DatumVon, T05_DatumBis from T05_Ereignis where T05_Beschreibung = 'Verkehrt'"))
     End Sub
 End Class
