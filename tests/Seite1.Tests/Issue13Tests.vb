@@ -79,6 +79,14 @@ Public Module Issue13Jobs
         Todo.Enqueue(Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
         Todo.Enqueue(Sub() Return)
         Todo.Enqueue(Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
+        ' the year overview's marks (tooltips) after its buttons 1991 and 1990
+        Todo.Enqueue(Sub() Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1991")))
+        Todo.Enqueue(Sub()
+            Say("YEAR " & Tip(New Date(1991, 3, 5)))
+            Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1990"))
+        End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
     End Sub
 
     ' the calendar (with a series every 10 days) renamed and made longer through the year overview, then deleted there
@@ -101,28 +109,17 @@ Public Module Issue13Jobs
         Todo.Enqueue(Sub() Say("AFTER " & Frm("Form_Jahresübersicht").Visible & " " & C(Frm("Form_Schreibtisch"), "t_CAL_ID").Text))
     End Sub
 
-    ' the year overview's marks (tooltips) after 1991 and back to 1990 through its year buttons
-    Public Sub Jahr()
-        Todo.Enqueue(Sub() Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1991")))
-        Todo.Enqueue(Sub()
-            Say("YEAR " & Tip(New Date(1991, 3, 5)))
-            Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1990"))
-        End Sub)
-        Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
-    End Sub
-
     ' the timeline from the desk; a character's storyline and card from its context items, the storyline from the card
     Public Sub Zeitstrahl()
         Todo.Enqueue(Sub() Click(Frm("Form_Schreibtisch"), "pic_Zeitstrahl"))
         Todo.Enqueue(Sub()
             Say("ZEITSTRAHL " & Frm("Form_Zeitstrahl").Visible & " " & Frm("Form_Zeitstrahl").Text)
-            Menu("Form_Zeitstrahl", "cms_Beteiligte", Named(Frm("Form_Zeitstrahl"), "Anna Berg"), "tsmItem_Handlungsstrang")
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Find(Frm("Form_Zeitstrahl"), Function(x) x.Text = "Anna Berg"), "tsmItem_Handlungsstrang")
         End Sub)
         Todo.Enqueue(Sub()
             Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
             Frm("Form_Handlungsstrang").Hide()
-            Menu("Form_Zeitstrahl", "cms_Beteiligte", Named(Frm("Form_Zeitstrahl"), "Bert Klee"), "tsmItem_Karteikarte")
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Find(Frm("Form_Zeitstrahl"), Function(x) x.Text = "Bert Klee"), "tsmItem_Karteikarte")
         End Sub)
         Todo.Enqueue(Sub()
             Say("KARTE " & Frm("Form_Charaktere").Visible & " " & C(Frm("Form_Charaktere"), "t_Name").Text)
@@ -173,10 +170,6 @@ Public Module Issue13Jobs
         Return Find(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Function(x) TypeOf x Is Label AndAlso x.Text.Contains(text))
     End Function
 
-    Function Named(root As Control, text As String) As Control
-        Return Find(root, Function(x) TypeOf x Is Label AndAlso x.Text = text)
-    End Function
-
     ' the year overview's tooltip (its event marks) on a day
     Function Tip(day As Date) As String
         Return CType(C(Frm("Form_Jahresübersicht"), "tt_Kalender"), ToolTip).GetToolTip(Find(Frm("Form_Jahresübersicht"), Function(x) day.Equals(x.Tag))).Replace(vbCrLf, "|")
@@ -201,14 +194,15 @@ Public Module Issue13Jobs
     End Sub
 
     Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
-        If Todo.Count = 0 OrElse Busy OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible) Then Return
+        If Todo.Count = 0 OrElse Busy OrElse BoxOpen() Then Return
         Dim s = Todo.Dequeue()
         Busy = True
         ' Posted, not run in the tick: a step that opens a dialog leaves the timer free; the next step runs when the
-        ' message loop (the dialog's, if one opened) idles.
+        ' message loop (the dialog's, if one opened) idles with no message box open.
         Frm("Form_Schreibtisch").BeginInvoke(Sub()
             Dim idle As EventHandler = Nothing
             idle = Sub()
+                If BoxOpen() Then Return
                 RemoveHandler Application.Idle, idle
                 Busy = False
             End Sub
@@ -220,6 +214,10 @@ Public Module Issue13Jobs
             End Try
         End Sub)
     End Sub
+
+    Function BoxOpen() As Boolean
+        Return Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+    End Function
 
     Function Frm(name As String) As Form
         Dim forms = S1.GetType("Seite_1.My.MyProject").GetProperty("Forms", BF).GetValue(Nothing)
@@ -303,8 +301,8 @@ Public Class Issue13Tests
     End Sub
 
     <Fact>
-    Public Sub YearOverview_MarksTheEventsDay_InItsYearOnly()
-        Assert.Equal({"J13 YEAR ", "J13 YEAR 14:00-14:30  Treffen am Hafen|/"}, Run("Jahr").Where(Function(l) l.StartsWith("J13 YEAR")))
+    Public Sub YearOverview_MarksTheEventsDays_InItsYearOnly()
+        Assert.Equal({"J13 YEAR ", "J13 YEAR Mehrtägig: Treffen am Hafen, 1. Tag|/Mehrtägig: Treffen am Hafen, 2. Tag|"}, Run("Ereignis").Where(Function(l) l.StartsWith("J13 YEAR")))
     End Sub
 
     <Fact>
