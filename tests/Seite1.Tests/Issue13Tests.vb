@@ -1,0 +1,351 @@
+Imports System.Reflection
+Imports System.Diagnostics
+Imports Mono.Data.Sqlite
+
+' Issue 13's user, started by Driver.vb (S1_TestJob=Seite1.Tests.Issue13Jobs): on the open desk it creates a project,
+' two characters and a calendar, then does the plan S1_TestPlan names through the forms' controls and handlers, one
+' step whenever no message box is open (Driver answers those), reports "J13 ..." lines and ends the program.
+Public Module Issue13Jobs
+    Private WithEvents Steps As New Timer With {.Interval = 150}
+    Private ReadOnly Todo As New Queue(Of Action)
+    Private Busy As Boolean
+    Private S1 As Assembly
+    Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+
+    Public Sub Run(seite1 As Assembly)
+        S1 = seite1
+        Dim desk = Frm("Form_Schreibtisch")
+        ' "0" is the desk's "no project, no calendar", which the code tests for; its designer leaves both boxes empty.
+        C(desk, "t_PRJ_ID").Text = "0" : C(desk, "t_CAL_ID").Text = "0"
+        Todo.Enqueue(Sub() Click(desk, "pic_New_Projekt"))
+        Todo.Enqueue(Sub()
+            C(Frm("Form_NeuesProjekt"), "t_Projekttitel").Text = "Roman"
+            Click(Frm("Form_NeuesProjekt"), "btn_SaveNewProjekt")
+        End Sub)
+        Todo.Enqueue(Sub() Click(desk, "pic_Open_Projekt"))
+        Todo.Enqueue(Sub()
+            Raise(C(Frm("Form_Projektauswahl"), "dgv_Projektliste"), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+            Click(Frm("Form_Projektauswahl"), "btn_OK")
+        End Sub)
+        Todo.Enqueue(Sub() Click(Frm("Form_Kapitelmanager"), "btn_OK"))
+        Todo.Enqueue(Sub() Click(desk, "btx_Charaktere"))
+        For Each name In {"Anna Berg", "Bert Klee"}
+            Todo.Enqueue(Sub() Click(desk, "btn_Create_Charakter"))
+            Todo.Enqueue(Sub()
+                C(Frm("Form_Charaktere"), "t_Name").Text = name
+                Click(Frm("Form_Charaktere"), "btn_Save_Charakter")
+            End Sub)
+        Next
+        ' desk "Kalender": no calendar yet, "Yes" to the question, Form_Kalender
+        Todo.Enqueue(Sub() Click(desk, "pic_Kalender"))
+        Todo.Enqueue(Sub()
+            Dim k = Frm("Form_Kalender")
+            C(k, "t_Name").Text = "Romanzeit"
+            C(k, "dt_Beginn").Value = New Date(1990, 1, 1) : C(k, "dt_Ende").Value = New Date(1995, 12, 31)
+            Click(k, "btn_Save_Kalender")
+        End Sub)
+        Todo.Enqueue(Sub() Say("CAL " & C(desk, "t_CAL_ID").Text))
+        ' year overview, day 5.3.1990: its text saved, the day opened again; a click on 14:00 opens the event editor
+        Todo.Enqueue(Sub() Day(5))
+        Todo.Enqueue(Sub()
+            C(Frm("Form_Terminkalender"), "t_Beschreibung").Text = "Regen in der Stadt"
+            Click(Frm("Form_Terminkalender"), "btn_Save_Kalendertag")
+            Day(5)
+        End Sub)
+        Todo.Enqueue(Sub() Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text))
+        Edit(Sub() Click(Hour(14)), "Treffen am Hafen", Sub(f)
+            For Each r As DataGridViewRow In C(f, "dgv_Charaktere").Rows : r.Selected = True : Next
+            For Each r As DataGridViewRow In C(f, "dgv_Kapitelliste").Rows : r.Selected = True : Next
+        End Sub)
+        GetType(Issue13Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
+        Todo.Enqueue(Sub()
+            Say("END")
+            Console.Out.Flush()
+            Environment.Exit(0)
+        End Sub)
+        Steps.Start()
+    End Sub
+
+    ' a weekly series from the day view's context item, the first event made multi-day from its block, the series
+    ' deleted through the context item on one of its dates
+    Public Sub Ereignis()
+        Todo.Enqueue(Sub() Say("BLOCK " & Block("Hafen").Text.Replace(vbCrLf, "|")))
+        Edit(Sub() Menu("Form_Terminkalender", "cm_Termine", Hour(10), "tsbtn_Create_Ereignis"), "Training", Sub(f) Series(f, "rb_wöchentlich", 5))
+        Edit(Sub() Click(Block("Hafen")), "Treffen am Hafen", Sub(f)
+            C(f, "rb_mehrtägig").Checked = True
+            C(f, "dt_EndDatum").Value = New Date(1990, 3, 7)
+        End Sub)
+        Todo.Enqueue(Sub() Day(19))
+        Todo.Enqueue(Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
+        ' the year overview's marks (tooltips) after its buttons 1991 and 1990
+        Todo.Enqueue(Sub() Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1991")))
+        Todo.Enqueue(Sub()
+            Say("YEAR " & Tip(New Date(1991, 3, 5)))
+            Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1990"))
+        End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
+    End Sub
+
+    ' the calendar (with a series every 10 days) renamed and made longer through the year overview, then deleted there
+    Public Sub KalenderBearbeiten()
+        Edit(Sub() Click(Hour(10)), "Training", Sub(f) Series(f, "rb_X_Tage", 0))
+        Todo.Enqueue(Sub() Click(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"))
+        Todo.Enqueue(Sub()
+            Dim k = Frm("Form_Kalender")
+            Say("EDIT " & C(k, "t_Name").Text & " " & CDate(C(k, "dt_Ende").Value).Year)
+            C(k, "t_Name").Text = "Romanzeit II" : C(k, "dt_Ende").Value = New Date(1996, 12, 31)
+            Click(k, "btn_Save_Kalender")
+        End Sub)
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub()
+            Say("TITLE " & Frm("Form_Jahresübersicht").Text)
+            Click(Frm("Form_Jahresübersicht"), "btn_Open_Kalender")
+        End Sub)
+        Todo.Enqueue(Sub() Click(Frm("Form_Kalender"), "btn_Delete_Kalender"))
+        Todo.Enqueue(Sub() Return)
+        Todo.Enqueue(Sub() Say("AFTER " & Frm("Form_Jahresübersicht").Visible & " " & C(Frm("Form_Schreibtisch"), "t_CAL_ID").Text))
+    End Sub
+
+    ' the timeline from the desk; a character's storyline and card from its context items, the storyline from the card
+    Public Sub Zeitstrahl()
+        Todo.Enqueue(Sub() Click(Frm("Form_Schreibtisch"), "pic_Zeitstrahl"))
+        Todo.Enqueue(Sub()
+            Say("ZEITSTRAHL " & Frm("Form_Zeitstrahl").Visible & " " & Frm("Form_Zeitstrahl").Text)
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Find(Frm("Form_Zeitstrahl"), Function(x) x.Text = "Anna Berg"), "tsmItem_Handlungsstrang")
+        End Sub)
+        Todo.Enqueue(Sub()
+            Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
+            Frm("Form_Handlungsstrang").Hide()
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Find(Frm("Form_Zeitstrahl"), Function(x) x.Text = "Bert Klee"), "tsmItem_Karteikarte")
+        End Sub)
+        Todo.Enqueue(Sub()
+            Say("KARTE " & Frm("Form_Charaktere").Visible & " " & C(Frm("Form_Charaktere"), "t_Name").Text)
+            Click(Frm("Form_Charaktere"), "btn_Handlungsstrang")
+        End Sub)
+        Todo.Enqueue(Sub() Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text))
+    End Sub
+
+    ' series (count 0: no end, up to the calendar's end) and an event whose end (15:30) lies before its start (16:00)
+    Public Sub Serien()
+        Edit(Sub() Click(Hour(8)), "Täglich", Sub(f) Series(f, "rb_täglich", 3))
+        Edit(Sub() Click(Hour(9)), "Monatlich", Sub(f) Series(f, "rb_monatlich", 3))
+        Edit(Sub() Click(Hour(11)), "Jährlich", Sub(f) Series(f, "rb_jährlich", 0))
+        Edit(Sub() Click(Hour(12)), "Alle 10 Tage", Sub(f) Series(f, "rb_X_Tage", 3))
+        Edit(Sub() Click(Hour(16)), "Verkehrt", Sub(f) C(f, "cb_ZeitBis").SelectedIndex = 15)
+        Todo.Enqueue(Sub() Say("BLOCK " & Block("Verkehrt").Height & " " & Block("Verkehrt").Text.Replace(vbCrLf, "|")))
+    End Sub
+
+    ' opens the event editor, names the event, sets it up, saves it ("OK") and waits for the editor's dialog to end
+    Sub Edit(open As Action, title As String, setup As Action(Of Form))
+        Todo.Enqueue(open)
+        Todo.Enqueue(Sub()
+            C(Frm("Form_Ereignis"), "t_Ereignis").Text = title
+            setup(Frm("Form_Ereignis"))
+            Click(Frm("Form_Ereignis"), "btn_Save_Ereignis")
+        End Sub)
+        Todo.Enqueue(Sub() Return)
+    End Sub
+
+    Sub Series(f As Form, interval As String, count As Integer)
+        C(f, "ch_Loop").Checked = True
+        C(f, interval).Checked = True
+        C(f, "nud_X_Tage").Value = 10
+        C(f, If(count = 0, "rb_NoEnd", "rb_EndeNach")).Checked = True
+        C(f, "nud_LoopCt").Value = count
+    End Sub
+
+    Sub Day(d As Integer)
+        Click(Find(Frm("Form_Jahresübersicht"), Function(x) New Date(1990, 3, d).Equals(x.Tag)))
+    End Sub
+
+    Function Hour(h As Integer) As Control
+        Return CType(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Control).Controls("ZR" & h)
+    End Function
+
+    ' the day view's event block whose text holds text
+    Function Block(text As String) As Control
+        Return Find(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Function(x) TypeOf x Is Label AndAlso x.Text.Contains(text))
+    End Function
+
+    ' the year overview's tooltip (its event marks) on a day
+    Function Tip(day As Date) As String
+        Return CType(C(Frm("Form_Jahresübersicht"), "tt_Kalender"), ToolTip).GetToolTip(Find(Frm("Form_Jahresübersicht"), Function(x) day.Equals(x.Tag))).Replace(vbCrLf, "|")
+    End Function
+
+    Function Find(root As Control, test As Func(Of Control, Boolean)) As Control
+        For Each x As Control In root.Controls
+            If test(x) Then Return x
+            Dim inner = Find(x, test)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ' a right click on ctl (as Mono's: the menu learns its source control), then the menu's item
+    Sub Menu(form As String, menuName As String, ctl As Control, item As String)
+        Dim m As ContextMenuStrip = C(Frm(form), menuName)
+        m.GetType().GetMethod("SetSourceControl", BF).Invoke(m, {ctl})
+        m.Show(ctl, 5, 5)
+        Click(C(Frm(form), item))
+        m.Close()
+    End Sub
+
+    Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
+        If Todo.Count = 0 OrElse Busy OrElse BoxOpen() Then Return
+        Dim s = Todo.Dequeue()
+        Busy = True
+        ' Posted, not run in the tick: a step that opens a dialog leaves the timer free; the next step runs when the
+        ' message loop (the dialog's, if one opened) idles with no message box open.
+        Frm("Form_Schreibtisch").BeginInvoke(Sub()
+            Dim idle As EventHandler = Nothing
+            idle = Sub()
+                If BoxOpen() Then Return
+                RemoveHandler Application.Idle, idle
+                Busy = False
+            End Sub
+            AddHandler Application.Idle, idle
+            Try
+                s()
+            Catch ex As Exception
+                Say("ERR " & ex.ToString().Replace(vbLf, "|"))
+            End Try
+        End Sub)
+    End Sub
+
+    Function BoxOpen() As Boolean
+        Return Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+    End Function
+
+    Function Frm(name As String) As Form
+        Dim forms = S1.GetType("Seite_1.My.MyProject").GetProperty("Forms", BF).GetValue(Nothing)
+        Return forms.GetType().GetProperty(name, BF).GetValue(forms)
+    End Function
+
+    Function C(owner As Object, name As String) As Object
+        Return owner.GetType().GetProperty(name, BF).GetValue(owner)
+    End Function
+
+    Sub Click(owner As Object, Optional name As String = Nothing)
+        Raise(If(name Is Nothing, owner, C(owner, name)), "OnClick", EventArgs.Empty)
+    End Sub
+
+    Sub Raise(ctl As Object, method As String, arg As Object)
+        ctl.GetType().GetMethod(method, BF, Nothing, {arg.GetType()}, Nothing).Invoke(ctl, {arg})
+    End Sub
+
+    Sub Say(text As String)
+        Console.WriteLine("J13 " & text)
+    End Sub
+End Module
+
+' Issue 13's jobs from the program's start; each plan runs once, in its own fresh install folder.
+Public Class Issue13Tests
+    Implements IClassFixture(Of Issue13Tests.Folders)
+    Public Class Folders
+        Implements IDisposable
+        Public Shared ReadOnly Runs As New Dictionary(Of String, String())
+        Public Sub Dispose() Implements IDisposable.Dispose
+            For Each plan In Runs.Keys : Directory.Delete(Install(plan), True) : Next
+        End Sub
+    End Class
+
+    Private Shared Function Install(plan As String) As String
+        Return Path.Combine(Path.GetTempPath(), "s1-i13-" & plan & "-" & Process.GetCurrentProcess().Id) & "/"
+    End Function
+
+    Private Shared Function Run(plan As String) As String()
+        SyncLock Folders.Runs
+            If Not Folders.Runs.ContainsKey(plan) Then
+                Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
+                    .UseShellExecute = False, .RedirectStandardOutput = True}
+                psi.EnvironmentVariables("S1_InstallPath") = Install(plan)
+                psi.EnvironmentVariables("MONO_IOMAP") = "all"
+                psi.EnvironmentVariables("S1_TestJob") = "Seite1.Tests.Issue13Jobs"
+                psi.EnvironmentVariables("S1_TestPlan") = plan
+                Using p = Process.Start(psi)
+                    Dim output = p.StandardOutput.ReadToEndAsync()
+                    If Not p.WaitForExit(180000) Then p.Kill()
+                    Folders.Runs(plan) = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+                End Using
+            End If
+            Return Folders.Runs(plan)
+        End SyncLock
+    End Function
+
+    ' the rows of a query on the plan's database, each as "a|b|c"
+    Private Shared Function Rows(plan As String, sql As String) As String()
+        Using con As New SqliteConnection("Data Source=" & Install(plan) & "Userdata/Datenbank/Seite-1.ecc")
+            con.Open()
+            Using cmd As New SqliteCommand(sql, con), r = cmd.ExecuteReader()
+                Dim result As New List(Of String)
+                While r.Read()
+                    result.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) If(TypeOf r(i) Is Date, CDate(r(i)).ToString("yyyy-MM-dd HH:mm"), r(i).ToString()))))
+                End While
+                Return result.ToArray()
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Calendar_CreatedEditedAndDeleted()
+        Dim seen = Run("KalenderBearbeiten")
+        Assert.Contains("J13 CAL 1", seen)
+        Assert.Contains("J13 EDIT Romanzeit 1995", seen)
+        Assert.Contains("J13 TITLE Jahresübersicht des Kalenders 'Romanzeit II'", seen)
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Der Kalender 'Romanzeit II' mit:||   2 Ereignis(sen)|"))
+        Assert.Contains("J13 AFTER False 1", seen)
+        Assert.Equal({"1|1|1"}, Rows("KalenderBearbeiten", "select distinct T04_Filter, T05_Filter, (select min(T06_Filter) from T06_Wiederholung) from T04_Kalender, T05_Ereignis"))
+    End Sub
+
+    <Fact>
+    Public Sub YearOverview_MarksTheEventsDays_InItsYearOnly()
+        Assert.Equal({"J13 YEAR ", "J13 YEAR Mehrtägig: Treffen am Hafen, 1. Tag|/Mehrtägig: Treffen am Hafen, 2. Tag|"}, Run("Ereignis").Where(Function(l) l.StartsWith("J13 YEAR")))
+    End Sub
+
+    <Fact>
+    Public Sub DayView_SavesItsText_AndShowsTheDaysEvent()
+        Dim seen = Run("Ereignis")
+        Assert.Contains("J13 TAG Regen in der Stadt", seen)
+        Assert.Contains("J13 BLOCK 14:00  -  14:30|Treffen am Hafen|Beteiligte: Anna Berg, Bert Klee, 0 Titelei (Vorschaltseiten)", seen)
+        Assert.Equal({"1990-03-05 00:00|Regen in der Stadt"}, Rows("Ereignis", "select T43_Datum, T43_BeschreibungNeu from T43_Kalendertag"))
+    End Sub
+
+    <Fact>
+    Public Sub EventEditor_CreatesEditsAndDeletes_WithParticipantsAndChapters()
+        Dim seen = Run("Ereignis")
+        Assert.DoesNotContain(seen, Function(l) l.StartsWith("J13 ERR"))
+        Assert.Equal({"Treffen am Hafen|3|1990-03-05 14:00|1990-03-07 14:30|0", "Training|1|1990-03-05 10:00|1990-03-05 10:30|1"},
+                     Rows("Ereignis", "select T05_Beschreibung, T05_Dauer, T05_DatumVon, T05_DatumBis, T05_Filter from T05_Ereignis"))
+        Assert.Equal({"1|1", "1|2", "3|1"}, Rows("Ereignis", "select T48_Tabelle, T48_ReferenzID from T48_CrossRefEreignis where T48_EreignisRef = 1 order by 1, 2"))
+        Assert.Equal({"1990-03-12 10:00|1", "1990-03-19 10:00|1", "1990-03-26 10:00|1", "1990-04-02 10:00|1"},
+                     Rows("Ereignis", "select T06_Datum, T06_Filter from T06_Wiederholung where T06_EreignisRef = 2"))
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Möchtest Du das Ursprungs-Ereignis und ALLE Wiederholungen löschen"))
+        Assert.Contains("J13 AFTERDELETE True", seen)
+    End Sub
+
+    <Fact>
+    Public Sub Timeline_ListsTheParticipants_AndOpensTheirStorylineAndCard()
+        Dim seen = Run("Zeitstrahl")
+        Assert.Contains("J13 ZEITSTRAHL True Zeitstrahl des Kalenders 'Romanzeit'", seen)
+        Assert.Equal(2, seen.Count(Function(l) l = "J13 HANDLUNGSSTRANG True Handlungsstrang"))
+        Assert.Contains("J13 KARTE True Bert Klee", seen)
+    End Sub
+
+    ' daily, monthly, every 10 days ending after 3 dates; yearly without end up to the calendar's last year
+    <Fact>
+    Public Sub Series_FollowTheirInterval_AndEndAfterNDatesOrAtTheCalendarsEnd()
+        Run("Serien")
+        Assert.Equal({"1|3|1990-03-06,1990-03-07", "3|3|1990-04-05,1990-05-05", "4|-1|1991-03-05,1992-03-05,1993-03-05,1994-03-05,1995-03-05", "20|3|1990-03-15,1990-03-25"},
+                     Rows("Serien", "select T05_Interval, T05_LoopCount, group_concat(substr(T06_Datum, 1, 10)) from T05_Ereignis, T06_Wiederholung where T06_EreignisRef = T05_ID group by T05_ID"))
+    End Sub
+
+    ' stored as entered; the day view draws it from its start with the least height
+    <Fact>
+    Public Sub EventEndingBeforeItsStart_IsShownAsAShortBlock()
+        Assert.Contains("J13 BLOCK 15 16:00  -  15:30|Verkehrt", Run("Serien"))
+        Assert.Equal({"1990-03-05 16:00|1990-03-05 15:30"}, Rows("Serien", "select T05_DatumVon, T05_DatumBis from T05_Ereignis where T05_Beschreibung = 'Verkehrt'"))
+    End Sub
+End Class
