@@ -37,9 +37,7 @@ Module Driver
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
-        ' S1_TestJob names a module of the tests that then plays the user on the open desk (its Sub Run).
-        Dim job = Environment.GetEnvironmentVariable("S1_TestJob")
-        If job > "" Then Type.GetType(job).GetMethod("Run").Invoke(Nothing, {Seite1}) Else desk.Close()
+        desk.Close()
     End Sub
 
     Private Function Job() As Type

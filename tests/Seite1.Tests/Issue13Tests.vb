@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Diagnostics
 Imports Mono.Data.Sqlite
 
-' Issue 13's user, started by Driver.vb (S1_TestJob=Seite1.Tests.Issue13Jobs): on the open desk it creates a project,
+' Issue 13's user, started by Driver.vb (S1_DRIVER_JOB=Issue13Jobs): on the open desk it creates a project,
 ' two characters and a calendar, then does the plan S1_TestPlan names through the forms' controls and handlers, one
 ' step whenever no message box is open (Driver answers those), reports "J13 ..." lines and ends the program.
 Public Module Issue13Jobs
@@ -64,6 +64,11 @@ Public Module Issue13Jobs
             Environment.Exit(0)
         End Sub)
         Steps.Start()
+        ' The steps run on the program's own message loop until END ends the process.
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
     End Sub
 
     ' a weekly series from the day view's context item, the first event made multi-day from its block, the series
@@ -161,21 +166,21 @@ Public Module Issue13Jobs
         Click(Find(Frm("Form_Jahresübersicht"), Function(x) New Date(1990, 3, d).Equals(x.Tag)))
     End Sub
 
-    Function Hour(h As Integer) As Control
+    Private Function Hour(h As Integer) As Control
         Return CType(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Control).Controls("ZR" & h)
     End Function
 
     ' the day view's event block whose text holds text
-    Function Block(text As String) As Control
+    Private Function Block(text As String) As Control
         Return Find(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Function(x) TypeOf x Is Label AndAlso x.Text.Contains(text))
     End Function
 
     ' the year overview's tooltip (its event marks) on a day
-    Function Tip(day As Date) As String
+    Private Function Tip(day As Date) As String
         Return CType(C(Frm("Form_Jahresübersicht"), "tt_Kalender"), ToolTip).GetToolTip(Find(Frm("Form_Jahresübersicht"), Function(x) day.Equals(x.Tag))).Replace(vbCrLf, "|")
     End Function
 
-    Function Find(root As Control, test As Func(Of Control, Boolean)) As Control
+    Private Function Find(root As Control, test As Func(Of Control, Boolean)) As Control
         For Each x As Control In root.Controls
             If test(x) Then Return x
             Dim inner = Find(x, test)
@@ -215,16 +220,16 @@ Public Module Issue13Jobs
         End Sub)
     End Sub
 
-    Function BoxOpen() As Boolean
+    Private Function BoxOpen() As Boolean
         Return Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
     End Function
 
-    Function Frm(name As String) As Form
+    Private Function Frm(name As String) As Form
         Dim forms = S1.GetType("Seite_1.My.MyProject").GetProperty("Forms", BF).GetValue(Nothing)
         Return forms.GetType().GetProperty(name, BF).GetValue(forms)
     End Function
 
-    Function C(owner As Object, name As String) As Object
+    Private Function C(owner As Object, name As String) As Object
         Return owner.GetType().GetProperty(name, BF).GetValue(owner)
     End Function
 
@@ -263,7 +268,7 @@ Public Class Issue13Tests
                     .UseShellExecute = False, .RedirectStandardOutput = True}
                 psi.EnvironmentVariables("S1_InstallPath") = Install(plan)
                 psi.EnvironmentVariables("MONO_IOMAP") = "all"
-                psi.EnvironmentVariables("S1_TestJob") = "Seite1.Tests.Issue13Jobs"
+                psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue13Jobs"
                 psi.EnvironmentVariables("S1_TestPlan") = plan
                 Using p = Process.Start(psi)
                     Dim output = p.StandardOutput.ReadToEndAsync()
