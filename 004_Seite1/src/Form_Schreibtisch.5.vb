@@ -134,6 +134,7 @@ Partial Public Class Form_Schreibtisch
         ' Priorities run from 0 (low) to 3 (very high). The colour and the saved value must use
         ' the same number.
         CurrentNotiz.Notiz_Prio = 3
+        AktTB.Tag = CurrentNotiz
         CurrState = CurrentNotiz.Notiz_Status
         Set_NotizPrioColor(AktTB, 3)
         Save_Notiz(3, CurrState, 0, 0)
@@ -146,6 +147,7 @@ Partial Public Class Form_Schreibtisch
 
         CurrentNotiz = AktTB.Tag
         CurrentNotiz.Notiz_Prio = 2
+        AktTB.Tag = CurrentNotiz
         CurrState = CurrentNotiz.Notiz_Status
         Set_NotizPrioColor(AktTB, 2)
         Save_Notiz(2, CurrState, 0, 0)
@@ -158,6 +160,7 @@ Partial Public Class Form_Schreibtisch
 
         CurrentNotiz = AktTB.Tag
         CurrentNotiz.Notiz_Prio = 1
+        AktTB.Tag = CurrentNotiz
         CurrState = CurrentNotiz.Notiz_Status
         Set_NotizPrioColor(AktTB, 1)
         Save_Notiz(1, CurrState, 0, 0)
@@ -171,6 +174,7 @@ Partial Public Class Form_Schreibtisch
         CurrentNotiz = AktTB.Tag
         CurrState = CurrentNotiz.Notiz_Status
         CurrentNotiz.Notiz_Prio = 0
+        AktTB.Tag = CurrentNotiz
         Set_NotizPrioColor(AktTB, 0)
         Save_Notiz(0, CurrState, 0, 0)
 

@@ -122,9 +122,9 @@ Module S1_Notizen
             Set_NotizPrioColor(HNotizText, NPrio)
         End With
         With HNotizText
+            .Multiline = True
             .Dock = DockStyle.Fill
             .BorderStyle = BorderStyle.None
-            .Multiline = True
             ' Font size and style come from row 1 of T00_System, read once for every note created.
             ' The style byte is cast straight to the FontStyle flags.
             DB_OpenForReading(False, False)
