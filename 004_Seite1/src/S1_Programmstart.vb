@@ -49,7 +49,7 @@ Module S1_Programmstart
                   MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Neue Programmversion") = MsgBoxResult.No Then Return False
 
         Try
-            Process.Start(BinPath & "Updater.exe", "SEITE1")
+            Process.Start(Path.GetFullPath(BinPath & "Updater.exe"), "SEITE1")
         Catch ex As Exception
             MsgBox("Der Updater konnte nicht gestartet werden:" & vbNewLine & ex.Message,
                    MsgBoxStyle.Exclamation, C_SYSTEM_ERROR)
