@@ -239,9 +239,9 @@ Public Class Issue12Tests
         File.Delete(pic)
         Assert.Contains("J12 SIDEBAR 100", seen)
         Assert.True(File.Exists(Install & "Userdata/Hintergrundbilder/" & Path.GetFileName(pic)))
-        ' the picture wins over the colour (kept as well): the desk is black behind it
-        Assert.Contains("J12 LOOK " & Color.Black.ToArgb() & "|True|1300x820", Run("LookAgain"))
         Assert.Equal({"1300|820|70|40|" & Color.FromArgb(59, 126, 154).ToArgb()}, Rows("select T00_DeskSizeX, T00_DeskSizeY, T00_DeskPosX, T00_DeskPosY, T00_DashBoardFarbe from T00_System"))
+        ' the picture wins over the colour: the desk is black behind it
+        Assert.Contains("J12 LOOK " & Color.Black.ToArgb() & "|True|1300x820", Run("LookAgain"))
     End Sub
 
     <Fact>
