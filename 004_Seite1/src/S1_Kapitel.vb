@@ -765,7 +765,7 @@ Module S1_Kapitel
                 End If
                 .Tab_Kapitel.TabPages.Add(s)
 
-                TE = Create_Editor((.Tab_Kapitel.TabPages(i1)), KapID, KapNr2(i1), s, KapVersion2(i1), KapFertig2(i1), Worte)
+                TE = Create_Editor(.Tab_Kapitel.TabPages(i1), KapID, KapNr2(i1), s, KapVersion2(i1), KapFertig2(i1), Worte)
 
                 If Not IsNothing(TE) Then
                     sect = TE.Sections.GetItem

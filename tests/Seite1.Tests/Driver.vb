@@ -32,15 +32,13 @@ Module Driver
         If desk Is Nothing OrElse Not desk.Visible OrElse Reported OrElse boxes.Length > 0 Then Return
 
         Reported = True
+        ' A job's Run that returns True goes on by itself on the open desk.
         Dim run = Job()?.GetMethod("Run")
-        If run IsNot Nothing Then run.Invoke(Nothing, If(run.GetParameters().Length = 1, {Seite1}, Nothing))
+        Dim goesOn = run IsNot Nothing AndAlso True.Equals(run.Invoke(Nothing, If(run.GetParameters().Length = 1, {Seite1}, Nothing)))
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
-        ' A test's own job (S1_TestJob: a Module of this project with a Sub Run) works at the desk first.
-        Dim job = Environment.GetEnvironmentVariable("S1_TestJob")
-        If job > "" Then GetType(Driver).Assembly.GetType("Seite1.Tests." & job).GetMethod("Run").Invoke(Nothing, Nothing)
-        desk.Close()
+        If Not goesOn Then desk.Close()
     End Sub
 
     Private Function Job() As Type

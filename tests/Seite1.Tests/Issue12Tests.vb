@@ -3,7 +3,7 @@ Imports System.Drawing
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' Issue 12's user at the desk (Driver.vb calls Run with S1_TestJob=Issue12Jobs; S1_Issue12Plan names the plan):
+' Issue 12's user at the desk (Driver.vb calls Run with S1_DRIVER_JOB=Issue12Jobs; S1_Issue12Plan names the plan):
 ' it works through the desk's own menu items, handlers and modules and reports "J12 ..." lines.
 Public Module Issue12Jobs
     Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
@@ -166,7 +166,7 @@ Public Class Issue12Tests
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("S1_ServerPath") = "127.0.0.1"
         psi.EnvironmentVariables("S1_ServerPort") = "1"
-        psi.EnvironmentVariables("S1_TestJob") = If(plan = "", "", "Issue12Jobs")
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = If(plan = "", "", "Issue12Jobs")
         psi.EnvironmentVariables("S1_Issue12Plan") = plan
         For Each kv In If(env, New Dictionary(Of String, String))
             psi.EnvironmentVariables(kv.Key) = kv.Value

@@ -12,7 +12,7 @@ Public Module Issue13Jobs
     Private S1 As Assembly
     Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
-    Public Sub Run(seite1 As Assembly)
+    Public Function Run(seite1 As Assembly) As Boolean
         S1 = seite1
         Dim desk = Frm("Form_Schreibtisch")
         ' "0" is the desk's "no project, no calendar", which the code tests for; its designer leaves both boxes empty.
@@ -64,12 +64,8 @@ Public Module Issue13Jobs
             Environment.Exit(0)
         End Sub)
         Steps.Start()
-        ' The steps run on the program's own message loop until END ends the process.
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
+        Return True
+    End Function
 
     ' a weekly series from the day view's context item, the first event made multi-day from its block, the series
     ' deleted through the context item on one of its dates
