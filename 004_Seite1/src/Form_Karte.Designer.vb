@@ -374,7 +374,6 @@ Partial Class Form_Karte
         'TabPage1
         '
         Me.TabPage1.BackColor = System.Drawing.Color.DarkGray
-        Me.TabPage1.ImageKey = "(Keine)"
         Me.TabPage1.Location = New System.Drawing.Point(4, 27)
         Me.TabPage1.Margin = New System.Windows.Forms.Padding(0)
         Me.TabPage1.Name = "TabPage1"

@@ -778,7 +778,7 @@ Public Class Form_Plotmaker
         SpaltenCount = BGHScroll.Controls.Count
         ' Trial limit. Controls.Count also counts hidden, deleted columns, so they use up the
         ' limit of 10.
-        If ProgramCategory = 0 And SpaltenCount = 10 Then
+        If ProgramCategory = 0 And SpaltenCount >= 10 Then
             MsgBox("Mehr als 10 Plot-Spalten sind mit der Testversion nicht möglich!", vbInformation + vbOKOnly, " + INFORMATION + ")
             Exit Sub
         Else

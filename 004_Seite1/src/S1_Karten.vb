@@ -301,6 +301,7 @@ Module S1_Karten
             AddHandler MMPanel.MouseDown, AddressOf Form_Karte.Handle_MMPanel_MouseDown
             AddHandler MMPanel.MouseUp, AddressOf Form_Karte.Handle_MMPanel_MouseUp
             AddHandler MMPanel.MouseMove, AddressOf Form_Karte.Handle_MMPanel_MouseMove
+            AddHandler MMPanel.MouseLeave, AddressOf Form_Karte.Handle_MMPanel_MouseLeave
             AddHandler MMPanel.Paint, AddressOf Form_Karte.MapMarkerPanel_Paint
 
         End With
@@ -703,8 +704,9 @@ Module S1_Karten
                 ReDim Karte.MapMarkers(0)       'Array mit einem Element erzeugen
                 ReDim Karte.MapLines(0)
                 Karte.Changed = False
-                ' Image.FromFile keeps the file open until the image is disposed.
-                Karte.Map = Image.FromFile(KartenPath & Karte.Filename)
+                ' The image is read through a managed file stream, which also finds the install folder's
+                ' "\" paths under Mono (the drawing library would take them literally).
+                Karte.Map = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(KartenPath & Karte.Filename)))
                 Karte.MapOfsX = 0
                 Karte.MapOfsY = 0
 
@@ -888,7 +890,9 @@ Module S1_Karten
                     ID = Create_KartenRec("", Form_Schreibtisch.t_PRJ_ID.Text, "", "", "")
                     Karte.ID = ID
                     Karte.Filename = ID.ToString("00000_") & Clean_Filename(Get_FilenameFromPath(Karte.Filename))
-                    Karte.Map.Save(KartenPath & Karte.Filename, Drawing.Imaging.ImageFormat.Png)
+                    Using MapFile As New IO.FileStream(KartenPath & Karte.Filename, IO.FileMode.Create)
+                        Karte.Map.Save(MapFile, Drawing.Imaging.ImageFormat.Png)
+                    End Using
                 Else
                     ' Existing maps store only the file name; Load_Karten adds KartenPath.
                     Karte.Filename = Get_FilenameFromPath(Karte.Filename)
@@ -991,6 +995,7 @@ Module S1_Karten
 
                                 If MM.MapMarker_ID = 0 Then     'nur neu Anzulegende eintragen
                                     MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left, MM.MapMarkerPanel.Top, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb)
+                                    Karte.MapMarkers(mli) = MM
                                 End If
 
                             Else
@@ -1086,6 +1091,7 @@ Module S1_Karten
                                     MLP = ML.MapLinePoints(mlpi)
                                     Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
                                 Next
+                                Karte.MapLines(lli) = ML
                             End If
                         Next
                     End If

@@ -842,6 +842,7 @@ Module S1_Plotmaker
 
             ' BEIDE EVENTS NUTZEN UM DEN SCROLL TRICK NOCH BESSER HINZUKRIEGEN! MouseEnter          MouseWheel
             AddHandler .MouseDown, AddressOf Form_Plotmaker.Handle_ScrollPanel_MouseDown
+            AddHandler .Paint, AddressOf Form_Plotmaker.Handle_ScrollPanel_Paint
 
             ' Suppress scroll errors...
             ScrollPanel_Filter = New BRINENEX_Tools.Forms.ScrollPanelMessageFilter(Dyn_Karten_Scollpanel)
@@ -926,6 +927,7 @@ Module S1_Plotmaker
             AddHandler .MouseUp, AddressOf Form_Plotmaker.Handle_KartenTitel_MouseUp
             AddHandler .MouseLeave, AddressOf Form_Plotmaker.Handle_KartenTitel_MouseLeave
             AddHandler .LostFocus, AddressOf Form_Plotmaker.Handle_Karte_LostFocus
+            AddHandler .LostFocus, AddressOf Form_Plotmaker.Handle_KartenTitel_LostFocus
 
         End With
 
@@ -955,6 +957,7 @@ Module S1_Plotmaker
 
             AddHandler .TextChanged, AddressOf Form_Plotmaker.Handle_Karte_TextChanged
             AddHandler .MouseUp, AddressOf Form_Plotmaker.Handle_Karte_MouseUp
+            AddHandler .MouseLeave, AddressOf Form_Plotmaker.Handle_Karte_MouseLeave
 
         End With
         Create_PlotKarte = DynKarte
