@@ -1329,7 +1329,6 @@ Public Class Form_Karte
         '############################################################################
         Dim MyKarte As ty_Karte
 
-        MyKarte = CType(tab_Karten.TabPages(tab_Karten.SelectedIndex).Tag, ty_Karte)
         If CByte(btn_Save_Karte.Tag) = 1 Then
             If MsgBox("Du hast die Daten mindestens eines Plans verändert. " &
                  "Sollen diese Änderungen gespeichert werden ?",

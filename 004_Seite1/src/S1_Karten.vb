@@ -1091,7 +1091,6 @@ Module S1_Karten
                                     MLP = ML.MapLinePoints(mlpi)
                                     Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
                                 Next
-                                Karte.MapLines(lli) = ML
                             End If
                         Next
                     End If

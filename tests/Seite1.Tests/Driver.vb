@@ -32,6 +32,9 @@ Module Driver
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
+        ' A test's own job (S1_TestJob: a Module of this project with a Sub Run) works at the desk first.
+        Dim job = Environment.GetEnvironmentVariable("S1_TestJob")
+        If job > "" Then GetType(Driver).Assembly.GetType("Seite1.Tests." & job).GetMethod("Run").Invoke(Nothing, Nothing)
         desk.Close()
     End Sub
 End Module
