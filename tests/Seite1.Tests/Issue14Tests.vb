@@ -193,19 +193,16 @@ Public Class Issue14Tests
     Private Function RunJob(job As String) As String()
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables("S1_InstallPath") = Install
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        psi.EnvironmentVariables("S1_TestJob") = "Issue14Jobs"
-        psi.EnvironmentVariables("S1_Issue14") = job
+        For Each v In {"S1_InstallPath=" & Install, "MONO_IOMAP=all", "S1_TestJob=Issue14Jobs", "S1_Issue14=" & job, "S1_Issue14Map=" & Install & "Insel.png"}
+            psi.EnvironmentVariables(v.Split("="c)(0)) = v.Substring(v.IndexOf("="c) + 1)
+        Next
         ' the graphics the Updater brings, and the user's map picture
         Directory.CreateDirectory(Install & "System/Graphics")
-        Dim map = Install & "Insel.png"
-        For Each f In {"System/Graphics/Parkplatz.png", "System/Graphics/Anfasser.png", "System/Graphics/Logo_komplett_trans.png", "Insel.png"}
+        For Each f In {"Parkplatz", "Anfasser", "Logo_komplett_trans", "../../Insel"}
             Using b As New Bitmap(400, 300)
-                b.Save(Install & f)
+                b.Save(Install & "System/Graphics/" & f & ".png")
             End Using
         Next
-        psi.EnvironmentVariables("S1_Issue14Map") = map
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEndAsync()
             If Not p.WaitForExit(180000) Then p.Kill()
