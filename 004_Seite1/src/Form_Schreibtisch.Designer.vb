@@ -846,6 +846,7 @@ Partial Class Form_Schreibtisch
         Me.t_PRJ_ID.Name = "t_PRJ_ID"
         Me.t_PRJ_ID.Size = New System.Drawing.Size(72, 27)
         Me.t_PRJ_ID.TabIndex = 115
+        Me.t_PRJ_ID.Text = "0"
         Me.t_PRJ_ID.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'cm_Notiz

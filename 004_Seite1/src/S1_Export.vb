@@ -561,6 +561,7 @@ Module S1_Export
         With Form_Export
             If .rb_PlainText.Checked Then
                 ExpDateiName = .t_Exportdatei.Text & ".txt"
+                System.IO.File.WriteAllText(ExpDateiName, .txc_Export.Text)
             End If
             If .rb_Word.Checked Then
                 ExpDateiName = .t_Exportdatei.Text & ".doc"
@@ -625,7 +626,36 @@ Module S1_Export
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes the e-book package file (OPF) next to the export file: title, author and one entry
+    ''' per chapter, in chapter order, for the HTML files that ManuskriptExportieren then writes
+    ''' into HTML-Temp.
+    ''' </summary>
     Public Sub Create_OPF_File()
+        Dim F_KapTitel As String = ""
+
+        Using TF As New System.IO.StreamWriter(Form_Export.t_Exportdatei.Text & ".opf", False, New System.Text.UTF8Encoding(False))
+            TF.WriteLine("<?xml version=""1.0"" encoding=""UTF-8""?>")
+            TF.WriteLine("<package xmlns=""http://www.idpf.org/2007/opf"" version=""2.0"" unique-identifier=""BookId"">")
+            TF.WriteLine("  <metadata xmlns:dc=""http://purl.org/dc/elements/1.1/"">")
+            TF.WriteLine("    <dc:title>" & System.Security.SecurityElement.Escape(Get_ProjektTitel()) & "</dc:title>")
+            TF.WriteLine("    <dc:creator>" & System.Security.SecurityElement.Escape(Form_Export.t_Autor.Text) & "</dc:creator>")
+            TF.WriteLine("    <dc:language>de</dc:language>")
+            TF.WriteLine("    <dc:identifier id=""BookId"">Seite-1-Projekt-" & Form_Schreibtisch.t_PRJ_ID.Text & "</dc:identifier>")
+            TF.WriteLine("  </metadata>")
+            TF.WriteLine("  <manifest>")
+            For Ix As Integer = 0 To UBound(KapitelInfo)
+                F_KapTitel = KapitelInfo(Ix).KL_Titel.Replace(" ", "_")
+                TF.WriteLine("    <item id=""kap" & Ix.ToString & """ href=""HTML-Temp/" & System.Security.SecurityElement.Escape(F_KapTitel) & ".html"" media-type=""application/xhtml+xml""/>")
+            Next
+            TF.WriteLine("  </manifest>")
+            TF.WriteLine("  <spine>")
+            For Ix As Integer = 0 To UBound(KapitelInfo)
+                TF.WriteLine("    <itemref idref=""kap" & Ix.ToString & """/>")
+            Next
+            TF.WriteLine("  </spine>")
+            TF.WriteLine("</package>")
+        End Using
     End Sub
 
 

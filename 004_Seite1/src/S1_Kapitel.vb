@@ -663,8 +663,7 @@ Module S1_Kapitel
             .Height = 24
             .Width = 24
             .SizeMode = PictureBoxSizeMode.Zoom
-            .ImageLocation = GraphicsPath + "Update.png"
-            .Load()
+            Load_Icon(.Image, GraphicsPath + "Update.png")
             AddHandler .Click, AddressOf Form_Manuskript.UpdateWordcounter_Click
         End With
 
@@ -766,7 +765,7 @@ Module S1_Kapitel
                 End If
                 .Tab_Kapitel.TabPages.Add(s)
 
-                TE = Create_Editor(.Tab_Kapitel.TabPages(i1), KapID, KapNr2(i1), s, KapVersion2(i1), KapFertig2(i1), Worte)
+                TE = Create_Editor((.Tab_Kapitel.TabPages(i1)), KapID, KapNr2(i1), s, KapVersion2(i1), KapFertig2(i1), Worte)
 
                 If Not IsNothing(TE) Then
                     sect = TE.Sections.GetItem

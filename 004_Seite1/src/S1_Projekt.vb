@@ -1230,7 +1230,10 @@ Module S1_Projekt
     End Sub
 
     Public Sub CalculateMonatsziel()
-
+        ' Das Monatsziel gilt für 30 Tage (wie die 30-Tage-Anzeige im Schreibtisch): Wochenziel / 7 * 30
+        With Form_Projekt
+            .t_Monatsziel.Text = CInt(Val(.t_Wochenziel.Text) * 30 / 7).ToString
+        End With
     End Sub
     Public Sub Zählwerk_anzeigen()
 

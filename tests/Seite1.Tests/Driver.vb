@@ -32,6 +32,8 @@ Module Driver
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
-        desk.Close()
+        ' S1_TestJob names a module of the tests that then plays the user on the open desk (its Sub Run).
+        Dim job = Environment.GetEnvironmentVariable("S1_TestJob")
+        If job > "" Then Type.GetType(job).GetMethod("Run").Invoke(Nothing, {Seite1}) Else desk.Close()
     End Sub
 End Module
