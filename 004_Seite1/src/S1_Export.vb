@@ -579,7 +579,7 @@ Module S1_Export
                 ExpDateiName = .t_Exportdatei.Text & ".pdf"
                 .txc_Export.Save(ExpDateiName, NorvoZo.StreamType.AdobePDF)
             End If
-            ' HTML-Temp is deleted with its contents and recreated on each run. Every KapitelInfo
+            ' HTML-Temp is deleted with its contents and recreated on each run. Every exported KapitelInfo
             ' entry from 0 up is then saved as its own HTML file, named after its title with
             ' spaces as underscores, so equal titles write the same file.
             If .rb_ebook.Checked Then
@@ -591,6 +591,8 @@ Module S1_Export
                 End If
                 TempdirInfo.Create()
                 For Ix As Integer = 0 To UBound(KapitelInfo)
+                    ' Chapters left out of the export have no title and no text range.
+                    If KapitelInfo(Ix).KL_Counter = 0 Then Continue For
                     F_KapTitel = KapitelInfo(Ix).KL_Titel.Replace(" ", "_")
                     ExpDateiName = ExportDir & "\" & F_KapTitel & ".html"
                     ' Ranges are the positions recorded when the preview was built. Text edited in
@@ -645,12 +647,14 @@ Module S1_Export
             TF.WriteLine("  </metadata>")
             TF.WriteLine("  <manifest>")
             For Ix As Integer = 0 To UBound(KapitelInfo)
+                If KapitelInfo(Ix).KL_Counter = 0 Then Continue For
                 F_KapTitel = KapitelInfo(Ix).KL_Titel.Replace(" ", "_")
                 TF.WriteLine("    <item id=""kap" & Ix.ToString & """ href=""HTML-Temp/" & System.Security.SecurityElement.Escape(F_KapTitel) & ".html"" media-type=""application/xhtml+xml""/>")
             Next
             TF.WriteLine("  </manifest>")
             TF.WriteLine("  <spine>")
             For Ix As Integer = 0 To UBound(KapitelInfo)
+                If KapitelInfo(Ix).KL_Counter = 0 Then Continue For
                 TF.WriteLine("    <itemref idref=""kap" & Ix.ToString & """/>")
             Next
             TF.WriteLine("  </spine>")

@@ -18,27 +18,27 @@ Public Module Issue17Jobs
         Act("Form_Schreibtisch", Sub() Raise(C(Frm("Form_Schreibtisch"), "pic_New_Projekt"), "OnClick", EventArgs.Empty))
         Act("Form_NeuesProjekt", Sub()
                                      C(Frm("Form_NeuesProjekt"), "t_Projekttitel").Text = "Der Roman"
-                                     C(Frm("Form_NeuesProjekt"), "btn_SaveNewProjekt").PerformClick()
+                                     Click("Form_NeuesProjekt", "btn_SaveNewProjekt")
                                  End Sub)
         Act("Form_Schreibtisch", Sub() Raise(C(Frm("Form_Schreibtisch"), "pic_Open_Projekt"), "OnClick", EventArgs.Empty))
         Act("Form_Projektauswahl", Sub()
                                        Raise(C(Frm("Form_Projektauswahl"), "dgv_Projektliste"), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-                                       C(Frm("Form_Projektauswahl"), "btn_OK").PerformClick()
+                                       Click("Form_Projektauswahl", "btn_OK")
                                    End Sub)
         For Each titel In {"Der Anfang", "Die Mitte", "Das Ende"}
-            Act("Form_Kapitelmanager", Sub() C(Frm("Form_Kapitelmanager"), "btn_New_Kapitel").PerformClick())
+            Act("Form_Kapitelmanager|!Form_Kapitel", Sub() Click("Form_Kapitelmanager", "btn_New_Kapitel"))
             Act("Form_Kapitel", Sub()
                                     C(Frm("Form_Kapitel"), "t_KapitelTitel").Text = titel
-                                    C(Frm("Form_Kapitel"), "btn_Save_KapitelData").PerformClick()
+                                    Click("Form_Kapitel", "btn_Save_KapitelData")
                                 End Sub)
         Next
         ' open chapters 1-3 in the manuscript editor and type a text into each
-        Act("Form_Kapitelmanager", Sub()
+        Act("Form_Kapitelmanager|!Form_Kapitel", Sub()
                                        Dim grid As DataGridView = C(Frm("Form_Kapitelmanager"), "dgv_Kapitelliste")
                                        grid.ClearSelection()
                                        For r = 1 To 3 : grid.Rows(r).Selected = True : Next
                                        Raise(grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(2, 3, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-                                       C(Frm("Form_Kapitelmanager"), "btn_Open_Kapitel").PerformClick()
+                                       Click("Form_Kapitelmanager", "btn_Open_Kapitel")
                                    End Sub)
         For k = 0 To 2
             Dim kap = k
@@ -51,7 +51,7 @@ Public Module Issue17Jobs
                                        C(te, "Selection").Text = "Absatz zwei von Kapitel " & (kap + 1) & "."
                                    End Sub)
         Next
-        Act("Form_Manuskript", Sub() C(Frm("Form_Manuskript"), "tsbtn_Save").PerformClick())
+        Act("Form_Manuskript", Sub() Click("Form_Manuskript", "tsbtn_Save"))
         GetType(Issue17Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
         Act("", Sub()
                     Say("END")
@@ -63,7 +63,7 @@ Public Module Issue17Jobs
 
     ' Skriptmanager: margins, mirroring, chevrons, centred title, weekly goal; applied to the chapters.
     Public Sub Skript()
-        Act("Form_Manuskript", Sub() C(Frm("Form_Manuskript"), "bty_Projektmanager").PerformClick())
+        Act("Form_Manuskript", Sub() Click("Form_Manuskript", "bty_Projektmanager"))
         Act("Form_Projekt", Sub()
                                 Dim f = Frm("Form_Projekt")
                                 C(f, "nud_links").Value = 35D
@@ -73,7 +73,7 @@ Public Module Issue17Jobs
                                 C(f, "t_Wochenziel").Text = "7000"
                                 Say("MONAT " & C(f, "t_Monatsziel").Text)
                                 Shot("skript")
-                                C(f, "btn_ExecuteChanges").PerformClick()
+                                Click("Form_Projekt", "btn_ExecuteChanges")
                             End Sub)
         Act("Form_Manuskript", Sub()
                                    Dim tabs As TabControl = C(Frm("Form_Manuskript"), "Tab_Kapitel")
@@ -87,15 +87,16 @@ Public Module Issue17Jobs
         Act("Form_Schreibtisch", Sub() Raise(C(Frm("Form_Schreibtisch"), "btx_Manuskript"), "OnClick", EventArgs.Empty))
         Act("Form_Kapitelmanager", Sub()
                                        Dim grid As DataGridView = C(Frm("Form_Kapitelmanager"), "dgv_Kapitelliste")
-                                       Raise(grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(8, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-                                       Raise(grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(8, 2, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-                                       C(Frm("Form_Kapitelmanager"), "btn_Export").PerformClick()
+                                       For Each r In {0, 1, 3}
+                                           Raise(grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(8, r, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+                                       Next
+                                       Click("Form_Kapitelmanager", "btn_Export")
                                    End Sub)
         Act("Form_Export", Sub()
                                Dim f = Frm("Form_Export")
                                C(f, "ch_Autor").Checked = True
                                C(f, "t_Autor").Text = "Erika Muster"
-                               C(f, "btn_Vorschau").PerformClick()
+                               Click("Form_Export", "btn_Vorschau")
                                Say("FILE " & C(f, "t_Exportdatei").Text)
                                Shot("vorschau")
                            End Sub)
@@ -103,7 +104,7 @@ Public Module Issue17Jobs
             Dim name = rb
             Act("Form_Export", Sub()
                                    C(Frm("Form_Export"), name).Checked = True
-                                   C(Frm("Form_Export"), "btn_Exportieren").PerformClick()
+                                   Click("Form_Export", "btn_Exportieren")
                                End Sub)
         Next
     End Sub
@@ -111,7 +112,7 @@ Public Module Issue17Jobs
     ' Print: the preview goes to the default printer through the print dialog's OK.
     Public Sub Drucken()
         Export()
-        Act("Form_Export", Sub() C(Frm("Form_Export"), "btn_Print").PerformClick())
+        Act("Form_Export", Sub() Click("Form_Export", "btn_Print"))
     End Sub
 
     Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
@@ -126,7 +127,9 @@ Public Module Issue17Jobs
         If Todo.Count = 0 Then Return
         ' a step waits for the window it works in; it is posted, not run here: a step that opens a modal
         ' dialog must not hold up the next ticks
-        If Todo.Peek().Key > "" AndAlso Not Frm(Todo.Peek().Key).Visible Then Return
+        For Each w In Todo.Peek().Key.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries)
+            If w.StartsWith("!") = Frm(w.TrimStart("!"c)).Visible Then Return
+        Next
         Dim stp = Todo.Dequeue().Value
         Frm("Form_Schreibtisch").BeginInvoke(New MethodInvoker(Sub()
                                                                    Try
@@ -137,9 +140,14 @@ Public Module Issue17Jobs
                                                                End Sub))
     End Sub
 
-    ' queues a step that runs once the window named is shown
+    ' queues a step that runs once the windows named are shown ("!" before a name: hidden)
     Private Sub Act(form As String, stp As Action)
         Todo.Enqueue(New KeyValuePair(Of String, Action)(form, stp))
+    End Sub
+
+    Private Sub Click(form As String, button As String)
+        Dim o = C(Frm(form), button)
+        If TypeOf o Is ToolStripItem Then CType(o, ToolStripItem).PerformClick() Else CType(o, Button).PerformClick()
     End Sub
 
     Private Function Editor(page As TabPage) As Control

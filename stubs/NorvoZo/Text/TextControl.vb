@@ -186,7 +186,14 @@ Namespace NorvoZo
         Friend Function AddSection(kind As SectionBreakKind, pos As Integer) As Boolean
             pos = Math.Max(0, Math.Min(pos, Model.Length))
             For Each s In SectionList
-                If s.StartPos = pos Then Return False
+                If s.StartPos = pos AndAlso pos < Model.Length Then Return False
+                If s.StartPos = pos Then
+                    ' at the end of the text the break takes a place of its own (an empty paragraph), so an
+                    ' empty section (an empty title page) still gets its page and the new section follows it
+                    Model.Replace(pos, 0, vbLf, Model.FormatAt(pos))
+                    pos += 1
+                    Exit For
+                End If
             Next
             Dim ns As New Section(Me, pos) With {.BreakKind = kind}
             Dim prev = SectionAt(pos)
