@@ -83,7 +83,13 @@ Public Module Issue17Jobs
 
     ' Export manager: all chapters but "Die Mitte" (unticked in the chapter manager), preview, then each format.
     Public Sub Export()
-        Act("Form_Manuskript", Sub() Frm("Form_Manuskript").Close())
+        ' quotation marks of the project: low-high, saved with the script manager's OK
+        Act("Form_Manuskript", Sub() Click("Form_Manuskript", "bty_Projektmanager"))
+        Act("Form_Projekt", Sub()
+                                C(Frm("Form_Projekt"), "rb_ObenUnten").Checked = True
+                                Click("Form_Projekt", "btn_OK_Projekt")
+                            End Sub)
+        Act("Form_Manuskript|!Form_Projekt", Sub() Frm("Form_Manuskript").Close())
         Act("Form_Schreibtisch", Sub() Raise(C(Frm("Form_Schreibtisch"), "btx_Manuskript"), "OnClick", EventArgs.Empty))
         Act("Form_Kapitelmanager", Sub()
                                        Dim grid As DataGridView = C(Frm("Form_Kapitelmanager"), "dgv_Kapitelliste")
@@ -118,10 +124,13 @@ Public Module Issue17Jobs
     Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
         Dim open = Application.OpenForms.Cast(Of Form)().ToArray()
         If open.Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible) Then Return
-        Dim pd = open.FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "PrintDialogForm")
+        ' the print dialog (Mono: a CommonDialog form titled "Print"): its OK button
+        Dim pd = open.FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
         If pd IsNot Nothing Then
             Shot("druckdialog")
-            pd.AcceptButton.PerformClick()
+            Dim ok = Buttons(pd).First(Function(b) b.Text = "OK" OrElse b.Text = "Print")
+            Say("PRINT " & ok.Text)
+            ok.PerformClick()
             Return
         End If
         If Todo.Count = 0 Then Return
@@ -149,6 +158,10 @@ Public Module Issue17Jobs
         Dim o = C(Frm(form), button)
         If TypeOf o Is ToolStripItem Then CType(o, ToolStripItem).PerformClick() Else CType(o, Button).PerformClick()
     End Sub
+
+    Private Function Buttons(c As Control) As IEnumerable(Of Button)
+        Return c.Controls.OfType(Of Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(Function(x) Buttons(x)))
+    End Function
 
     Private Function Editor(page As TabPage) As Control
         Return page.Controls.Cast(Of Control)().First(Function(x) x.Name.StartsWith("Texteditor"))
@@ -178,3 +191,104 @@ Public Module Issue17Jobs
         Process.Start("import", "-window root " & dir & "issue17-" & name & ".png").WaitForExit()
     End Sub
 End Module
+
+' Issue 17's jobs from the program's start: the script manager, the export manager, printing.
+Public Class Issue17Tests
+    Implements IDisposable
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i17-" & Guid.NewGuid().ToString("N")) & "/"
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Install, True)
+    End Sub
+
+    Private Function RunJob(plan As String) As String()
+        Directory.CreateDirectory(Install & "System/Bin/HyphenationLists")
+        File.Copy("/usr/share/hyphen/hyph_de_DE.dic", Install & "System/Bin/HyphenationLists/hyph_de_DE.dic")
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("S1_InstallPath") = Install
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("S1_TestJob") = "Seite1.Tests.Issue17Jobs"
+        psi.EnvironmentVariables("S1_TestPlan") = plan
+        Using p = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            If Not p.WaitForExit(240000) Then p.Kill()
+            Dim seen = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.DoesNotContain(seen, Function(l) l.StartsWith("J17 ERR"))
+            Assert.True(seen.Contains("J17 END"), String.Join(vbLf, seen))
+            Return seen
+        End Using
+    End Function
+
+    Private Function Db(sql As String) As String
+        Using con As New SqliteConnection("Data Source=" & Install & "Userdata/Datenbank/Seite-1.ecc"), cmd As New SqliteCommand(sql, con)
+            con.Open()
+            Return cmd.ExecuteScalar().ToString()
+        End Using
+    End Function
+
+    Private Shared Function PdfText(file As String) As String
+        Using p = Process.Start(New ProcessStartInfo("pdftotext", """" & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return p.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+
+    ' Margins, mirroring, title alignment and chevrons are saved and applied to the open chapters
+    ' (straight quotes become » «); the monthly goal follows the weekly one (7000 / 7 * 30).
+    <Fact>
+    Public Sub ScriptManager_SavesAndAppliesToAllChapters()
+        Dim seen = RunJob("Skript")
+
+        Assert.Contains("J17 MONAT 30000", seen)
+        Assert.Contains("J17 TEXT1 Anna sagte: »Guten Morgen.« Der Tag begann.|Absatz zwei von Kapitel 1.", seen)
+        Assert.Equal("35", Db("Select T01_Rand_links from T01_Projekt"))
+        Assert.Equal("1", Db("Select T01_ReLi_spiegeln from T01_Projekt"))
+        Assert.Equal("2", Db("Select T01_Anfuehrungszeichen from T01_Projekt"))
+        Assert.Equal("1", Db("Select T01_HL_Align from T01_Projekt"))
+        Assert.Contains("\'bbGuten Morgen.\'ab", Db("Select T02_Text from T02_Kapitel where T02_Titel = 'Der Anfang'"))
+    End Sub
+
+    ' Chapters 0, 1 and 3 ticked for export ("Die Mitte" left out, which the check only asks about);
+    ' the project's low-high quotes turn the straight ones into low-high ones. Each written file holds the chapters.
+    <Fact>
+    Public Sub Export_WritesEachFormat_WithTheTickedChapters()
+        Dim seen = RunJob("Export")
+
+        Assert.Contains(seen, Function(l) l.Contains("Kapitel Nr. 2 wurde GAR NICHT ausgewählt"))
+        Assert.Equal(6, seen.Count(Function(l) l = "BOX Export abgeschlossen"))
+        Dim ex = Install & "Export/Der Roman"
+        Dim texts = {File.ReadAllText(ex & ".txt"), File.ReadAllText(ex & ".html"), File.ReadAllText(ex & ".rtf"), File.ReadAllText(ex & ".doc"), PdfText(ex & ".pdf"),
+                     File.ReadAllText(Install & "Export/HTML-Temp/Der_Anfang.html") & File.ReadAllText(Install & "Export/HTML-Temp/Das_Ende.html")}
+        For Each t In texts
+            Assert.Contains("Am Ende schlief", t)
+            Assert.Contains("Absatz zwei von Kapitel", t)
+            Assert.DoesNotContain("Bert lief", t)
+        Next
+        Assert.Contains("Anna sagte: " & ChrW(8222) & "Guten Morgen." & ChrW(8220) & " Der Tag begann.", texts(0))
+        Assert.Contains("\u8222\'84Guten Morgen.\u8220\'93", texts(2))
+        Assert.Contains("Erika Muster: ""Der", texts(4))
+        Assert.False(File.Exists(Install & "Export/HTML-Temp/Die_Mitte.html"))
+        Dim opf = File.ReadAllText(ex & ".opf")
+        Assert.Contains("<dc:title>Der Roman</dc:title>", opf)
+        Assert.Contains("<itemref idref=""kap1""/>" & vbCrLf & "    <itemref idref=""kap3""/>", opf.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf))
+    End Sub
+
+    ' Needs the CUPS queue FilePrinter (cups-pdf, default printer), which writes PDFs to ~/PDF.
+    <Fact>
+    Public Sub Print_ToTheFilePrinter()
+        Dim pdfs = New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
+        Dim since = Date.Now, text = ""
+        Assert.Contains("J17 PRINT OK", RunJob("Drucken"))
+        For i = 1 To 60
+            Threading.Thread.Sleep(500)
+            pdfs.Refresh()
+            For Each pdf In If(pdfs.Exists, pdfs.GetFiles().Where(Function(f) f.LastWriteTime > since), {})
+                text = PdfText(pdf.FullName)
+                If text.Contains("Am Ende schlief") Then Exit For
+            Next
+            If text.Contains("Am Ende schlief") Then Exit For
+        Next
+        Assert.Contains("Der Tag begann.", text)
+        Assert.Contains("Am Ende schlief", text)
+    End Sub
+End Class
