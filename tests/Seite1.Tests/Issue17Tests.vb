@@ -3,15 +3,16 @@ Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ' Issue 17's user (Driver.vb with S1_TestJob=Seite1.Tests.Issue17Jobs): on the open desk it creates a project
-' with three chapters through the forms (Neues Projekt, Projektauswahl, Kapitel-Manager, Manuskript-Direktor,
-' typing into each chapter's editor), then runs the plan S1_TestPlan names. Steps run while no message box is
-' open (Driver answers those with their first button). Lines "J17 ..." go to stdout; the program ends after them.
+' with three chapters (Neues Projekt, Projektauswahl, Kapitel-Manager, typing in the Manuskript-Direktor), then
+' runs the plan S1_TestPlan names. A step waits for its windows and for no open message box (Driver answers
+' those with their first button). Lines "J17 ..." go to stdout; the program ends after the last step.
 Public Module Issue17Jobs
     Private WithEvents Steps As New Timer With {.Interval = 150}
     Private ReadOnly Todo As New Queue(Of KeyValuePair(Of String, Action))
     Private S1 As Assembly
+    Private Pending As Boolean
     Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
-    Public ReadOnly Texte As String() = {"Anna sagte: ""Guten Morgen."" Der Tag begann.", "Bert lief durch den Wald.", "Am Ende schlief Anna ein."}
+    Private ReadOnly Texte As String() = {"Anna sagte: ""Guten Morgen."" Der Tag begann.", "Bert lief durch den Wald.", "Am Ende schlief Anna ein."}
 
     Public Sub Run(seite1 As Assembly)
         S1 = seite1
@@ -22,7 +23,7 @@ Public Module Issue17Jobs
                                  End Sub)
         Act("Form_Schreibtisch", Sub() Raise(C(Frm("Form_Schreibtisch"), "pic_Open_Projekt"), "OnClick", EventArgs.Empty))
         Act("Form_Projektauswahl", Sub()
-                                       Raise(C(Frm("Form_Projektauswahl"), "dgv_Projektliste"), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+                                       CellUp("Form_Projektauswahl", "dgv_Projektliste", 1, 0)
                                        Click("Form_Projektauswahl", "btn_OK")
                                    End Sub)
         For Each titel In {"Der Anfang", "Die Mitte", "Das Ende"}
@@ -32,21 +33,16 @@ Public Module Issue17Jobs
                                     Click("Form_Kapitel", "btn_Save_KapitelData")
                                 End Sub)
         Next
-        ' open chapters 1-3 in the manuscript editor and type a text into each
         Act("Form_Kapitelmanager|!Form_Kapitel", Sub()
-                                       Dim grid As DataGridView = C(Frm("Form_Kapitelmanager"), "dgv_Kapitelliste")
-                                       grid.ClearSelection()
-                                       For r = 1 To 3 : grid.Rows(r).Selected = True : Next
-                                       Raise(grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(2, 3, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-                                       Click("Form_Kapitelmanager", "btn_Open_Kapitel")
-                                   End Sub)
+                                                     Dim grid As DataGridView = C(Frm("Form_Kapitelmanager"), "dgv_Kapitelliste")
+                                                     For r = 1 To 3 : grid.Rows(r).Selected = True : Next
+                                                     CellUp("Form_Kapitelmanager", "dgv_Kapitelliste", 2, 3)
+                                                     Click("Form_Kapitelmanager", "btn_Open_Kapitel")
+                                                 End Sub)
         For k = 0 To 2
             Dim kap = k
             Act("Form_Manuskript", Sub()
-                                       Dim tabs As TabControl = C(Frm("Form_Manuskript"), "Tab_Kapitel")
-                                       tabs.SelectedIndex = kap
-                                       Dim te As Control = Editor(tabs.SelectedTab)
-                                       te.Focus()
+                                       Dim te = Editor(kap, True)
                                        C(te, "Selection").Text = Texte(kap) & vbCrLf
                                        C(te, "Selection").Text = "Absatz zwei von Kapitel " & (kap + 1) & "."
                                    End Sub)
@@ -55,13 +51,12 @@ Public Module Issue17Jobs
         GetType(Issue17Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
         Act("", Sub()
                     Say("END")
-                    Console.Out.Flush()
                     Environment.Exit(0)
                 End Sub)
         Steps.Start()
     End Sub
 
-    ' Skriptmanager: margins, mirroring, chevrons, centred title, weekly goal; applied to the chapters.
+    ' Skriptmanager: left margin, mirroring, chevrons, centred title, weekly goal; applied to the open chapters.
     Public Sub Skript()
         Act("Form_Manuskript", Sub() Click("Form_Manuskript", "bty_Projektmanager"))
         Act("Form_Projekt", Sub()
@@ -75,15 +70,11 @@ Public Module Issue17Jobs
                                 Shot("skript")
                                 Click("Form_Projekt", "btn_ExecuteChanges")
                             End Sub)
-        Act("Form_Manuskript", Sub()
-                                   Dim tabs As TabControl = C(Frm("Form_Manuskript"), "Tab_Kapitel")
-                                   Say("TEXT1 " & Editor(tabs.TabPages(0)).Text.Replace(vbCr, "").Replace(vbLf, "|"))
-                               End Sub)
+        Act("Form_Manuskript", Sub() Say("TEXT1 " & Editor(0, False).Text.Replace(vbCr, "").Replace(vbLf, "|")))
     End Sub
 
-    ' Export manager: all chapters but "Die Mitte" (unticked in the chapter manager), preview, then each format.
+    ' Export manager: low-high quotes saved for the project; chapters 0, 1, 3 ticked, preview, then each format.
     Public Sub Export()
-        ' quotation marks of the project: low-high, saved with the script manager's OK
         Act("Form_Manuskript", Sub() Click("Form_Manuskript", "bty_Projektmanager"))
         Act("Form_Projekt", Sub()
                                 C(Frm("Form_Projekt"), "rb_ObenUnten").Checked = True
@@ -92,18 +83,13 @@ Public Module Issue17Jobs
         Act("Form_Manuskript|!Form_Projekt", Sub() Frm("Form_Manuskript").Close())
         Act("Form_Schreibtisch", Sub() Raise(C(Frm("Form_Schreibtisch"), "btx_Manuskript"), "OnClick", EventArgs.Empty))
         Act("Form_Kapitelmanager", Sub()
-                                       Dim grid As DataGridView = C(Frm("Form_Kapitelmanager"), "dgv_Kapitelliste")
-                                       For Each r In {0, 1, 3}
-                                           Raise(grid, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(8, r, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-                                       Next
+                                       For Each r In {0, 1, 3} : CellUp("Form_Kapitelmanager", "dgv_Kapitelliste", 8, r) : Next
                                        Click("Form_Kapitelmanager", "btn_Export")
                                    End Sub)
         Act("Form_Export", Sub()
-                               Dim f = Frm("Form_Export")
-                               C(f, "ch_Autor").Checked = True
-                               C(f, "t_Autor").Text = "Erika Muster"
+                               C(Frm("Form_Export"), "ch_Autor").Checked = True
+                               C(Frm("Form_Export"), "t_Autor").Text = "Erika Muster"
                                Click("Form_Export", "btn_Vorschau")
-                               Say("FILE " & C(f, "t_Exportdatei").Text)
                                Shot("vorschau")
                            End Sub)
         For Each rb In {"rb_PlainText", "rb_PDF", "rb_HTML", "rb_RichText", "rb_Word", "rb_ebook"}
@@ -122,25 +108,26 @@ Public Module Issue17Jobs
     End Sub
 
     Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
-        Dim open = Application.OpenForms.Cast(Of Form)().ToArray()
-        If open.Any(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible) Then Return
-        ' the print dialog (Mono: a CommonDialog form titled "Print"): its OK button
-        Dim pd = open.FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
+        Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
+        If open.Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return
+        ' Mono's print dialog: a CommonDialog form; its OK button
+        Dim pd = open.FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
         If pd IsNot Nothing Then
             Shot("druckdialog")
-            Dim ok = Buttons(pd).First(Function(b) b.Text = "OK" OrElse b.Text = "Print")
+            Dim ok = Buttons(pd).First(Function(b) b.Text = "OK")
             Say("PRINT " & ok.Text)
             ok.PerformClick()
             Return
         End If
-        If Todo.Count = 0 Then Return
-        ' a step waits for the window it works in; it is posted, not run here: a step that opens a modal
-        ' dialog must not hold up the next ticks
+        If Todo.Count = 0 OrElse Pending Then Return
         For Each w In Todo.Peek().Key.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries)
             If w.StartsWith("!") = Frm(w.TrimStart("!"c)).Visible Then Return
         Next
+        ' posted, not run here: a step that opens a modal dialog must not hold up the next ticks
         Dim stp = Todo.Dequeue().Value
+        Pending = True
         Frm("Form_Schreibtisch").BeginInvoke(New MethodInvoker(Sub()
+                                                                   Pending = False
                                                                    Try
                                                                        stp()
                                                                    Catch ex As Exception
@@ -159,12 +146,21 @@ Public Module Issue17Jobs
         If TypeOf o Is ToolStripItem Then CType(o, ToolStripItem).PerformClick() Else CType(o, Button).PerformClick()
     End Sub
 
+    Private Sub CellUp(form As String, grid As String, col As Integer, row As Integer)
+        Raise(C(Frm(form), grid), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(col, row, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+    End Sub
+
     Private Function Buttons(c As Control) As IEnumerable(Of Button)
         Return c.Controls.OfType(Of Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(Function(x) Buttons(x)))
     End Function
 
-    Private Function Editor(page As TabPage) As Control
-        Return page.Controls.Cast(Of Control)().First(Function(x) x.Name.StartsWith("Texteditor"))
+    ' the text editor on the chapter tab (selected and focused, as a user clicks into it)
+    Private Function Editor(tab As Integer, focus As Boolean) As Control
+        Dim tabs As TabControl = C(Frm("Form_Manuskript"), "Tab_Kapitel")
+        If focus Then tabs.SelectedIndex = tab
+        Dim te = tabs.TabPages(tab).Controls.Cast(Of Control)().First(Function(x) x.Name.StartsWith("Texteditor"))
+        If focus Then te.Focus()
+        Return te
     End Function
 
     Private Function Frm(name As String) As Form
@@ -182,13 +178,13 @@ Public Module Issue17Jobs
 
     Private Sub Say(text As String)
         Console.WriteLine("J17 " & text)
+        Console.Out.Flush()
     End Sub
 
     Private Sub Shot(name As String)
-        Dim dir = Environment.GetEnvironmentVariable("S1_Shots")
-        If dir Is Nothing Then Return
+        If Environment.GetEnvironmentVariable("S1_Shots") Is Nothing Then Return
         Application.DoEvents()
-        Process.Start("import", "-window root " & dir & "issue17-" & name & ".png").WaitForExit()
+        Process.Start("import", "-window root " & Environment.GetEnvironmentVariable("S1_Shots") & "issue17-" & name & ".png").WaitForExit()
     End Sub
 End Module
 
