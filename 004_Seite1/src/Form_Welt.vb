@@ -3,7 +3,7 @@ Imports System.ComponentModel
 
 Public Class Form_Welt
     Public ZoomSteps As Int32 = 0, ZoomBorder As Single = 10
-    Private Sub Form_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Form_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         ChangeActiveWindow(e.KeyCode)
         If Microsoft.VisualBasic.Left(DirectCast(sender, Control).Name, 4) = "Form" Then
             If My.Computer.Keyboard.CtrlKeyDown = True Then
@@ -17,7 +17,7 @@ Public Class Form_Welt
         End If
     End Sub
 
-    Private Sub Form_Welt_Load(sender As Object, e As EventArgs)
+    Private Sub Form_Welt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         t_ArrIdx.Visible = AdminMode
         t_WE_ID.Visible = AdminMode
 
@@ -35,7 +35,7 @@ Public Class Form_Welt
 
     End Sub
 
-    Private Sub Form_Closing(sender As Object, e As CancelEventArgs)
+    Private Sub Form_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
 
         ' A Tag of 1 marks unsaved edits. DataChanged and Data_Changed set it, and the designer
         ' starts it at "0".
@@ -65,10 +65,10 @@ Public Class Form_Welt
         Me.Close()
     End Sub
 
-    Private Sub Form_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub Form_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
     End Sub
 
-    Private Sub Form_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Form_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = Chr(Keys.Escape) Then
             Me.Close()
         End If
@@ -82,7 +82,7 @@ Public Class Form_Welt
         End If
     End Sub
 
-    Private Sub Form_HelpRequested(ByVal sender As Object, ByVal hlpevent As HelpEventArgs)
+    Private Sub Form_HelpRequested(ByVal sender As Object, ByVal hlpevent As HelpEventArgs) Handles MyBase.HelpRequested
 
         ' GlobalHelp_ID is saved and restored around loading the help page, so opening help here
         ' leaves the caller's help ID unchanged.
@@ -135,11 +135,11 @@ Public Class Form_Welt
         Me.Hide()
     End Sub
 
-    Private Sub txc_Welttext_HypertextLinkClicked(sender As Object, e As NorvoZo.HypertextLinkEventArgs)
+    Private Sub txc_Welttext_HypertextLinkClicked(sender As Object, e As NorvoZo.HypertextLinkEventArgs) Handles txc_Welttext.HypertextLinkClicked
         Open_Website(e.HypertextLink.Target)
     End Sub
 
-    Private Sub DataChanged(sender As Object, e As EventArgs)
+    Private Sub DataChanged(sender As Object, e As EventArgs) Handles t_Bezeichnung.TextChanged, txc_Welttext.TextChanged
         btn_Save_Welt.Tag = 1
     End Sub
 
@@ -214,7 +214,7 @@ Public Class Form_Welt
 
     End Sub
 
-    Private Sub txc_Welttext_TextContextMenuOpening(sender As Object, e As NorvoZo.TextContextMenuEventArgs)
+    Private Sub txc_Welttext_TextContextMenuOpening(sender As Object, e As NorvoZo.TextContextMenuEventArgs) Handles txc_Welttext.TextContextMenuOpening
         CM_Active = True
 
         TextLen = Len(txc_Welttext.Text)

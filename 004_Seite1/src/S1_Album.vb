@@ -221,7 +221,6 @@ Module S1_Album
                         MsgBox("Mehr als 8 Bilder sind mit dieser Lizenz leider nicht möglich.", MsgBoxStyle.Information, " ! ! WARNUNG ! !")
                         GoTo LB_LetsGo
                     End If
-                    GoTo LB_LetsGo
             End Select
         Else
             Select Case ProgramCategory

@@ -8,8 +8,10 @@ Module Driver
     Private WithEvents Ticker As New Timer With {.Interval = 100}
     Private Seite1 As Assembly
     Private Reported As Boolean
+    Private Script As MethodInfo    ' a test's own user steps, named by the arguments "Type Method"; they close the desk
 
-    Sub Main()
+    Sub Main(args As String())
+        If args.Length = 2 Then Script = GetType(Driver).Assembly.GetType(args(0)).GetMethod(args(1))
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe")
         Seite1 = Assembly.LoadFrom(exe)
         Ticker.Start()
@@ -32,6 +34,6 @@ Module Driver
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
-        desk.Close()
+        If Script Is Nothing Then desk.Close() Else Script.Invoke(Nothing, Nothing)
     End Sub
 End Module

@@ -1,0 +1,152 @@
+Imports System.Diagnostics
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+' The user of the card jobs (issue 11): Driver starts one of its Subs at the desk ("mono Seite1.Tests.exe
+' Seite1.Tests.Issue11User Characters"). It does one step per tick of its own timer, so that a step can fill and close
+' the dialog an earlier step opened; Driver answers the message boxes with their first button. It reaches the
+' program's forms, controls and modules by name and prints "SEEN ..." lines.
+Public Module Issue11User
+    Private WithEvents Clock As New Timer With {.Interval = 150}
+    Private ReadOnly Steps As New Queue(Of Action)
+    Private ReadOnly S1 As Assembly = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe"))
+    Private Const Any = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+
+    Function F(name As String) As Form
+        Dim forms = S1.GetType("Seite_1.My.MyProject").GetProperty("Forms", Any).GetValue(Nothing)
+        Return forms.GetType().GetProperty(name, Any).GetValue(forms)
+    End Function
+
+    Function C(form As String, name As String) As Object
+        Dim f1 = F(form)
+        Return f1.GetType().GetProperty(name, Any).GetValue(f1)
+    End Function
+
+    Sub Click(form As String, name As String)
+        Dim ctl = C(form, name)
+        If TypeOf ctl Is Button Then ctl.PerformClick() Else ctl.GetType().GetMethod("OnClick", Any).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
+    Sub Type(form As String, name As String, text As String)
+        C(form, name).Text = text
+    End Sub
+
+    ' A left click on a grid row, as the grids' CellMouseUp handlers see it.
+    Sub ClickRow(form As String, grid As String, row As Integer, Optional handler As String = "OnCellMouseUp")
+        Dim g As DataGridView = C(form, grid)
+        g.ClearSelection()
+        g.Rows(row).Selected = True
+        Dim args As EventArgs = If(handler = "OnCellMouseUp",
+            New DataGridViewCellMouseEventArgs(1, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)),
+            New DataGridViewCellEventArgs(1, row))
+        g.GetType().GetMethod(handler, Any).Invoke(g, {args})
+    End Sub
+
+    Function Run(modul As String, method As String, ParamArray args As Object()) As Object
+        Return S1.GetType("Seite_1." & modul).GetMethod(method, Any).Invoke(Nothing, args)
+    End Function
+
+    Sub See(text As String)
+        Console.WriteLine("SEEN " & text)
+    End Sub
+
+    Sub SeeGrid(form As String, grid As String)
+        Dim g As DataGridView = C(form, grid)
+        See(grid & ": " & String.Join(";", g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value))))
+    End Sub
+
+    Sub SeeRows(sql As String)
+        Using con As New SqliteConnection("Data Source=" & Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Datenbank/Seite-1.ecc")
+            con.Open()
+            Using r = New SqliteCommand(sql, con).ExecuteReader()
+                While r.Read()
+                    See("ROW " & String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) r(i).ToString())))
+                End While
+            End Using
+        End Using
+    End Sub
+
+    Sub Shot(name As String)
+        If Environment.GetEnvironmentVariable("S1_SHOTS") Is Nothing Then Return
+        Application.DoEvents()
+        Process.Start("import", "-window root /tmp/issue11-" & name & ".png").WaitForExit()
+    End Sub
+
+    Sub Go(ParamArray actions As Action())
+        For Each a In actions : Steps.Enqueue(a) : Next
+    End Sub
+
+    Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
+        If Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+        If Steps.Count = 0 Then
+            Clock.Stop()
+            F("Form_Schreibtisch").Close()
+            Console.WriteLine("EXIT")
+            Environment.Exit(0)
+        End If
+        ' Mono's ShowDialog disables the other forms and enables them again only when the dialog is closed, not when it
+        ' hides itself as the program's dialogs do (Windows enables them again then): do that here.
+        Dim forms = Application.OpenForms.Cast(Of Form)().ToArray()
+        If Not forms.Any(Function(x) x.Visible AndAlso x.Modal) Then
+            For Each x In forms.Where(Function(y) Not y.Enabled) : x.Enabled = True : Next
+        End If
+        ' Run from the message loop, not in this handler: a Mono timer does not tick again while its handler runs.
+        Dim action = Steps.Dequeue()
+        F("Form_Schreibtisch").BeginInvoke(Sub()
+                                               Try
+                                                   action()
+                                               Catch ex As Exception
+                                                   See("ERROR " & If(ex.InnerException, ex).ToString().Replace(vbLf, "|"))
+                                               End Try
+                                           End Sub)
+    End Sub
+
+    ' A new project through Projekte > Neues Projekt, opened through Projektauswahl.
+    Sub NewProject()
+        Go(Sub() Click("Form_Schreibtisch", "pic_New_Projekt"),
+           Sub() Type("Form_NeuesProjekt", "t_Projekttitel", "Der Roman"),
+           Sub() Click("Form_NeuesProjekt", "btn_SaveNewProjekt"),
+           Sub() Click("Form_Schreibtisch", "pic_Open_Projekt"),
+           Sub() ClickRow("Form_Projektauswahl", "dgv_Projektliste", 0),
+           Sub() F("Form_Projektauswahl").Hide(),
+           Sub() F("Form_Kapitelmanager").Hide(),
+           Sub() See("PROJECT " & C("Form_Schreibtisch", "t_PRJ_ID").Text))
+    End Sub
+
+    Sub Characters()
+        NewProject()
+        Go(Sub() Click("Form_Schreibtisch", "btx_Charaktere"),
+           Sub() Click("Form_Schreibtisch", "btn_Create_Charakter"),
+           Sub() Type("Form_Charaktere", "t_Name", "Anna Berg"),
+           Sub() Type("Form_Charaktere", "t_Geburt", "01.02.1990"),
+           Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
+           Sub() Click("Form_Schreibtisch", "btn_Create_Charakter"),
+           Sub() Type("Form_Charaktere", "t_Name", "Bruno Kalt"),
+           Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
+           Sub() Click("Form_Schreibtisch", "btn_Create_Charakter"),
+           Sub() Type("Form_Charaktere", "t_Name", "Anna Berg"),
+           Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
+           Sub() Click("Form_Charaktere", "btn_Cancel"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
+           Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
+           Sub() Shot("char1"),
+           Sub() Click("Form_Charaktere", "btn_Create_Alias"),
+           Sub() Type("Form_Charaktere", "t_NeuerAlias", "Änni"),
+           Sub() Click("Form_Charaktere", "btn_Create_Alias"),
+           Sub() SeeGrid("Form_Charaktere", "dgv_CharakterAliase"),
+           Sub() Click("Form_Charaktere", "btn_Kalender"),
+           Sub() Type("Form_Kalender", "t_Name", "Romanzeit"),
+           Sub() Click("Form_Kalender", "btn_Save_Kalender"),
+           Sub() Shot("char2"),
+           Sub() SeeRows("select T05_PersonRef, T05_DatumVon, T05_DatumBis, T05_Beschreibung from T05_Ereignis"),
+           Sub() Type("Form_Charaktere", "t_Name", "Anna Bergmann"),
+           Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
+           Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 1),
+           Sub() Click("Form_Charaktere", "btn_Delete_Character"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
+           Sub() SeeRows("select T10_ID, T10_Name, T10_Geburt, T10_Filter from T10_Person"),
+           Sub() SeeRows("select T08_Bezeichnung, T08_DataTyp, T08_DataRef from T08_Aliasname"))
+        Clock.Start()
+    End Sub
+End Module
