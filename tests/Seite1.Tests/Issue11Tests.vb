@@ -149,4 +149,96 @@ Public Module Issue11User
            Sub() SeeRows("select T08_Bezeichnung, T08_DataTyp, T08_DataRef from T08_Aliasname"))
         Clock.Start()
     End Sub
+
+    Sub NewCard(desk As String, card As String, field As String, save As String, name As String)
+        Go(Sub() Click("Form_Schreibtisch", desk),
+           Sub() Type(card, field, name),
+           Sub() Click(card, save))
+    End Sub
+
+    ' Places and objects, a world topic, the desk's search and sort.
+    Sub Cards()
+        NewProject()
+        Go(Sub() Click("Form_Schreibtisch", "btx_Orte"), Sub() Click("Form_Schreibtisch", "btx_Objekte"))
+        For Each n In {"Zollhaus", "Alte Mühle", "Zollhaus"}
+            NewCard("btn_Create_Ort", "Form_Orte", "t_Bezeichnung", "btn_Save_Ort", n)
+        Next
+        For Each n In {"Messer", "Brief"}
+            NewCard("btn_Create_Objekt", "Form_Objekte", "t_Bezeichnung", "btn_Save_Objekt", n)
+        Next
+        Go(Sub() Click("Form_Orte", "btn_Cancel"), Sub() Click("Form_Objekte", "btn_Cancel"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Orte"),
+           Sub() Click("Form_Schreibtisch", "btn_SortAlpha_Ort"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Orte"),
+           Sub() Type("Form_Schreibtisch", "t_Search_Objekte", "mes"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Objekte"),
+           Sub() Click("Form_Schreibtisch", "bxx_Welt"),
+           Sub() Click("Form_Schreibtisch", "btn_Create_Welt"),
+           Sub() Type("Form_Welt", "t_Bezeichnung", "Magiesystem"),
+           Sub() See("WELT changed " & C("Form_Welt", "btn_Save_Welt").Tag.ToString),
+           Sub() Click("Form_Welt", "btn_Cancel"),
+           Sub() Shot("welt"),
+           Sub() See("WELT visible " & F("Form_Welt").Visible & " disposed " & F("Form_Welt").IsDisposed),
+           Sub() SeeRows("select T20_Bezeichnung from T20_Ort where T20_Filter = 0"),
+           Sub() SeeRows("select T30_Bezeichnung from T30_Objekt"),
+           Sub() SeeRows("select T37_Bezeichnung from T37_Welt"))
+        Clock.Start()
+    End Sub
 End Module
+
+' Seite 1 from its start in a fresh install folder, the user above doing the card jobs.
+Public Class Issue11Tests
+    Implements IDisposable
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-cards-" & Guid.NewGuid().ToString("N")) & "/"
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Install, True)
+    End Sub
+
+    Private Function Run(scenario As String) As String()
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """ Seite1.Tests.Issue11User " & scenario) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("S1_InstallPath") = Install
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            If Not p.WaitForExit(150000) Then p.Kill()
+            Dim seen = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Contains("EXIT", seen)
+            Assert.DoesNotContain(seen, Function(l) l.StartsWith("SEEN ERROR"))
+            Return seen
+        End Using
+    End Function
+
+    ' Create, duplicate refused, alias, birth date as calendar event, rename offered for the manuscript, delete.
+    <Fact>
+    Public Sub Characters_CreateAliasBirthdayRenameDelete()
+        Dim seen = Run("Characters")
+
+        Assert.Contains("BOX ""Anna Berg"" gibt es in diesem Projekt schon.", seen)
+        Assert.Contains("SEEN dgv_CharakterAliase: Änni", seen)
+        Assert.Contains("SEEN ROW 1|01.02.1990 00:00:00|01.02.1990 00:00:00|Geburtstag/Todestag", seen)
+        Assert.Contains("BOX Der Name ""Anna Berg"" wurde im Manuskript 0-mal durch ""Anna Bergmann"" ersetzt.", seen)
+        Assert.Contains("SEEN ROW 1|Anna Bergmann|01.02.1990|0", seen)
+        Assert.Contains("SEEN ROW 2|Bruno Kalt||1", seen)
+        Assert.Contains("SEEN ROW Änni|10|1", seen)
+    End Sub
+
+    ' Places and objects with their duplicate rule, the desk's sort and search, a world topic whose
+    ' joined handlers mark the change and ask on closing, and hide the form instead of disposing it.
+    <Fact>
+    Public Sub PlacesObjectsWorld_DeskListsSortAndSearch()
+        Dim seen = Run("Cards")
+
+        Assert.Contains("BOX ""Zollhaus"" gibt es in diesem Projekt schon.", seen)
+        Assert.Contains("SEEN dgv_Orte: Alte Mühle;Zollhaus", seen)
+        Assert.Contains("SEEN dgv_Orte: Zollhaus;Alte Mühle", seen)
+        Assert.Contains("SEEN dgv_Objekte: Messer", seen)
+        Assert.Equal(2, seen.Count(Function(l) l = "SEEN ROW Zollhaus" OrElse l = "SEEN ROW Alte Mühle"))
+        Assert.Contains("SEEN ROW Brief", seen)
+        Assert.Contains("SEEN WELT changed 1", seen)
+        Assert.Contains("BOX Du hast Daten der Welt verändert. Sollen diese Änderungen gespeichert werden ?", seen)
+        Assert.Contains("SEEN WELT visible False disposed False", seen)
+        Assert.Contains("SEEN ROW Magiesystem", seen)
+    End Sub
+End Class
