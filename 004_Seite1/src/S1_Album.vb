@@ -338,8 +338,9 @@ Module S1_Album
             rec.Close()
 
             ' The record is updated before the file is written, so if Save throws, the record
-            ' stays and Reload_Album later reports the picture as not found.
-            PicBox.Image.Save(AlbumPath & Filename, Imaging.ImageFormat.Png)
+            ' stays and Reload_Album later reports the picture as not found. (GDI+ takes the name
+            ' as it is: the separators are the system's own.)
+            PicBox.Image.Save(Replace(AlbumPath & Filename, "\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
         Else
             MsgBox("Es konnte kein neuer Album-Datensatz erzeugt werden!", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
         End If

@@ -8,7 +8,7 @@ Imports Mono.Data.Sqlite
 ' program's forms, controls and modules by name and prints "SEEN ..." lines.
 Public Module Issue11User
     Private WithEvents Clock As New Timer With {.Interval = 150}
-    Private ReadOnly Steps As New Queue(Of Action)
+    Private ReadOnly Steps As New Queue(Of Object)    ' an Action, or a condition to wait for
     Private ReadOnly S1 As Assembly = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe"))
     Private Const Any = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
@@ -52,7 +52,8 @@ Public Module Issue11User
 
     Sub SeeGrid(form As String, grid As String)
         Dim g As DataGridView = C(form, grid)
-        See(grid & ": " & String.Join(";", g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value))))
+        See(grid & ": " & String.Join(";", g.Rows.Cast(Of DataGridViewRow)().Select(
+            Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell)().Where(Function(c1) c1.Visible).Select(Function(c1) CStr(c1.Value))))))
     End Sub
 
     Sub SeeRows(sql As String)
@@ -76,6 +77,10 @@ Public Module Issue11User
         For Each a In actions : Steps.Enqueue(a) : Next
     End Sub
 
+    Sub WaitFor(form As String)
+        Steps.Enqueue(New Func(Of Boolean)(Function() Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Visible AndAlso (x.Name = form OrElse x.Text = form))))
+    End Sub
+
     Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
         If Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
         If Steps.Count = 0 Then
@@ -91,12 +96,16 @@ Public Module Issue11User
             For Each x In forms.Where(Function(y) Not y.Enabled) : x.Enabled = True : Next
         End If
         ' Run from the message loop, not in this handler: a Mono timer does not tick again while its handler runs.
-        Dim action = Steps.Dequeue()
+        If TypeOf Steps.Peek() Is Func(Of Boolean) Then
+            If CType(Steps.Peek(), Func(Of Boolean))() Then Steps.Dequeue()
+            Return
+        End If
+        Dim action As Action = Steps.Dequeue()
         F("Form_Schreibtisch").BeginInvoke(Sub()
                                                Try
                                                    action()
                                                Catch ex As Exception
-                                                   See("ERROR " & If(ex.InnerException, ex).ToString().Replace(vbLf, "|"))
+                                                   See("ERROR " & ex.ToString().Replace(vbLf, "|"))
                                                End Try
                                            End Sub)
     End Sub
@@ -154,6 +163,86 @@ Public Module Issue11User
         Go(Sub() Click("Form_Schreibtisch", desk),
            Sub() Type(card, field, name),
            Sub() Click(card, save))
+    End Sub
+
+    ' A relationship between two characters, shown on both cards, gone with a deleted card.
+    Sub Relations()
+        NewProject()
+        Go(Sub() Click("Form_Schreibtisch", "btx_Charaktere"))
+        For Each n In {"Anna", "Bruno"}
+            NewCard("btn_Create_Charakter", "Form_Charaktere", "t_Name", "btn_Save_Charakter", n)
+        Next
+        Relate("Schwester")
+        Go(Sub() SeeRows("select T07_FromRef, T07_ToRef, T07_Beschreibung, T07_Filter from T07_Beziehung"),
+           Sub() Click("Form_Charaktere", "btn_Cancel"),
+           Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 1),
+           Sub() SeeGrid("Form_Charaktere", "dgv_Beziehungen"),
+           Sub() Shot("rel"),
+           Sub() ClickRow("Form_Charaktere", "dgv_Beziehungen", 0, "OnCellDoubleClick"),
+           Sub() See("BEZ " & C("Form_Beziehung", "t_Beschreibung").Text & "|" & C("Form_Beziehung", "btn_Delete_Beziehung").Visible),
+           Sub() Click("Form_Beziehung", "btn_Delete_Beziehung"),
+           Sub() SeeRows("select T07_FromRef, T07_ToRef, T07_Filter from T07_Beziehung"),
+           Sub() Click("Form_Charaktere", "btn_Cancel"))
+        Relate("Tante")
+        Go(Sub() Click("Form_Charaktere", "btn_Delete_Character"),
+           Sub() SeeRows("select T07_Beschreibung, T07_Filter from T07_Beziehung where T07_ID > 2"))
+        Clock.Start()
+    End Sub
+
+    ' Anna's relationship to Bruno, from Anna's card.
+    Sub Relate(text As String)
+        Go(Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
+           Sub() Click("Form_Charaktere", "btn_Create_Beziehung"),
+           Sub() C("Form_Beziehung", "rb_Character").Checked = True,
+           Sub() C("Form_Beziehung", "cb_BeziehungZu").SelectedIndex = 1,
+           Sub() Type("Form_Beziehung", "t_Beschreibung", text),
+           Sub() Type("Form_Beziehung", "t_Beschreibung2", text & "-Gegen"),
+           Sub() Click("Form_Beziehung", "btn_Save_Beziehung"))
+    End Sub
+
+    ' The user picks a file in the open file dialog: types its name and presses Open.
+    Sub PickFile(dialog As FileDialog, file As String)
+        Dim field = Function(n As String) GetType(FileDialog).GetField(n, Any).GetValue(dialog)
+        field("fileNameComboBox").Text = file
+        field("openSaveButton").PerformClick()
+    End Sub
+
+    Sub ClickPicture(slot As Integer, button As MouseButtons)
+        Dim pic = C("Form_Album", "pic_Album_" & slot)
+        pic.GetType().GetMethod("OnMouseUp", Any).Invoke(pic, {New MouseEventArgs(button, 1, 5, 5, 0)})
+    End Sub
+
+    ' Pictures with titles in a character's album up to the trial's limit of 4 (one without a title is not kept), zoom, delete.
+    Sub Album()
+        Dim picture = Path.Combine(Path.GetTempPath(), "issue11-bild.png")
+        Using b As New Drawing.Bitmap(40, 30)
+            b.SetPixel(1, 1, Drawing.Color.Red)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        NewProject()
+        Go(Sub() Click("Form_Schreibtisch", "btx_Charaktere"))
+        NewCard("btn_Create_Charakter", "Form_Charaktere", "t_Name", "btn_Save_Charakter", "Anna")
+        Go(Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
+           Sub() Click("Form_Charaktere", "btn_Album_Charaktere"),
+           Sub() See("ALBUM " & F("Form_Album").Text))
+        For Each pick In {(1, ""), (1, "Porträt"), (2, "Haus"), (3, "Hund"), (4, "Auto")}
+            Go(Sub() ClickPicture(pick.Item1, MouseButtons.Left))
+            WaitFor("Bild auswählen")
+            Go(Sub() PickFile(C("Form_Album", "OpenFileDialogAlbum"), picture))
+            WaitFor("Form_Texteingabe")
+            Go(Sub() Type("Form_Texteingabe", "t_Eingabe", pick.Item2), Sub() Click("Form_Texteingabe", "btn_OK"))
+        Next
+        Go(Sub() ClickPicture(2, MouseButtons.Right), Sub() Click("Form_Album", "cms_Insert"))
+        Go(Sub() SeeRows("select T41_TX_Typ, T41_TX_Ref, T41_Bezeichnung, T41_Filename, T41_Filter from T41_Album"),
+           Sub() Shot("album"),
+           Sub() ClickPicture(1, MouseButtons.Left),
+           Sub() See("ZOOM " & F("Form_AlbumZoom").Visible & " " & (C("Form_AlbumZoom", "pic_Zoom").Image IsNot Nothing)),
+           Sub() F("Form_AlbumZoom").GetType().GetMethod("OnKeyPress", Any).Invoke(F("Form_AlbumZoom"), {New KeyPressEventArgs(ChrW(27))}),
+           Sub() ClickPicture(1, MouseButtons.Right),
+           Sub() Click("Form_Album", "cms_Delete"),
+           Sub() SeeRows("select T41_Bezeichnung, T41_Filter from T41_Album where T41_ID = 1"),
+           Sub() See("FILES " & String.Join(",", Directory.GetFiles(Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Albumbilder").Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))))
+        Clock.Start()
     End Sub
 
     ' Places and objects, a world topic, the desk's search and sort.
