@@ -240,7 +240,7 @@ Public Class Form_Recherche
 
     Private Sub lbo_PDF_Filenames_DoubleClick(sender As Object, e As EventArgs) Handles lbo_PDF_Filenames.DoubleClick
         Dim PDFExe As String
-        PDFExe = RechPDFPath & lbo_PDF_Filenames.Items(lbo_PDF_Filenames.SelectedIndex).ToString
+        PDFExe = Replace(RechPDFPath & lbo_PDF_Filenames.Items(lbo_PDF_Filenames.SelectedIndex).ToString, "\", IO.Path.DirectorySeparatorChar)
         ' Tries the Reader executable first, then full Acrobat.
         Try
             Process.Start("AcroRd32.exe", PDFExe)

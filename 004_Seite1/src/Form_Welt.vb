@@ -244,7 +244,7 @@ Public Class Form_Welt
         Dim strFullPDFFilename As String
 
         ' WeltPDFPath is joined directly to the list entry, so it must end with a path separator.
-        strFullPDFFilename = WeltPDFPath + lbo_PDF_Filenames.Items(lbo_PDF_Filenames.SelectedIndex).ToString
+        strFullPDFFilename = Replace(WeltPDFPath + lbo_PDF_Filenames.Items(lbo_PDF_Filenames.SelectedIndex).ToString, "\", IO.Path.DirectorySeparatorChar)
 
         Try
             ' Acrobat Reader is tried first, then full Acrobat. The message appears only if

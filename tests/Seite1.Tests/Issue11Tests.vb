@@ -77,6 +77,10 @@ Public Module Issue11User
         For Each a In actions : Steps.Enqueue(a) : Next
     End Sub
 
+    Sub WaitUntil(condition As Func(Of Boolean))
+        Steps.Enqueue(condition)
+    End Sub
+
     Sub WaitFor(form As String)
         Steps.Enqueue(New Func(Of Boolean)(Function() Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Visible AndAlso (x.Name = form OrElse x.Text = form))))
     End Sub
@@ -245,6 +249,30 @@ Public Module Issue11User
         Clock.Start()
     End Sub
 
+    ' A research note with a PDF attached (copied into its folder) and opened.
+    Sub Research()
+        Dim pdf = Path.Combine(Path.GetTempPath(), "Zoll Akte.pdf")
+        File.WriteAllText(pdf, "%PDF-1.4 Zollakte")
+        NewProject()
+        Go(Sub() Click("Form_Schreibtisch", "btx_Recherche"),
+           Sub() Click("Form_Schreibtisch", "btn_Create_Recherche"),
+           Sub() Type("Form_Recherche", "t_Bezeichnung", "Zollgeschichte"),
+           Sub() Click("Form_Recherche", "btn_Save_Recherche"),
+           Sub() ClickRow("Form_Schreibtisch", "dgv_Recherche", 0),
+           Sub() See("RE " & C("Form_Recherche", "t_RE_ID").Text & " " & F("Form_Recherche").Visible),
+           Sub() Click("Form_Recherche", "btn_New_PDF"))
+        WaitFor("PDF-Recherchedatei auswählen")
+        Go(Sub() PickFile(C("Form_Recherche", "ofd_New_PDF"), pdf))
+        WaitUntil(Function() C("Form_Recherche", "lbo_PDF_Filenames").Items.Count > 0)
+        Go(Sub() C("Form_Recherche", "lbo_PDF_Filenames").SelectedIndex = 0,
+           Sub() C("Form_Recherche", "lbo_PDF_Filenames").GetType().GetMethod("OnDoubleClick", Any).Invoke(C("Form_Recherche", "lbo_PDF_Filenames"), {EventArgs.Empty}),
+           Sub() Threading.Thread.Sleep(500),
+           Sub() SeeRows("select T36_RechercheRef, T36_Filename, T36_Filter from T36_PDF_Link"),
+           Sub() See("FILES " & String.Join(",", Directory.GetFiles(Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Recherchen/PDF-Dokumente").Select(Function(x) Path.GetFileName(x)))),
+           Sub() SeeRows("select T35_Bezeichnung from T35_Recherche"))
+        Clock.Start()
+    End Sub
+
     ' Places and objects, a world topic, the desk's search and sort.
     Sub Cards()
         NewProject()
@@ -289,6 +317,9 @@ Public Class Issue11Tests
             .UseShellExecute = False, .RedirectStandardOutput = True}
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("S1_HostLog") = Install & "host.log"
+        psi.EnvironmentVariables("PATH") = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/HostPrograms")) &
+                                           ":" & Environment.GetEnvironmentVariable("PATH")
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEndAsync()
             If Not p.WaitForExit(150000) Then p.Kill()
@@ -329,5 +360,46 @@ Public Class Issue11Tests
         Assert.Contains("BOX Du hast Daten der Welt verändert. Sollen diese Änderungen gespeichert werden ?", seen)
         Assert.Contains("SEEN WELT visible False disposed False", seen)
         Assert.Contains("SEEN ROW Magiesystem", seen)
+    End Sub
+
+    ' Both sides of a relationship are stored and shown on the other card; deleting it asks about the
+    ' counter-relationship; a deleted card takes its relationships along.
+    <Fact>
+    Public Sub Relationships_CreateShowDeleteAndWithDeletedCard()
+        Dim seen = Run("Relations")
+
+        Assert.Contains("SEEN ROW 1|2|Schwester|0", seen)
+        Assert.Contains("SEEN ROW 2|1|Schwester-Gegen|0", seen)
+        Assert.Contains("SEEN dgv_Beziehungen: Anna,Schwester-Gegen", seen)
+        Assert.Contains("BOX Soll die Gegenbeziehung gleich mit gelöscht werden?", seen)
+        Assert.Contains("SEEN ROW 1|2|1", seen)
+        Assert.Contains("SEEN ROW 2|1|1", seen)
+        Assert.Contains("SEEN ROW Tante|1", seen)
+        Assert.Contains("SEEN ROW Tante-Gegen|1", seen)
+    End Sub
+
+    ' Four titled pictures (a picture without a title is not kept), the trial's limit, zoom, delete.
+    <Fact>
+    Public Sub Album_PicturesUpToTheLimitZoomDelete()
+        Dim seen = Run("Album")
+
+        Assert.Contains("BOX Mehr als 4 Bilder sind mit dieser Lizenz leider nicht möglich.", seen)
+        Assert.Equal({"SEEN ROW 10|1|Porträt|Bild_1_Porträt.png|0", "SEEN ROW 10|1|Haus|Bild_2_Haus.png|0",
+                      "SEEN ROW 10|1|Hund|Bild_3_Hund.png|0", "SEEN ROW 10|1|Auto|Bild_4_Auto.png|0"},
+                     seen.Where(Function(l) l.StartsWith("SEEN ROW 10|")))
+        Assert.Contains("SEEN ZOOM True True", seen)
+        Assert.Contains("SEEN ROW Gelöscht|1", seen)
+        Assert.Contains("SEEN FILES Bild_2_Haus.png,Bild_3_Hund.png,Bild_4_Auto.png", seen)
+    End Sub
+
+    ' The PDF is copied into the research folder, linked, and handed to the PDF viewer by its path.
+    <Fact>
+    Public Sub Research_PdfAttachedCopiedAndOpened()
+        Dim seen = Run("Research")
+
+        Assert.Contains("SEEN ROW Zollgeschichte", seen)
+        Assert.Contains("SEEN ROW 1|Zoll_Akte.pdf|0", seen)
+        Assert.Contains("SEEN FILES Zoll_Akte.pdf", seen)
+        Assert.Equal("AcroRd32.exe " & Install & "Userdata/Recherchen/PDF-Dokumente/Zoll_Akte.pdf", File.ReadAllText(Install & "host.log").Trim())
     End Sub
 End Class
