@@ -56,6 +56,13 @@ Public Module Issue11User
             Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell)().Where(Function(c1) c1.Visible).Select(Function(c1) CStr(c1.Value))))))
     End Sub
 
+    Sub Sql(command As String)
+        Using con As New SqliteConnection("Data Source=" & Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Datenbank/Seite-1.ecc")
+            con.Open()
+            Call New SqliteCommand(command, con).ExecuteNonQuery()
+        End Using
+    End Sub
+
     Sub SeeRows(sql As String)
         Using con As New SqliteConnection("Data Source=" & Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Datenbank/Seite-1.ecc")
             con.Open()
@@ -65,12 +72,6 @@ Public Module Issue11User
                 End While
             End Using
         End Using
-    End Sub
-
-    Sub Shot(name As String)
-        If Environment.GetEnvironmentVariable("S1_SHOTS") Is Nothing Then Return
-        Application.DoEvents()
-        Process.Start("import", "-window root /tmp/issue11-" & name & ".png").WaitForExit()
     End Sub
 
     Sub Go(ParamArray actions As Action())
@@ -142,7 +143,6 @@ Public Module Issue11User
            Sub() Click("Form_Charaktere", "btn_Cancel"),
            Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
            Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
-           Sub() Shot("char1"),
            Sub() Click("Form_Charaktere", "btn_Create_Alias"),
            Sub() Type("Form_Charaktere", "t_NeuerAlias", "Änni"),
            Sub() Click("Form_Charaktere", "btn_Create_Alias"),
@@ -150,8 +150,8 @@ Public Module Issue11User
            Sub() Click("Form_Charaktere", "btn_Kalender"),
            Sub() Type("Form_Kalender", "t_Name", "Romanzeit"),
            Sub() Click("Form_Kalender", "btn_Save_Kalender"),
-           Sub() Shot("char2"),
            Sub() SeeRows("select T05_PersonRef, T05_DatumVon, T05_DatumBis, T05_Beschreibung from T05_Ereignis"),
+           Sub() Sql("insert into T02_Kapitel (T02_ProjektRef, T02_Titel, T02_Text, T02_Filter) values (1, 'Eins', '{\rtf1\ansi Anna Berg kam. Dann ging Anna Berg.\par}', 0)"),
            Sub() Type("Form_Charaktere", "t_Name", "Anna Bergmann"),
            Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
            Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
@@ -159,6 +159,7 @@ Public Module Issue11User
            Sub() Click("Form_Charaktere", "btn_Delete_Character"),
            Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
            Sub() SeeRows("select T10_ID, T10_Name, T10_Geburt, T10_Filter from T10_Person"),
+           Sub() SeeRows("select instr(T02_Text, 'Anna Bergmann kam. Dann ging Anna Bergmann.') > 0 from T02_Kapitel"),
            Sub() SeeRows("select T08_Bezeichnung, T08_DataTyp, T08_DataRef from T08_Aliasname"))
         Clock.Start()
     End Sub
@@ -181,7 +182,6 @@ Public Module Issue11User
            Sub() Click("Form_Charaktere", "btn_Cancel"),
            Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 1),
            Sub() SeeGrid("Form_Charaktere", "dgv_Beziehungen"),
-           Sub() Shot("rel"),
            Sub() ClickRow("Form_Charaktere", "dgv_Beziehungen", 0, "OnCellDoubleClick"),
            Sub() See("BEZ " & C("Form_Beziehung", "t_Beschreibung").Text & "|" & C("Form_Beziehung", "btn_Delete_Beziehung").Visible),
            Sub() Click("Form_Beziehung", "btn_Delete_Beziehung"),
@@ -238,7 +238,6 @@ Public Module Issue11User
         Next
         Go(Sub() ClickPicture(2, MouseButtons.Right), Sub() Click("Form_Album", "cms_Insert"))
         Go(Sub() SeeRows("select T41_TX_Typ, T41_TX_Ref, T41_Bezeichnung, T41_Filename, T41_Filter from T41_Album"),
-           Sub() Shot("album"),
            Sub() ClickPicture(1, MouseButtons.Left),
            Sub() See("ZOOM " & F("Form_AlbumZoom").Visible & " " & (C("Form_AlbumZoom", "pic_Zoom").Image IsNot Nothing)),
            Sub() F("Form_AlbumZoom").GetType().GetMethod("OnKeyPress", Any).Invoke(F("Form_AlbumZoom"), {New KeyPressEventArgs(ChrW(27))}),
@@ -294,7 +293,6 @@ Public Module Issue11User
            Sub() Type("Form_Welt", "t_Bezeichnung", "Magiesystem"),
            Sub() See("WELT changed " & C("Form_Welt", "btn_Save_Welt").Tag.ToString),
            Sub() Click("Form_Welt", "btn_Cancel"),
-           Sub() Shot("welt"),
            Sub() See("WELT visible " & F("Form_Welt").Visible & " disposed " & F("Form_Welt").IsDisposed),
            Sub() SeeRows("select T20_Bezeichnung from T20_Ort where T20_Filter = 0"),
            Sub() SeeRows("select T30_Bezeichnung from T30_Objekt"),
@@ -338,7 +336,8 @@ Public Class Issue11Tests
         Assert.Contains("BOX ""Anna Berg"" gibt es in diesem Projekt schon.", seen)
         Assert.Contains("SEEN dgv_CharakterAliase: Änni", seen)
         Assert.Contains("SEEN ROW 1|01.02.1990 00:00:00|01.02.1990 00:00:00|Geburtstag/Todestag", seen)
-        Assert.Contains("BOX Der Name ""Anna Berg"" wurde im Manuskript 0-mal durch ""Anna Bergmann"" ersetzt.", seen)
+        Assert.Contains("BOX Der Name ""Anna Berg"" wurde im Manuskript 2-mal durch ""Anna Bergmann"" ersetzt.", seen)
+        Assert.Contains("SEEN ROW 1", seen)
         Assert.Contains("SEEN ROW 1|Anna Bergmann|01.02.1990|0", seen)
         Assert.Contains("SEEN ROW 2|Bruno Kalt||1", seen)
         Assert.Contains("SEEN ROW Änni|10|1", seen)
