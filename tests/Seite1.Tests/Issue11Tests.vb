@@ -272,6 +272,30 @@ Public Module Issue11User
         Clock.Start()
     End Sub
 
+    ' A web link pasted (Ctrl+V, held as a user holds it) into a world topic becomes a link; clicking it opens the browser.
+    Sub Links()
+        NewProject()
+        Go(Sub() Click("Form_Schreibtisch", "bxx_Welt"),
+           Sub() Click("Form_Schreibtisch", "btn_Create_Welt"),
+           Sub() Type("Form_Welt", "t_Bezeichnung", "Magiesystem"),
+           Sub()
+               Dim t As Control = C("Form_Welt", "txc_Welttext")
+               Clipboard.SetText("https://example.org/magie")
+               F("Form_Welt").Activate()
+               t.Focus()
+           End Sub,
+           Sub() Process.Start("xdotool", "windowfocus --sync " & F("Form_Welt").Handle.ToInt64() & " keydown ctrl sleep 1 key v sleep 1 keyup ctrl"))
+        WaitUntil(Function() CType(C("Form_Welt", "txc_Welttext"), Control).Controls.OfType(Of LinkLabel)().Any())
+        Go(
+           Sub()
+               Dim links = CType(C("Form_Welt", "txc_Welttext"), Control).Controls.OfType(Of LinkLabel)().ToArray()
+               See("LINKS " & String.Join(",", links.Select(Function(l) l.Text)))
+               links(0).GetType().GetMethod("OnLinkClicked", Any).Invoke(links(0), {New LinkLabelLinkClickedEventArgs(links(0).Links(0))})
+           End Sub,
+           Sub() Threading.Thread.Sleep(500))
+        Clock.Start()
+    End Sub
+
     ' Places and objects, a world topic, the desk's search and sort.
     Sub Cards()
         NewProject()
@@ -389,6 +413,14 @@ Public Class Issue11Tests
         Assert.Contains("SEEN ZOOM True True", seen)
         Assert.Contains("SEEN ROW Gelöscht|1", seen)
         Assert.Contains("SEEN FILES Bild_2_Haus.png,Bild_3_Hund.png,Bild_4_Auto.png", seen)
+    End Sub
+
+    <Fact>
+    Public Sub World_WebLinkPastedAndOpened()
+        Dim seen = Run("Links")
+
+        Assert.Contains("SEEN LINKS https://example.org/magie", seen)
+        Assert.Equal("xdg-open https://example.org/magie", File.ReadAllText(Install & "host.log").Trim())
     End Sub
 
     ' The PDF is copied into the research folder, linked, and handed to the PDF viewer by its path.
