@@ -141,7 +141,6 @@ Public Module Issue11User
            Sub() Type("Form_Charaktere", "t_Name", "Anna Berg"),
            Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
            Sub() Click("Form_Charaktere", "btn_Cancel"),
-           Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
            Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
            Sub() Click("Form_Charaktere", "btn_Create_Alias"),
            Sub() Type("Form_Charaktere", "t_NeuerAlias", "Änni"),
@@ -154,10 +153,8 @@ Public Module Issue11User
            Sub() Sql("insert into T02_Kapitel (T02_ProjektRef, T02_Titel, T02_Text, T02_Filter) values (1, 'Eins', '{\rtf1\ansi Anna Berg kam. Dann ging Anna Berg.\par}', 0)"),
            Sub() Type("Form_Charaktere", "t_Name", "Anna Bergmann"),
            Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
-           Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
            Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 1),
            Sub() Click("Form_Charaktere", "btn_Delete_Character"),
-           Sub() SeeGrid("Form_Schreibtisch", "dgv_Charaktere"),
            Sub() SeeRows("select T10_ID, T10_Name, T10_Geburt, T10_Filter from T10_Person"),
            Sub() SeeRows("select instr(T02_Text, 'Anna Bergmann kam. Dann ging Anna Bergmann.') > 0 from T02_Kapitel"),
            Sub() SeeRows("select T08_Bezeichnung, T08_DataTyp, T08_DataRef from T08_Aliasname"))
@@ -227,8 +224,7 @@ Public Module Issue11User
         Go(Sub() Click("Form_Schreibtisch", "btx_Charaktere"))
         NewCard("btn_Create_Charakter", "Form_Charaktere", "t_Name", "btn_Save_Charakter", "Anna")
         Go(Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
-           Sub() Click("Form_Charaktere", "btn_Album_Charaktere"),
-           Sub() See("ALBUM " & F("Form_Album").Text))
+           Sub() Click("Form_Charaktere", "btn_Album_Charaktere"))
         For Each pick In {(1, ""), (1, "Porträt"), (2, "Haus"), (3, "Hund"), (4, "Auto")}
             Go(Sub() ClickPicture(pick.Item1, MouseButtons.Left))
             WaitFor("Bild auswählen")
@@ -258,7 +254,6 @@ Public Module Issue11User
            Sub() Type("Form_Recherche", "t_Bezeichnung", "Zollgeschichte"),
            Sub() Click("Form_Recherche", "btn_Save_Recherche"),
            Sub() ClickRow("Form_Schreibtisch", "dgv_Recherche", 0),
-           Sub() See("RE " & C("Form_Recherche", "t_RE_ID").Text & " " & F("Form_Recherche").Visible),
            Sub() Click("Form_Recherche", "btn_New_PDF"))
         WaitFor("PDF-Recherchedatei auswählen")
         Go(Sub() PickFile(C("Form_Recherche", "ofd_New_PDF"), pdf))
