@@ -152,8 +152,9 @@ Public Module Issue11User
            Sub() SeeRows("select T05_PersonRef, T05_DatumVon, T05_DatumBis, T05_Beschreibung from T05_Ereignis"),
            Sub() Sql("insert into T02_Kapitel (T02_ProjektRef, T02_Titel, T02_Text, T02_Filter) values (1, 'Eins', '{\rtf1\ansi Anna Berg kam. Dann ging Anna Berg.\par}', 0)"),
            Sub() Type("Form_Charaktere", "t_Name", "Anna Bergmann"),
-           Sub() Click("Form_Charaktere", "btn_Save_Charakter"),
-           Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 1),
+           Sub() Click("Form_Charaktere", "btn_Save_Charakter"))
+        WaitUntil(Function() Not F("Form_Charaktere").Visible)
+        Go(Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 1),
            Sub() Click("Form_Charaktere", "btn_Delete_Character"),
            Sub() SeeRows("select T10_ID, T10_Name, T10_Geburt, T10_Filter from T10_Person"),
            Sub() SeeRows("select instr(T02_Text, 'Anna Bergmann kam. Dann ging Anna Bergmann.') > 0 from T02_Kapitel"),
