@@ -131,9 +131,6 @@ Module S1_Programmstart
             End If
         End With
         CloseDBCon()
-        ' Noch ist kein Projekt und kein Kalender geladen ("0", wie Close_Projekt es setzt)
-        Form_Schreibtisch.t_PRJ_ID.Text = "0"
-        Form_Schreibtisch.t_CAL_ID.Text = "0"
 
         Load_Papierformate()
         SetControlsVisibility()
