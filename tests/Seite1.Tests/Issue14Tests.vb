@@ -28,7 +28,7 @@ Public Module Issue14Jobs
         Later(AddressOf desk.Close)
     End Sub
 
-    Sub Plot(desk As Form)
+    Private Sub Plot(desk As Form)
         Raise(C(desk, "pic_Plotmaker"), "OnClick", EventArgs.Empty)
         Dim pm = Frm("Form_Plotmaker")
         Say("TABS " & C(pm, "Tab_Plotboards").TabPages.Count)
@@ -71,7 +71,7 @@ Public Module Issue14Jobs
         C(pm, "btn_OK").PerformClick()
     End Sub
 
-    Sub Karte(desk As Form)
+    Private Sub Karte(desk As Form)
         Raise(C(desk, "pic_Plans"), "OnClick", EventArgs.Empty)
         Dim fk = Frm("Form_Karte")
         C(fk, "tsmItem_New_Plan").PerformClick()
@@ -121,7 +121,7 @@ Public Module Issue14Jobs
         Next
     End Sub
 
-    Sub Answer(f As Form)
+    Private Sub Answer(f As Form)
         Select Case f.GetType().Name
             Case "MessageBoxForm"
                 If f.Tag IsNot Nothing Then Return
@@ -140,7 +140,7 @@ Public Module Issue14Jobs
         End Select
     End Sub
 
-    Sub Later(a As Action)
+    Private Sub Later(a As Action)
         Dim once As New Timer With {.Interval = 50}
         AddHandler once.Tick, Sub()
                                   once.Stop()
@@ -149,28 +149,28 @@ Public Module Issue14Jobs
         once.Start()
     End Sub
 
-    Function Mouse(b As MouseButtons, Optional p As Point = Nothing) As MouseEventArgs
+    Private Function Mouse(b As MouseButtons, Optional p As Point = Nothing) As MouseEventArgs
         Return New MouseEventArgs(b, 1, p.X, p.Y, 0)
     End Function
 
-    Sub Go(f As Object, handler As String, ParamArray args() As Object)
+    Private Sub Go(f As Object, handler As String, ParamArray args() As Object)
         f.GetType().GetMethod(handler, BF).Invoke(f, args)
     End Sub
 
-    Sub Raise(ctl As Object, onEvent As String, e As EventArgs)
+    Private Sub Raise(ctl As Object, onEvent As String, e As EventArgs)
         ctl.GetType().GetMethod(onEvent, BF, Nothing, {e.GetType()}, Nothing).Invoke(ctl, {e})
     End Sub
 
-    Sub Say(s As String)
+    Private Sub Say(s As String)
         Console.WriteLine(s.Replace(vbCrLf, "|").Replace(vbLf, "|"))
     End Sub
 
-    Function Frm(name As String) As Form
+    Private Function Frm(name As String) As Form
         Dim forms = S1.GetType("Seite_1.My.MyProject").GetProperty("Forms", BF).GetValue(Nothing)
         Return forms.GetType().GetProperty(name, BF).GetValue(forms)
     End Function
 
-    Function C(owner As Object, name As String) As Object
+    Private Function C(owner As Object, name As String) As Object
         Dim t = owner.GetType()
         Dim p = t.GetProperty(name, BF)
         If p IsNot Nothing Then Return p.GetValue(owner)
