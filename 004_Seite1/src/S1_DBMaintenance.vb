@@ -81,15 +81,6 @@ Module S1_DBMaintenance
     End Function
 
 
-    Public Sub Load_Data()
-
-    End Sub
-
-    Public Sub Save_Data()
-
-    End Sub
-
-
     ''' <summary>
     ''' Writes one line into the command list of the update window.
     ''' </summary>

@@ -32,6 +32,13 @@ Module Driver
         Console.WriteLine("DESK " & desk.Text & "|" & desk.Visible)
         Dim category = Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing)
         Console.WriteLine("CATEGORY " & category.ToString())
-        desk.Close()
+        ' S1_DRIVER_JOB names a module of the tests whose Start(Seite1) plays the user on the open desk (outside
+        ' this tick, so that message boxes it raises are answered).
+        Dim job = Environment.GetEnvironmentVariable("S1_DRIVER_JOB")
+        If job = "" Then desk.Close() : Return
+        desk.BeginInvoke(Sub()
+                             Type.GetType("Seite1.Tests." & job).GetMethod("Start").Invoke(Nothing, {Seite1})
+                             desk.Close()
+                         End Sub)
     End Sub
 End Module

@@ -1,0 +1,98 @@
+Imports System.Diagnostics
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+' Issue 18: administration, licence and system data, problem report, help. Each test runs Seite 1 from its start
+' (Driver.vb); S1_DRIVER_JOB names the module below that then plays the user on the open desk.
+Public Class Issue18Tests
+    Implements IDisposable
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i18-" & Guid.NewGuid().ToString("N")) & "/"
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Install, True)
+    End Sub
+
+    Private Function RunSeite1(job As String, Optional args As String = "") As String()
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """ " & args) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("S1_InstallPath") = Install
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = job
+        Using p = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            If Not p.WaitForExit(120000) Then p.Kill()
+            Assert.Equal(0, p.ExitCode)
+            Return output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
+
+    Private Function Sql(text As String) As Object
+        Using con As New SqliteConnection("Data Source=" & Install & "Userdata/Datenbank/Seite-1.ecc")
+            con.Open()
+            Using cmd As New SqliteCommand(text, con)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ' Admin mode: table list, one record saved and loaded again, manual SQL (and one that fails).
+    <Fact>
+    Public Sub Administration_TableList_RecordSaveLoad_ManualSQL()
+        Dim seen = RunSeite1("Issue18Admin", "ADMIN")
+
+        Assert.Contains(seen, Function(l) l.StartsWith("TABLES ") AndAlso l.Contains("T00_System") AndAlso l.Contains("T01_Projekt"))
+        Assert.Equal("Erika Muster", Sql("Select T00_Besitzer from T00_System where T00_ID = 1"))
+        Assert.Contains("LOADED Erika Muster", seen)
+        Assert.Contains("SQL 1", seen)
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Die Datenbankabfrage ist fehlgeschlagen") AndAlso l.Contains("T99_Nichts"))
+        Assert.Contains("BOX Ergebnismenge der Abfrage ist leer!", seen)
+    End Sub
+
+    ' A database of version 30 is brought to 31 at start; the log shows in Form_UpdateDB.
+    <Fact>
+    Public Sub OlderDatabase_IsUpdatedAtStart()
+        RunSeite1("")
+        Sql("Update T00_System set T00_DB_Version = 30")
+        Sql("Alter Table T01_Projekt drop column T01_Papierbreite")
+        Sql("Alter Table T01_Projekt drop column T01_Papierhoehe")
+
+        Dim seen = RunSeite1("Issue18Admin", "ADMIN")
+
+        Assert.Contains(seen, Function(l) l.StartsWith("UPDATELOG Datenbank-Version 30 wird auf Version 31 gebracht"))
+        Assert.Equal(31L, Sql("Select T00_DB_Version from T00_System"))
+        Assert.Equal(0L, Sql("Select count(T01_Papierbreite) + count(T01_Papierhoehe) from T01_Projekt"))
+    End Sub
+End Class
+
+Module Issue18Admin
+    Function Find(f As Form, name As String) As Control
+        Return f.Controls.Find(name, True).First()
+    End Function
+
+    Sub Click(f As Form, handler As String)
+        f.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
+    End Sub
+
+    Public Sub Start(Seite1 As Assembly)
+        Dim upd = Application.OpenForms("Form_UpdateDB")
+        If upd IsNot Nothing Then Console.WriteLine("UPDATELOG " & String.Join("|", CType(Find(upd, "lb_CmdList"), ListBox).Items.Cast(Of Object)()))
+        Click(Application.OpenForms("Form_Schreibtisch"), "lbl_Admin_Click")
+        Dim f = Application.OpenForms("Form_SystemSupport")
+        Dim tables = CType(Find(f, "cb_Tabelle"), ComboBox)
+        Console.WriteLine("TABLES " & String.Join(",", tables.Items.Cast(Of String)()))
+        tables.SelectedItem = "T00_System"
+        Dim index = Array.FindIndex(CType(f.GetType().GetField("LabelArray").GetValue(f), Label()), Function(l) l IsNot Nothing AndAlso l.Text = "T00_Besitzer")
+        Dim owner = CType(f.GetType().GetField("TextBoxArray").GetValue(f), TextBox())(index)
+        owner.Text = "Erika Muster"
+        Click(f, "btn_SaveDBSet_Click")
+        owner.Text = ""
+        Click(f, "btn_LoadDBSet_Click")
+        Console.WriteLine("LOADED " & owner.Text)
+        Find(f, "t_SQL_Check").Text = "Select * from T00_System"
+        Click(f, "btn_ManualSQL_Click")
+        Console.WriteLine("SQL " & Find(f, "lbl_RecsFound").Text)
+        Find(f, "t_SQL_Check").Text = "Select * from T99_Nichts"
+        Click(f, "btn_ManualSQL_Click")
+        f.Close()
+    End Sub
+End Module
