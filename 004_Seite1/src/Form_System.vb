@@ -43,6 +43,11 @@ Public Class Form_System
     End Select
 
     t_LicenseKey.Text = GetDBTableValue("T00_System", 1, "T00_LicenseKey").ToString
+    t_ED_Besitzer.Text = GetDBTableValue("T00_System", 1, "T00_Besitzer").ToString
+    t_ED_Strasse.Text = GetDBTableValue("T00_System", 1, "T00_Strasse").ToString
+    t_ED_PLZ.Text = GetDBTableValue("T00_System", 1, "T00_PLZ").ToString
+    t_ED_Wohnort.Text = GetDBTableValue("T00_System", 1, "T00_Ort").ToString
+    t_ED_Email.Text = GetDBTableValue("T00_System", 1, "T00_Email").ToString
 
     If pCategory = 0 Then  ' "TESTVERSION" (LIZENZFREI)
 

@@ -62,6 +62,21 @@ Public Class Issue18Tests
         Assert.Equal(31L, Sql("Select T00_DB_Version from T00_System"))
         Assert.Equal(0L, Sql("Select count(T01_Papierbreite) + count(T01_Papierhoehe) from T01_Projekt"))
     End Sub
+    ' Licence and system data: the owner data are shown and saved; a licence key can't be confirmed (no licence
+    ' server), so the program stays a trial.
+    <Fact>
+    Public Sub SystemData_OwnerSaved_LicenceKeyNotConfirmed()
+        RunSeite1("")
+        Sql("Update T00_System set T00_Besitzer = 'Erika Muster'")
+
+        Dim seen = RunSeite1("Issue18System")
+
+        Assert.Contains("OWNER Erika Muster", seen)
+        Assert.Equal("Hamburg", Sql("Select T00_Ort from T00_System"))
+        Assert.Contains("LERNMODUS False", seen)
+        Assert.Contains("CATEGORY 0 ABCDE-12345-ABCDE-12345", seen)
+        Assert.Equal(0L, Sql("Select T00_Category from T00_System"))
+    End Sub
 End Class
 
 Module Issue18Admin
@@ -94,5 +109,29 @@ Module Issue18Admin
         Find(f, "t_SQL_Check").Text = "Select * from T99_Nichts"
         Click(f, "btn_ManualSQL_Click")
         f.Close()
+    End Sub
+End Module
+
+Module Issue18System
+    Public Sub Start(Seite1 As Assembly)
+        Dim desk = Application.OpenForms("Form_Schreibtisch")
+        desk.BeginInvoke(Sub()
+                             Dim f = Application.OpenForms("Form_System")
+                             Console.WriteLine("OWNER " & Find(f, "t_ED_Besitzer").Text)
+                             Find(f, "t_ED_Wohnort").Text = "Hamburg"
+                             CType(Find(f, "ch_Lernmodus"), CheckBox).Checked = True
+                             CType(Find(f, "ch_Lernmodus"), CheckBox).Checked = False
+                             Click(f, "btn_Save_System_Click")
+                         End Sub)
+        Click(desk, "tsbtn_System_Click")
+        Console.WriteLine("LERNMODUS " & Seite1.GetType("Seite_1.S1_Definitions").GetField("Lernmodus").GetValue(Nothing).ToString())
+        desk.BeginInvoke(Sub()
+                             Dim f = Application.OpenForms("Form_System")
+                             Find(f, "t_LicenseKey").Text = "ABCDE-12345-ABCDE-12345"
+                             Click(f, "btn_Register_Click")
+                             Console.WriteLine("CATEGORY " & Seite1.GetType("Seite_1.S1_Definitions").GetField("ProgramCategory").GetValue(Nothing).ToString() & " " & Find(f, "t_LicenseKey").Text)
+                             f.Close()
+                         End Sub)
+        Click(desk, "tsbtn_System_Click")
     End Sub
 End Module
