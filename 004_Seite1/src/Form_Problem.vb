@@ -108,9 +108,9 @@ Public Class Form_Problem
 
         ' Only problem reports get the CC address.
         If IncidentType = 0 Then
-            System.Diagnostics.Process.Start("mailto:" & WK_Mailto & "?subject=" & t_Betreff.Text & "&body=" & WK_Message & WK_CC)
+            Open_Website("mailto:" & WK_Mailto & "?subject=" & t_Betreff.Text & "&body=" & WK_Message & WK_CC)
         Else
-            System.Diagnostics.Process.Start("mailto:" & WK_Mailto & "?subject=" & t_Betreff.Text & "&body=" & WK_Message)
+            Open_Website("mailto:" & WK_Mailto & "?subject=" & t_Betreff.Text & "&body=" & WK_Message)
         End If
     End Sub
 

@@ -77,10 +77,15 @@ Module S1_WebAccess
         End Try
     End Function
 
-    'Eine Internetseite im Standard-Browser öffnen
+    'Eine Internetseite im Standard-Browser öffnen (Mono öffnet keine Adresse selbst: unter Linux über den
+    'Standard-Öffner des Systems, xdg-open)
     Public Sub Open_Website(ByVal URL As String)
         Try
-            Process.Start(URL)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start("xdg-open", URL)
+            Else
+                Process.Start(URL)
+            End If
         Catch ex As Exception
             MsgBox("Die Internetseite konnte nicht geöffnet werden:" & vbNewLine & URL & vbNewLine & ex.Message,
                    MsgBoxStyle.Information, C_CONNECTION_ERROR)

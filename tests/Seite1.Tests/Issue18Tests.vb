@@ -18,6 +18,8 @@ Public Class Issue18Tests
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("S1_DRIVER_JOB") = job
+        psi.EnvironmentVariables("S1_HostLog") = Install & "hostprograms.log"
+        psi.EnvironmentVariables("PATH") = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/HostPrograms")) & ":" & Environment.GetEnvironmentVariable("PATH")
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEndAsync()
             If Not p.WaitForExit(120000) Then p.Kill()
@@ -77,6 +79,22 @@ Public Class Issue18Tests
         Assert.Contains("CATEGORY 0 ABCDE-12345-ABCDE-12345", seen)
         Assert.Equal(0L, Sql("Select T00_Category from T00_System"))
     End Sub
+    ' Problem report: the mail built from the text, the owner and the system data goes to the mail program (the
+    ' stand-in stubs/HostPrograms/xdg-open records it).
+    <Fact>
+    Public Sub ProblemReport_MailGoesToTheMailProgram()
+        RunSeite1("")
+        Sql("Update T00_System set T00_Besitzer = 'Erika Muster'")
+
+        RunSeite1("Issue18Problem")
+
+        Dim mail = File.ReadAllText(Install & "hostprograms.log")
+        Assert.StartsWith("xdg-open mailto:support@contact.example?subject=Fehlermeldung&body=Fehlerbeschreibung:%0DAbsturz 100%25 %26 mehr%0D", mail)
+        Assert.Contains("Erika Muster", mail)
+        Assert.Contains("Lizenz-Typ: TESTVERSION%0D", mail)
+        Assert.Contains("Systeminformationen:%0D", mail)
+        Assert.Contains("&CC=support@helpdesk.example", mail)
+    End Sub
 End Class
 
 Module Issue18Admin
@@ -133,5 +151,17 @@ Module Issue18System
                              f.Close()
                          End Sub)
         Click(desk, "tsbtn_System_Click")
+    End Sub
+End Module
+
+Module Issue18Problem
+    Public Sub Start(Seite1 As Assembly)
+        Click(Application.OpenForms("Form_Schreibtisch"), "tsbtn_Problem_Click")
+        Dim f = Application.OpenForms("Form_Problem")
+        f.GetType().GetMethod("btn_Feedback_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Find(f, "btn_Problem"), EventArgs.Empty})
+        Find(f, "t_Problembeschreibung").Text = "Absturz 100% & mehr"
+        Click(f, "btn_SendMessage_Click")
+        Threading.Thread.Sleep(1000)
+        f.Close()
     End Sub
 End Module
