@@ -95,6 +95,18 @@ Public Class Issue18Tests
         Assert.Contains("Systeminformationen:%0D", mail)
         Assert.Contains("&CC=support@helpdesk.example", mail)
     End Sub
+    ' Help editor (admin) and help: a page made in the editor is what the help shows; a page that does not exist
+    ' is reported; the full-text search finds the page.
+    <Fact>
+    Public Sub HelpPage_MadeInEditor_ShownAndFound()
+        Dim seen = RunSeite1("Issue18Help", "ADMIN")
+
+        Assert.Contains("BOX Hilfeseite mit ID= 1 nicht gefunden !", seen)
+        Assert.Contains("SAVED 1", seen)
+        Assert.Contains("SHOWN 1 Erste Schritte", seen)
+        Assert.Contains("LINK Roman:00000", seen)
+        Assert.Contains("FOUND 1", seen)
+    End Sub
 End Class
 
 Module Issue18Admin
@@ -163,5 +175,29 @@ Module Issue18Problem
         Click(f, "btn_SendMessage_Click")
         Threading.Thread.Sleep(1000)
         f.Close()
+    End Sub
+End Module
+
+Module Issue18Help
+    Public Sub Start(Seite1 As Assembly)
+        Dim desk = Application.OpenForms("Form_Schreibtisch")
+        Click(desk, "tsbtn_Hilfe_Click")
+        Click(desk, "lbl_Admin_Click")
+        Dim f = Application.OpenForms("Form_SystemSupport")
+        Click(f, "btn_New_HelpPage_Click")
+        Find(f, "t_Help_Title").Text = "Erste Schritte"
+        Dim text = CType(Find(f, "t_Help_Text"), TextBox)
+        text.Text = "Ein Roman beginnt mit der Idee."
+        text.Select(4, 5)
+        Click(f, "btn_Insert_Link_Click")
+        Click(f, "btn_Save_HelpPage_Click")
+        Console.WriteLine("SAVED " & Find(f, "t_Help_ID").Text)
+        Click(desk, "tsbtn_Hilfe_Click")
+        Dim h = Application.OpenForms("Form_Hilfe")
+        Console.WriteLine("SHOWN " & Find(h, "t_Help_ID").Text & " " & Find(h, "lbl_Seitentitel").Text)
+        Console.WriteLine("LINK " & String.Join(",", Find(h, "pan_Hilfe").Controls.OfType(Of Label)().Where(Function(l) l.Tag IsNot Nothing).Select(Function(l) l.Text & ":" & l.Tag.ToString())))
+        Find(h, "t_Help_Search").Text = "Idee"
+        Click(h, "pic_Search_Click")
+        Console.WriteLine("FOUND " & CType(Find(Application.OpenForms("Form_Suchergebnis"), "dgv_Suchergebnis"), DataGridView).Rows.Count)
     End Sub
 End Module
