@@ -96,7 +96,8 @@ Public Class Issue18Tests
         Assert.Contains("&CC=support@helpdesk.example", mail)
     End Sub
     ' Help editor (admin) and help: a page made in the editor is what the help shows; a page that does not exist
-    ' is reported; the full-text search finds the page.
+    ' is reported; the search finds the page; the graphics check
+    ' reports a missing graphic.
     <Fact>
     Public Sub HelpPage_MadeInEditor_ShownAndFound()
         Dim seen = RunSeite1("Issue18Help", "ADMIN")
@@ -106,6 +107,7 @@ Public Class Issue18Tests
         Assert.Contains("SHOWN 1 Erste Schritte", seen)
         Assert.Contains("LINK Roman:00000", seen)
         Assert.Contains("FOUND 1", seen)
+        Assert.Contains("GRAPHIC 1,/nirgends/Bild.png,Grafikdatei fehlt", seen)
     End Sub
 End Class
 
@@ -198,6 +200,11 @@ Module Issue18Help
         Console.WriteLine("LINK " & String.Join(",", Find(h, "pan_Hilfe").Controls.OfType(Of Label)().Where(Function(l) l.Tag IsNot Nothing).Select(Function(l) l.Text & ":" & l.Tag.ToString())))
         Find(h, "t_Help_Search").Text = "Idee"
         Click(h, "pic_Search_Click")
-        Console.WriteLine("FOUND " & CType(Find(Application.OpenForms("Form_Suchergebnis"), "dgv_Suchergebnis"), DataGridView).Rows.Count)
+        Dim grid = CType(Find(Application.OpenForms("Form_Suchergebnis"), "dgv_Suchergebnis"), DataGridView)
+        Console.WriteLine("FOUND " & grid.Rows.Count)
+        text.Text &= "$/nirgends/Bild.png,_PosX_,PosY,Scale%$"
+        Click(f, "btn_Save_HelpPage_Click")
+        Click(f, "btn_CheckGraphics_Click")
+        Console.WriteLine("GRAPHIC " & String.Join(",", grid.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value)))
     End Sub
 End Module
