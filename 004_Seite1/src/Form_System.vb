@@ -48,6 +48,7 @@ Public Class Form_System
     t_ED_PLZ.Text = GetDBTableValue("T00_System", 1, "T00_PLZ").ToString
     t_ED_Wohnort.Text = GetDBTableValue("T00_System", 1, "T00_Ort").ToString
     t_ED_Email.Text = GetDBTableValue("T00_System", 1, "T00_Email").ToString
+    btn_Save_System.Enabled = False
 
     If pCategory = 0 Then  ' "TESTVERSION" (LIZENZFREI)
 
