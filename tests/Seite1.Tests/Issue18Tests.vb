@@ -96,7 +96,7 @@ Public Class Issue18Tests
         Assert.Contains("&CC=support@helpdesk.example", mail)
     End Sub
     ' Help editor (admin) and help: a page made in the editor is what the help shows; a page that does not exist
-    ' is reported; the search finds the page; the graphics check
+    ' is reported; one bookmark per page; the search finds the page; the graphics check
     ' reports a missing graphic.
     <Fact>
     Public Sub HelpPage_MadeInEditor_ShownAndFound()
@@ -106,6 +106,8 @@ Public Class Issue18Tests
         Assert.Contains("SAVED 1", seen)
         Assert.Contains("SHOWN 1 Erste Schritte", seen)
         Assert.Contains("LINK Roman:00000", seen)
+        Assert.Contains("BOX Diese Seite ist bereits als Lesezeichen gesetzt!", seen)
+        Assert.Contains("BOOKMARKS Erste Schritte", seen)
         Assert.Contains("FOUND 1", seen)
         Assert.Contains("GRAPHIC 1,/nirgends/Bild.png,Grafikdatei fehlt", seen)
     End Sub
@@ -198,6 +200,9 @@ Module Issue18Help
         Dim h = Application.OpenForms("Form_Hilfe")
         Console.WriteLine("SHOWN " & Find(h, "t_Help_ID").Text & " " & Find(h, "lbl_Seitentitel").Text)
         Console.WriteLine("LINK " & String.Join(",", Find(h, "pan_Hilfe").Controls.OfType(Of Label)().Where(Function(l) l.Tag IsNot Nothing).Select(Function(l) l.Text & ":" & l.Tag.ToString())))
+        Click(h, "SetBookmark_Click")
+        Click(h, "SetBookmark_Click")
+        Console.WriteLine("BOOKMARKS " & String.Join(",", Find(h, "pan_Lesezeichen").Controls.Cast(Of Control)().Select(Function(b) b.Text)))
         Find(h, "t_Help_Search").Text = "Idee"
         Click(h, "pic_Search_Click")
         Dim grid = CType(Find(Application.OpenForms("Form_Suchergebnis"), "dgv_Suchergebnis"), DataGridView)
