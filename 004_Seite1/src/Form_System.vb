@@ -43,6 +43,12 @@ Public Class Form_System
     End Select
 
     t_LicenseKey.Text = GetDBTableValue("T00_System", 1, "T00_LicenseKey").ToString
+    t_ED_Besitzer.Text = GetDBTableValue("T00_System", 1, "T00_Besitzer").ToString
+    t_ED_Strasse.Text = GetDBTableValue("T00_System", 1, "T00_Strasse").ToString
+    t_ED_PLZ.Text = GetDBTableValue("T00_System", 1, "T00_PLZ").ToString
+    t_ED_Wohnort.Text = GetDBTableValue("T00_System", 1, "T00_Ort").ToString
+    t_ED_Email.Text = GetDBTableValue("T00_System", 1, "T00_Email").ToString
+    btn_Save_System.Enabled = False
 
     If pCategory = 0 Then  ' "TESTVERSION" (LIZENZFREI)
 

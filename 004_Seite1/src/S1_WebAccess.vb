@@ -82,7 +82,7 @@ Module S1_WebAccess
     Public Sub Open_Website(ByVal URL As String)
         Try
             If Environment.OSVersion.Platform = PlatformID.Unix Then
-                Process.Start("xdg-open", URL)
+                Process.Start("xdg-open", """" & URL & """")
             Else
                 Process.Start(URL)
             End If
