@@ -27,17 +27,17 @@ Public Module Issue11User
         Return f1.GetType().GetProperty(name, Any).GetValue(f1)
     End Function
 
-    Sub Click(form As String, name As String)
+    Private Sub Click(form As String, name As String)
         Dim ctl = C(form, name)
         If TypeOf ctl Is Button Then ctl.PerformClick() Else ctl.GetType().GetMethod("OnClick", Any).Invoke(ctl, {EventArgs.Empty})
     End Sub
 
-    Sub Type(form As String, name As String, text As String)
+    Private Sub Type(form As String, name As String, text As String)
         C(form, name).Text = text
     End Sub
 
     ' A left click on a grid row, as the grids' CellMouseUp handlers see it.
-    Sub ClickRow(form As String, grid As String, row As Integer, Optional handler As String = "OnCellMouseUp")
+    Private Sub ClickRow(form As String, grid As String, row As Integer, Optional handler As String = "OnCellMouseUp")
         Dim g As DataGridView = C(form, grid)
         g.ClearSelection()
         g.Rows(row).Selected = True
@@ -51,24 +51,24 @@ Public Module Issue11User
         Return S1.GetType("Seite_1." & modul).GetMethod(method, Any).Invoke(Nothing, args)
     End Function
 
-    Sub See(text As String)
+    Private Sub See(text As String)
         Console.WriteLine("SEEN " & text)
     End Sub
 
-    Sub SeeGrid(form As String, grid As String)
+    Private Sub SeeGrid(form As String, grid As String)
         Dim g As DataGridView = C(form, grid)
         See(grid & ": " & String.Join(";", g.Rows.Cast(Of DataGridViewRow)().Select(
             Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell)().Where(Function(c1) c1.Visible).Select(Function(c1) CStr(c1.Value))))))
     End Sub
 
-    Sub Sql(command As String)
+    Private Sub Sql(command As String)
         Using con As New SqliteConnection("Data Source=" & Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Datenbank/Seite-1.ecc")
             con.Open()
             Call New SqliteCommand(command, con).ExecuteNonQuery()
         End Using
     End Sub
 
-    Sub SeeRows(sql As String)
+    Private Sub SeeRows(sql As String)
         Using con As New SqliteConnection("Data Source=" & Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Datenbank/Seite-1.ecc")
             con.Open()
             Using r = New SqliteCommand(sql, con).ExecuteReader()
@@ -79,15 +79,15 @@ Public Module Issue11User
         End Using
     End Sub
 
-    Sub Go(ParamArray actions As Action())
+    Private Sub Go(ParamArray actions As Action())
         For Each a In actions : Steps.Enqueue(a) : Next
     End Sub
 
-    Sub WaitUntil(condition As Func(Of Boolean))
+    Private Sub WaitUntil(condition As Func(Of Boolean))
         Steps.Enqueue(condition)
     End Sub
 
-    Sub WaitFor(form As String)
+    Private Sub WaitFor(form As String)
         Steps.Enqueue(New Func(Of Boolean)(Function() Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Visible AndAlso (x.Name = form OrElse x.Text = form))))
     End Sub
 
@@ -121,7 +121,7 @@ Public Module Issue11User
     End Sub
 
     ' A new project through Projekte > Neues Projekt, opened through Projektauswahl.
-    Sub NewProject()
+    Private Sub NewProject()
         Go(Sub() Click("Form_Schreibtisch", "pic_New_Projekt"),
            Sub() Type("Form_NeuesProjekt", "t_Projekttitel", "Der Roman"),
            Sub() Click("Form_NeuesProjekt", "btn_SaveNewProjekt"),
@@ -167,7 +167,7 @@ Public Module Issue11User
         Clock.Start()
     End Sub
 
-    Sub NewCard(desk As String, card As String, field As String, save As String, name As String)
+    Private Sub NewCard(desk As String, card As String, field As String, save As String, name As String)
         Go(Sub() Click("Form_Schreibtisch", desk),
            Sub() Type(card, field, name),
            Sub() Click(card, save))
@@ -197,7 +197,7 @@ Public Module Issue11User
     End Sub
 
     ' Anna's relationship to Bruno, from Anna's card.
-    Sub Relate(text As String)
+    Private Sub Relate(text As String)
         Go(Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
            Sub() Click("Form_Charaktere", "btn_Create_Beziehung"),
            Sub() C("Form_Beziehung", "rb_Character").Checked = True,
@@ -208,13 +208,13 @@ Public Module Issue11User
     End Sub
 
     ' The user picks a file in the open file dialog: types its name and presses Open.
-    Sub PickFile(dialog As FileDialog, file As String)
+    Private Sub PickFile(dialog As FileDialog, file As String)
         Dim field = Function(n As String) GetType(FileDialog).GetField(n, Any).GetValue(dialog)
         field("fileNameComboBox").Text = file
         field("openSaveButton").PerformClick()
     End Sub
 
-    Sub ClickPicture(slot As Integer, button As MouseButtons)
+    Private Sub ClickPicture(slot As Integer, button As MouseButtons)
         Dim pic = C("Form_Album", "pic_Album_" & slot)
         pic.GetType().GetMethod("OnMouseUp", Any).Invoke(pic, {New MouseEventArgs(button, 1, 5, 5, 0)})
     End Sub

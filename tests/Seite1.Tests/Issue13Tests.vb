@@ -140,7 +140,7 @@ Public Module Issue13Jobs
     End Sub
 
     ' opens the event editor, names the event, sets it up, saves it ("OK") and waits for the editor's dialog to end
-    Sub Edit(open As Action, title As String, setup As Action(Of Form))
+    Private Sub Edit(open As Action, title As String, setup As Action(Of Form))
         Todo.Enqueue(open)
         Todo.Enqueue(Sub()
             C(Frm("Form_Ereignis"), "t_Ereignis").Text = title
@@ -150,7 +150,7 @@ Public Module Issue13Jobs
         Todo.Enqueue(Sub() Return)
     End Sub
 
-    Sub Series(f As Form, interval As String, count As Integer)
+    Private Sub Series(f As Form, interval As String, count As Integer)
         C(f, "ch_Loop").Checked = True
         C(f, interval).Checked = True
         C(f, "nud_X_Tage").Value = 10
@@ -158,7 +158,7 @@ Public Module Issue13Jobs
         C(f, "nud_LoopCt").Value = count
     End Sub
 
-    Sub Day(d As Integer)
+    Private Sub Day(d As Integer)
         Click(Find(Frm("Form_Jahresübersicht"), Function(x) New Date(1990, 3, d).Equals(x.Tag)))
     End Sub
 
@@ -186,7 +186,7 @@ Public Module Issue13Jobs
     End Function
 
     ' a right click on ctl (as Mono's: the menu learns its source control), then the menu's item
-    Sub Menu(form As String, menuName As String, ctl As Control, item As String)
+    Private Sub Menu(form As String, menuName As String, ctl As Control, item As String)
         Dim m As ContextMenuStrip = C(Frm(form), menuName)
         m.GetType().GetMethod("SetSourceControl", BF).Invoke(m, {ctl})
         m.Show(ctl, 5, 5)
@@ -229,15 +229,15 @@ Public Module Issue13Jobs
         Return owner.GetType().GetProperty(name, BF).GetValue(owner)
     End Function
 
-    Sub Click(owner As Object, Optional name As String = Nothing)
+    Private Sub Click(owner As Object, Optional name As String = Nothing)
         Raise(If(name Is Nothing, owner, C(owner, name)), "OnClick", EventArgs.Empty)
     End Sub
 
-    Sub Raise(ctl As Object, method As String, arg As Object)
+    Private Sub Raise(ctl As Object, method As String, arg As Object)
         ctl.GetType().GetMethod(method, BF, Nothing, {arg.GetType()}, Nothing).Invoke(ctl, {arg})
     End Sub
 
-    Sub Say(text As String)
+    Private Sub Say(text As String)
         Console.WriteLine("J13 " & text)
     End Sub
 End Module
