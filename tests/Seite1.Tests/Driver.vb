@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' Each test starts the program with its windows on one display: they run one after another.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ' The user in the tests: run by them as its own process (mono Seite1.Tests.exe), it starts Seite 1 as the program
 ' starts (its Main, in this process), answers every message box with its first button, and once the desk is up
 ' reports what it sees and closes it. All it sees goes to stdout: "BOX text" (line ends as |), "DESK title|visible",

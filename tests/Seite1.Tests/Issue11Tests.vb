@@ -405,7 +405,7 @@ Public Class Issue11Tests
     End Sub
 
     ' Four titled pictures (a picture without a title is not kept), the trial's limit, zoom, delete.
-    <Fact(Skip:="Open: since the merge with the other jobs the desk list of characters stays empty after a card is saved in this run; to be found")>
+    <Fact>
     Public Sub Album_PicturesUpToTheLimitZoomDelete()
         Dim seen = Run("Album")
 
@@ -427,7 +427,7 @@ Public Class Issue11Tests
     End Sub
 
     ' The PDF is copied into the research folder, linked, and handed to the PDF viewer by its path.
-    <Fact(Skip:="Open: since the merge with the other jobs the desk list of characters stays empty after a card is saved in this run; to be found")>
+    <Fact>
     Public Sub Research_PdfAttachedCopiedAndOpened()
         Dim seen = Run("Research")
 
