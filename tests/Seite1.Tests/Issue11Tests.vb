@@ -47,9 +47,6 @@ Public Module Issue11User
         g.GetType().GetMethod(handler, Any).Invoke(g, {args})
     End Sub
 
-    Private Function CallModule(modul As String, method As String, ParamArray args As Object()) As Object
-        Return S1.GetType("Seite_1." & modul).GetMethod(method, Any).Invoke(Nothing, args)
-    End Function
 
     Private Sub See(text As String)
         Console.WriteLine("SEEN " & text)
