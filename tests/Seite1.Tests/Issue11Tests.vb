@@ -1,4 +1,4 @@
-Imports System.Diagnostics
+﻿Imports System.Diagnostics
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
@@ -205,10 +205,17 @@ Public Module Issue11User
     End Sub
 
     ' The user picks a file in the open file dialog: types its name and presses Open.
-    Private Sub PickFile(dialog As FileDialog, file As String)
-        Dim field = Function(n As String) GetType(FileDialog).GetField(n, Any).GetValue(dialog)
-        field("fileNameComboBox").Text = file
-        field("openSaveButton").PerformClick()
+    ' Picks the file in the open dialog, again on each tick while the dialog still stands (Mono fills it in late).
+    Private Sub PickFile(title As String, form As String, dialog As String, file As String)
+        WaitFor(title)
+        Steps.Enqueue(New Func(Of Boolean)(
+            Function()
+                If Not Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Visible AndAlso x.Text = title) Then Return True
+                Dim field = Function(n As String) GetType(FileDialog).GetField(n, Any).GetValue(C(form, dialog))
+                field("fileNameComboBox").Text = file
+                field("openSaveButton").PerformClick()
+                Return False
+            End Function))
     End Sub
 
     Private Sub ClickPicture(slot As Integer, button As MouseButtons)
@@ -230,8 +237,7 @@ Public Module Issue11User
            Sub() Click("Form_Charaktere", "btn_Album_Charaktere"))
         For Each pick In {(1, ""), (1, "Porträt"), (2, "Haus"), (3, "Hund"), (4, "Auto")}
             Go(Sub() ClickPicture(pick.Item1, MouseButtons.Left))
-            WaitFor("Bild auswählen")
-            Go(Sub() PickFile(C("Form_Album", "OpenFileDialogAlbum"), picture))
+            PickFile("Bild auswählen", "Form_Album", "OpenFileDialogAlbum", picture)
             WaitFor("Form_Texteingabe")
             Go(Sub() Type("Form_Texteingabe", "t_Eingabe", pick.Item2), Sub() Click("Form_Texteingabe", "btn_OK"))
         Next
@@ -258,8 +264,7 @@ Public Module Issue11User
            Sub() Click("Form_Recherche", "btn_Save_Recherche"),
            Sub() ClickRow("Form_Schreibtisch", "dgv_Recherche", 0),
            Sub() Click("Form_Recherche", "btn_New_PDF"))
-        WaitFor("PDF-Recherchedatei auswählen")
-        Go(Sub() PickFile(C("Form_Recherche", "ofd_New_PDF"), pdf))
+        PickFile("PDF-Recherchedatei auswählen", "Form_Recherche", "ofd_New_PDF", pdf)
         WaitUntil(Function() C("Form_Recherche", "lbo_PDF_Filenames").Items.Count > 0)
         Go(Sub() C("Form_Recherche", "lbo_PDF_Filenames").SelectedIndex = 0,
            Sub() C("Form_Recherche", "lbo_PDF_Filenames").GetType().GetMethod("OnDoubleClick", Any).Invoke(C("Form_Recherche", "lbo_PDF_Filenames"), {EventArgs.Empty}),
