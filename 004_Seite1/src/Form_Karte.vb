@@ -289,6 +289,7 @@ Public Class Form_Karte
                         ' The marker itself is hidden and a semi-transparent topmost copy (MMForm)
                         ' is moved instead. MouseUp on MMForm places the panel and shows it again.
                         AktMM.Visible = False
+                        AktMM.Capture = False      ' under Mono the pointer would stay with the hidden panel
                         NewForm = MMForm
                         NewForm.Location = Pan_Karte.PointToScreen(AktMM.Location)
                         NewForm.Tag = AktMM
@@ -554,10 +555,10 @@ Public Class Form_Karte
         If e.KeyCode = Keys.Escape Or e.KeyCode = Keys.Enter And
             Not My.Computer.Keyboard.ShiftKeyDown Then
             If e.KeyCode = Keys.Return Then
-                ' The Enter key's own line break reaches the box before KeyUp fires, so every CRLF
-                ' pair is stripped here, including breaks added earlier with Shift+Enter. The
-                ' Escape path keeps them.
-                AktTB.Text = TB.Text.Replace(vbCrLf, "")
+                ' The Enter key's own line break reaches the box before KeyUp fires, so every line
+                ' break (CRLF, or LF under Mono) is stripped here, including breaks added earlier
+                ' with Shift+Enter. The Escape path keeps them.
+                AktTB.Text = TB.Text.Replace(vbCrLf, "").Replace(vbLf, "")
             Else
                 AktTB.Text = TB.Text
             End If

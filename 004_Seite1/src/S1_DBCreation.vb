@@ -856,7 +856,8 @@ Module S1_DBCreation
 										FontColor As Integer,
 										BGColor As Integer,
 										MarkerTyp As Byte,
-										MarkerColor As Integer) As Long
+										MarkerColor As Integer,
+										Optional Filename As String = "") As Long
 
 		Dim myRecordset As ADODB._Recordset
 
@@ -867,8 +868,8 @@ Module S1_DBCreation
 		myRecordset.Fields("T52_PosX").Value = PosX
 		myRecordset.Fields("T52_PosY").Value = PosY
 		myRecordset.Fields("T52_Text").Value = Text
-		' T52_Filename always starts empty, because this routine has no parameter for it.
-		myRecordset.Fields("T52_Filename").Value = ""
+		' Filename is the marker's texture name; Restore_Karten passes none and sets it afterwards.
+		myRecordset.Fields("T52_Filename").Value = Filename
 		myRecordset.Fields("T52_FontColor").Value = FontColor
 		myRecordset.Fields("T52_BGColor").Value = BGColor
 		' MarkerTyp is a Byte, so marker types are limited to 0 to 255.

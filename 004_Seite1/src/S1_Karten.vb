@@ -217,7 +217,11 @@ Module S1_Karten
     Public Sub Clear_KartenMask(Optional Name As String = "")
         Dim F As Form_Karte = Form_Karte
         With F.tab_Karten
-            .TabPages.Clear()
+            ' Disposed, not only removed: under Mono a removed map panel still got its queued mouse
+            ' events and read the selected tab, which is -1 once the last plan is deleted.
+            Do While .TabPages.Count > 0
+                .TabPages(0).Dispose()
+            Loop
         End With
         With F.btn_Save_Karte
             .Enabled = True
@@ -939,7 +943,7 @@ Module S1_Karten
                             If Not IsNothing(Label) Then
                                 'neuen Record erzeugen und ID zuweisen
                                 If MM.MapMarker_ID = 0 Then
-                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left, MM.MapMarkerPanel.Top, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb)
+                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left, MM.MapMarkerPanel.Top, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb, If(IsNothing(MM.MapMarkerPanel.BackgroundImage), "", MM.MapMarkerPanel.BackgroundImage.Tag.ToString))
                                     Karte.MapMarkers(mli) = MM
                                 End If
                             End If
@@ -994,7 +998,7 @@ Module S1_Karten
                                 Label = MM.MapMarkerPanel.Controls("Textlabel")
 
                                 If MM.MapMarker_ID = 0 Then     'nur neu Anzulegende eintragen
-                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left, MM.MapMarkerPanel.Top, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb)
+                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left, MM.MapMarkerPanel.Top, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb, If(IsNothing(MM.MapMarkerPanel.BackgroundImage), "", MM.MapMarkerPanel.BackgroundImage.Tag.ToString))
                                     Karte.MapMarkers(mli) = MM
                                 End If
 
@@ -1023,7 +1027,7 @@ Module S1_Karten
                                 ML.MapLine_ID = Create_MapLineRec(ID, ML.MapLineStartTyp, ML.MapLineEndTyp, ML.MapLineLinienTyp, ML.MapLineColor.ToArgb, ML.MapLineLinienDicke)
                                 Dim c As Integer = 0
                                 For Each MLP In ML.MapLinePoints
-                                    Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
+                                    ML.MapLinePoints(c).MapLinePoint_ID = Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
                                     c += 1
                                 Next
                                 'veränderte Map-Line wieder speichern
@@ -1089,8 +1093,9 @@ Module S1_Karten
                                 ML.MapLine_ID = Create_MapLineRec(ID, ML.MapLineStartTyp, ML.MapLineEndTyp, ML.MapLineLinienTyp, ML.MapLineColor.ToArgb, ML.MapLineLinienDicke)
                                 For mlpi As Integer = 0 To ML.MapLinePoints.Count - 1
                                     MLP = ML.MapLinePoints(mlpi)
-                                    Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
+                                    ML.MapLinePoints(mlpi).MapLinePoint_ID = Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
                                 Next
+                                Karte.MapLines(lli) = ML
                             End If
                         Next
                     End If

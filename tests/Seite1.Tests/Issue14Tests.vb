@@ -100,6 +100,7 @@ Public Module Issue14Jobs
         Cursor.Position = pan.PointToScreen(New Point(620, 320))
         Go(fk, "Handle_MMForm_MouseUp", C(fk, "MMForm"), Mouse(MouseButtons.Left))
         C(fk, "btn_Save_Karte").PerformClick()
+        C(fk, "btn_Save_Karte").PerformClick()   ' saved once more: lines and points are kept, not made anew
         C(fk, "btn_OK").PerformClick()
         ' reopened, then the plan deleted
         Raise(C(desk, "pic_Plans"), "OnClick", EventArgs.Empty)
