@@ -1067,7 +1067,7 @@ Partial Class Form_Projekt
         Me.nud_Breite.Size = New System.Drawing.Size(65, 44)
         Me.nud_Breite.TabIndex = 1021
         Me.nud_Breite.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.nud_Breite.Value = New Decimal(New Integer() {100, 0, 0, 0})
+        Me.nud_Breite.Value = New Decimal(New Integer() {200, 0, 0, 0})
         '
         'nud_Höhe
         '
@@ -1078,7 +1078,7 @@ Partial Class Form_Projekt
         Me.nud_Höhe.Size = New System.Drawing.Size(65, 44)
         Me.nud_Höhe.TabIndex = 1022
         Me.nud_Höhe.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.nud_Höhe.Value = New Decimal(New Integer() {100, 0, 0, 0})
+        Me.nud_Höhe.Value = New Decimal(New Integer() {300, 0, 0, 0})
         '
         'lbl_Breite
         '

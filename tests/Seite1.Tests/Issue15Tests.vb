@@ -135,10 +135,6 @@ Module Issue15Jobs
         Click(Desk, "pic_New_Projekt", "Form_NeuesProjekt")
         Act(Sub() M(Fm("Form_NeuesProjekt"), "t_Projekttitel").Text = "Mein Roman")
         Click(Fm("Form_NeuesProjekt"), "btn_SaveNewProjekt")
-        ' To print: margins of 2, as the text control takes the project's page values in its PageUnit (cm).
-        For Each f In If(Environment.GetEnvironmentVariable("S1_JOB") = "Drucken", {"links", "rechts", "oben", "unten"}, {})
-            Act(Sub() Run(S1.GetType("Seite_1.S1_Database"), "SetDBTableValue1", "T01_Projekt", 1, "T01_Rand_" & f, 2, False))
-        Next
         OpenProject()
         For Each t In chapters
             Click(Km(), "btn_New_Kapitel", "Form_Kapitel")

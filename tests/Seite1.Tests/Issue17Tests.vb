@@ -268,6 +268,8 @@ Public Class Issue17Tests
         Dim opf = File.ReadAllText(ex & ".opf")
         Assert.Contains("<dc:title>Der Roman</dc:title>", opf)
         Assert.Contains("<itemref idref=""kap1""/>" & vbCrLf & "    <itemref idref=""kap3""/>", opf.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf))
+        ' The new project keeps the preset user-defined paper size, not the designer's 100 x 100 of the size fields.
+        Assert.Equal("0 200x300", Db("Select T01_PapierformatRef || ' ' || T01_Papierbreite || 'x' || T01_Papierhoehe from T01_Projekt"))
     End Sub
 
     ' Needs the CUPS queue FilePrinter (cups-pdf, default printer), which writes PDFs to ~/PDF.

@@ -81,8 +81,9 @@ Namespace NorvoZo
     End Enum
 
     ''' <summary>
-    ''' Unit of PageSize and PageMargins. Until PageUnit is set, the values are hundredths of an
-    ''' inch (the designer's 827 x 1170 is an A4 page).
+    ''' Unit in which the ruler and dialogs show the page. Once PageUnit is set (either unit), PageSize
+    ''' and PageMargins are in millimetres; until then they are hundredths of an inch (the designer's
+    ''' 827 x 1170 is an A4 page).
     ''' </summary>
     Public Enum MeasuringUnit
         Centimeter = 1

@@ -352,7 +352,7 @@ Namespace NorvoZo
         End Property
     End Class
 
-    ''' <summary>Page margins, in the control's PageUnit. A section's margins count once one is set.</summary>
+    ''' <summary>Page margins, in millimetres once the control's PageUnit is set (see MeasuringUnit). A section's margins count once one is set.</summary>
     Public Class PageMargins
         Private t, l, r, b As Double
         Friend IsSet As Boolean
@@ -401,7 +401,7 @@ Namespace NorvoZo
         End Property
     End Class
 
-    ''' <summary>Page size, in the control's PageUnit.</summary>
+    ''' <summary>Page size, in millimetres once the control's PageUnit is set (see MeasuringUnit).</summary>
     Public Class PageSize
         Public Property Width As Double
         Public Property Height As Double

@@ -222,7 +222,7 @@ Namespace NorvoZo
 
         Public ReadOnly Property PageSize As New PageSize(827, 1169)
         Public ReadOnly Property PageMargins As New PageMargins(100, 100, 100, 100)
-        ''' <summary>Unit of PageSize and PageMargins; 0 (not set) is hundredths of an inch.</summary>
+        ''' <summary>Unit of the ruler and dialogs; once set, PageSize and PageMargins are in millimetres (0, not set: hundredths of an inch).</summary>
         Public Property PageUnit As MeasuringUnit
         Public Property Landscape As Boolean
         Public Property ViewMode As ViewMode
@@ -441,9 +441,7 @@ Namespace NorvoZo
         ''' <summary>Size of the page in points.</summary>
         Friend Function UnitToPoints(v As Double) As Double
             Select Case PageUnit
-                Case MeasuringUnit.Centimeter
-                    Return v * 72.0 / 2.54
-                Case MeasuringUnit.Millimeter
+                Case MeasuringUnit.Centimeter, MeasuringUnit.Millimeter
                     Return v * 72.0 / 25.4
                 Case Else
                     Return v * 0.72
