@@ -196,8 +196,9 @@ Public Module Issue11User
     ' Anna's relationship to Bruno, from Anna's card.
     Private Sub Relate(text As String)
         Go(Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 0),
-           Sub() Click("Form_Charaktere", "btn_Create_Beziehung"),
-           Sub() C("Form_Beziehung", "rb_Character").Checked = True,
+           Sub() Click("Form_Charaktere", "btn_Create_Beziehung"))
+        WaitFor("Form_Beziehung")
+        Go(Sub() C("Form_Beziehung", "rb_Character").Checked = True,
            Sub() C("Form_Beziehung", "cb_BeziehungZu").SelectedIndex = 1,
            Sub() Type("Form_Beziehung", "t_Beschreibung", text),
            Sub() Type("Form_Beziehung", "t_Beschreibung2", text & "-Gegen"),
