@@ -198,8 +198,9 @@ Module EC_Hilfe
         Loop
         TTop = 5
         ' Splitting on CR leaves the LF of a CRLF at the start of the next piece. It is handled as
-        ' a character below and adds the paragraph spacing.
-        Worte = RawText.Split(vbCr)
+        ' a character below and adds the paragraph spacing. The editor's text box on Mono ends lines with LF
+        ' alone, so every line end is made CRLF first.
+        Worte = RawText.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf).Split(vbCr)
         SumLen = LeftBorder
 
         For i = 0 To Worte.Count - 1
@@ -488,6 +489,9 @@ Module EC_Hilfe
                     MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
             End If
             CloseDBCon()
+            ' Mono's ShowDialog disables every open form, the hidden help too, until the dialog closes; the help
+            ' called from a dialog must stay usable.
+            .Enabled = True
             .BringToFront()
         End With
     End Sub

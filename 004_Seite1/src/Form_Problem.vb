@@ -85,8 +85,8 @@ Public Class Form_Problem
         End Select
 
         ' Percent must be encoded first, or the %26 and %23 added after it would be encoded again.
-        ' For example, "50% & more" becomes "50%25 %26 more".
-        WK_Message &= t_Problembeschreibung.Text.Replace("%", "%25").Replace("&", "%26").Replace("#", "%23").Replace(vbNewLine, "%0D") & "%0DScreenshots bitte ggf. unter dieser Zeile einfügen...%0D%0D%0D"
+        ' For example, "50% & more" becomes "50%25 %26 more". The text box on Mono ends lines with LF alone.
+        WK_Message &= t_Problembeschreibung.Text.Replace("%", "%25").Replace("&", "%26").Replace("#", "%23").Replace(vbNewLine, "%0D").Replace(vbLf, "%0D") & "%0DScreenshots bitte ggf. unter dieser Zeile einfügen...%0D%0D%0D"
 
         WK_Message &= "Lizenzinformationen:%0D"
         WK_Message &= WK_Besitzer & "%0D"

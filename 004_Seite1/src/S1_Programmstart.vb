@@ -78,6 +78,9 @@ Module S1_Programmstart
             End Select
         Next
 
+        ' F1 öffnet in jedem Formular seine Hilfeseite (HelpRequested)
+        Application.AddMessageFilter(New F1HelpFilter)
+
         ' Verzeichnisse des Programms anlegen
         Try
             For Each Ordner As String In {InstallPath, BinPath, UserdataPath, BGPicturesPath, DataBasePath, AlbumPath,
@@ -161,5 +164,33 @@ Module S1_Programmstart
         End With
         Return 0
     End Function
+
+    ''' <summary>
+    ''' Unter Windows wird die Taste F1 zur Hilfe-Anforderung (WM_HELP) an das Control mit dem Fokus, die zu seinen
+    ''' Eltern weitergeht, bis eines HelpRequested behandelt. Mono tut das nicht; dieser Filter ruft dort den
+    ''' HelpRequested-Handler des nächsten Controls auf, das einen hat (unter Windows heißt der Schlüssel anders: der
+    ''' Filter bleibt untätig).
+    ''' </summary>
+    Private Class F1HelpFilter
+        Implements IMessageFilter
+
+        Private Const WM_KEYDOWN As Integer = &H100
+        Private Shared ReadOnly HelpKey As Object = GetType(Control).GetField("HelpRequestedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
+        Private Shared ReadOnly EventsOf As Reflection.PropertyInfo = GetType(ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            If m.Msg <> WM_KEYDOWN OrElse m.WParam.ToInt32 <> Keys.F1 OrElse HelpKey Is Nothing Then Return False
+            Dim Ctl As Control = Control.FromChildHandle(m.HWnd)
+            Do Until Ctl Is Nothing
+                Dim Handler As HelpEventHandler = CType(CType(EventsOf.GetValue(Ctl), ComponentModel.EventHandlerList)(HelpKey), HelpEventHandler)
+                If Handler IsNot Nothing Then
+                    Handler(Ctl, New HelpEventArgs(Control.MousePosition))
+                    Return True
+                End If
+                Ctl = Ctl.Parent
+            Loop
+            Return False
+        End Function
+    End Class
 
 End Module

@@ -28,8 +28,8 @@ Public Class Issue18Tests
         End Using
     End Function
 
-    Private Function Sql(text As String) As Object
-        Using con As New SqliteConnection("Data Source=" & Install & "Userdata/Datenbank/Seite-1.ecc")
+    Private Function Sql(text As String, Optional db As String = "Userdata/Datenbank/Seite-1.ecc") As Object
+        Using con As New SqliteConnection("Data Source=" & Install & db)
             con.Open()
             Using cmd As New SqliteCommand(text, con)
                 Return cmd.ExecuteScalar()
@@ -110,6 +110,18 @@ Public Class Issue18Tests
         Assert.Contains("BOOKMARKS Erste Schritte", seen)
         Assert.Contains("FOUND 1", seen)
         Assert.Contains("GRAPHIC 1,/nirgends/Bild.png,Grafikdatei fehlt", seen)
+    End Sub
+    ' F1 in the problem report opens its page (74) from the help database; a link there, then back to it.
+    <Fact>
+    Public Sub F1_OpensTheFormsHelpPage_Back()
+        RunSeite1("")
+        Sql("Insert into T01_Helptext (T01_ID, T01_Title, T01_Text, T01_Parent) values (74, 'Problem melden', 'Siehe {00075:Kontakt}', 0), (75, 'Kontakt', 'Support', 0)", "System/Help.ecc")
+
+        Dim seen = RunSeite1("Issue18F1")
+
+        Assert.Contains("F1 74 Problem melden", seen)
+        Assert.Contains("LINK 75 Kontakt", seen)
+        Assert.Contains("BACK 74 Problem melden", seen)
     End Sub
 End Class
 
@@ -227,6 +239,28 @@ Module Issue18Help
         Click(f, "btn_Save_HelpPage_Click")
         Click(f, "btn_CheckGraphics_Click")
         Console.WriteLine("GRAPHIC " & String.Join(",", grid.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value)))
+    End Sub
+End Module
+
+Module Issue18F1
+    Public Function Run(Seite1 As Assembly) As Boolean
+        Return PlayAfterTick(Sub() Play(Seite1))
+    End Function
+
+    Private Sub Play(Seite1 As Assembly)
+        Click(Application.OpenForms("Form_Schreibtisch"), "tsbtn_Problem_Click")
+        Dim f = Application.OpenForms("Form_Problem")
+        ' The key F1 as the program's message filter gets it, in the description box (SendKeys reaches no window here).
+        Dim filter = CType(Activator.CreateInstance(Seite1.GetType("Seite_1.S1_Programmstart+F1HelpFilter"), True), IMessageFilter)
+        filter.PreFilterMessage(Message.Create(Find(f, "t_Problembeschreibung").Handle, &H100, New IntPtr(Keys.F1), IntPtr.Zero))
+        Dim h = Application.OpenForms("Form_Hilfe")
+        Console.WriteLine("F1 " & Find(h, "t_Help_ID").Text & " " & Find(h, "lbl_Seitentitel").Text)
+        Dim link = Find(h, "pan_Hilfe").Controls.OfType(Of Label)().First(Function(l) l.Tag IsNot Nothing)
+        Seite1.GetType("Seite_1.EC_Hilfe").GetMethod("LinkLabel_Click", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {link, EventArgs.Empty})
+        Console.WriteLine("LINK " & Find(h, "t_Help_ID").Text & " " & Find(h, "lbl_Seitentitel").Text)
+        Click(h, "pic_BackToLastPage_Click")
+        Console.WriteLine("BACK " & Find(h, "t_Help_ID").Text & " " & Find(h, "lbl_Seitentitel").Text)
+        f.Close()
     End Sub
 End Module
 
