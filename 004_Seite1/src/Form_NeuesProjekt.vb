@@ -6,6 +6,7 @@ Public Class Form_NeuesProjekt
             Form_Manuskript.BringToFront()
         End If
         ' Hides whether or not the save succeeded.
-        Me.Close()
+        DialogResult = DialogResult.OK
+        Me.Hide()
     End Sub
 End Class
