@@ -167,9 +167,10 @@ Public Class Form_Kapitel
 
     Private Sub btn_LoadText_Click(sender As Object, e As EventArgs) Handles btn_LoadText.Click
 
-        ' Hiding skips the Closing prompt, so unsaved edits are not asked about here.
+        ' The result ends the dialog; Closing asks about unsaved edits first.
         OpenText = True
 
+        DialogResult = DialogResult.OK
         Me.Hide()
 
 

@@ -31,6 +31,8 @@ Public Class Form_Kapitelmanager
     ''' </summary>
     Private Sub Form_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = ChrW(Keys.Escape) Then
+            ' Not Cancel, which Closing answers by setting the desk button to the chapter selection.
+            DialogResult = DialogResult.Abort
             Me.Hide()
         End If
     End Sub
@@ -297,6 +299,7 @@ Public Class Form_Kapitelmanager
             Else
                 Form_Export.Height = 725
             End If
+            DialogResult = DialogResult.OK
             Me.Hide()
             OpenExportDialog()
         End If

@@ -52,6 +52,7 @@ Public Class Form_Notiz
             btn_Save_Notiz.Enabled = False
             S1_GlobalFunctions.SetCancelButtonText(btn_Cancel, btn_Save_Notiz)
         End If
+        DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

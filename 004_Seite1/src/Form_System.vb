@@ -151,7 +151,10 @@ Public Class Form_System
 
   Private Sub btn_Save_System_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Save_System.Click
 
-    If SaveProgramSettings() = 0 Then Me.Hide()
+    If SaveProgramSettings() = 0 Then
+      DialogResult = DialogResult.OK
+      Me.Hide()
+    End If
 
   End Sub
 
