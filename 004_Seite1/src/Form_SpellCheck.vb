@@ -46,6 +46,15 @@ Public Class Form_SpellCheck
         e.Cancel = True
     End Sub
 
+    Private Sub Form_SpellCheck_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        ' Mono's ShowDialog enables the forms it disabled only when the dialog is closed, and Closing is cancelled.
+        If Not Visible Then
+            For Each OpenForm As Form In Application.OpenForms
+                OpenForm.Enabled = True
+            Next
+        End If
+    End Sub
+
     Private Sub tv_Synonyms_Alternativen_Click(sender As Object, e As TreeNodeMouseClickEventArgs) Handles tv_Synonyms.NodeMouseClick
         If IsNothing(tv_Synonyms.SelectedNode) = False Then
             ' Only synonym nodes carry a Tag; group titles and the placeholder yield Nothing.
@@ -53,6 +62,8 @@ Public Class Form_SpellCheck
             If IsNothing(UserResult) Then
                 MsgBox("Du musst einen Begriff aus dieser Gruppe auswählen, NICHT den Gruppen-Titel.", , "Thesaurus-Fehler")
             Else
+                ' Closing keeps the pick only with a result other than Cancel, which Mono's ShowDialog leaves from the last call.
+                DialogResult = DialogResult.OK
                 Me.Hide()
             End If
         End If

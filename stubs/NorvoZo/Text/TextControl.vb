@@ -802,6 +802,11 @@ Namespace NorvoZo
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             Flush()
             MyBase.OnKeyDown(e)
+            ' Mono's own paste loses umlauts and line breaks: the clipboard text goes in as one undo step
+            If e.KeyData = (Keys.Control Or Keys.V) AndAlso Not e.Handled AndAlso Clipboard.ContainsText Then
+                Selection.Text = Clipboard.GetText
+                e.Handled = True
+            End If
         End Sub
 
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
