@@ -194,6 +194,7 @@ Partial Public Class Form_Terminkalender
         Form_Ereignis.t_EreignisOrt.SelectionLength = 0
         Form_Ereignis.Hide()
         Form_Ereignis.ShowDialog()
+        Load_Terminkalender(Form_Ereignis.dt_StartDatum.Value)
 
 
     End Sub

@@ -519,24 +519,22 @@ Module S1_Ereignis
             Else
                 ' => Ursprungs-Ereignis: existierende Wiederholungen löschen
                 '------------------------------------------------------------
-                If bytLooped = 1 Then ' aktualisieren des Loops
-                    Dim DS_LoopRec As Recordset
-                    Dim Loopcount As Long
+                Dim DS_LoopRec As Recordset
+                Dim Loopcount As Long
 
-                    DS_LoopRec = New Recordset
-                    Loopcount = ACC_ExecSelect("Select * from T06_Wiederholung where (T06_EreignisRef = " &
-                                   ER_ID.ToString & " ) and (T06_Filter = 0)", DS_LoopRec)
-                    If Loopcount > 0 Then
-                        While Not DS_LoopRec.EOF
-                            DS_LoopRec.Fields("T06_EreignisRef").Value = 0
-                            DS_LoopRec.Fields("T06_Datum").Value = Today
-                            DS_LoopRec.Fields("T06_Filter").Value = 1
-                            DS_LoopRec.MoveNext()
-                        End While
-                        DS_LoopRec.UpdateBatch()
-                    End If
-                    DS_LoopRec.Close()
+                DS_LoopRec = New Recordset
+                Loopcount = ACC_ExecSelect("Select * from T06_Wiederholung where (T06_EreignisRef = " &
+                               ER_ID.ToString & " ) and (T06_Filter = 0)", DS_LoopRec)
+                If Loopcount > 0 Then
+                    While Not DS_LoopRec.EOF
+                        DS_LoopRec.Fields("T06_EreignisRef").Value = 0
+                        DS_LoopRec.Fields("T06_Datum").Value = Today
+                        DS_LoopRec.Fields("T06_Filter").Value = 1
+                        DS_LoopRec.MoveNext()
+                    End While
+                    DS_LoopRec.UpdateBatch()
                 End If
+                DS_LoopRec.Close()
             End If
 
             lngCount = ACC_ExecSelect("Select * from T05_Ereignis where T05_ID = " & ER_ID.ToString, DS_Ereignis)
@@ -678,6 +676,7 @@ Module S1_Ereignis
             Dim lngReferenzID As Long
             Dim bytTable As Byte
             Dim bolFound As Boolean
+            Dim bolOrt As Boolean = False
             Dim idx As Integer
 
             ReDim Beteiligte(lngCount)
@@ -698,6 +697,7 @@ Module S1_Ereignis
                     Case CByte(2) ' Ort
                         ' The place row is kept and repointed to t_Ort_ID, also when that is "0".
                         DS_Ereignis.Fields("T48_ReferenzID").Value = CLng(Form_Ereignis.t_Ort_ID.Text)
+                        bolOrt = True
                     Case CByte(en_Beziehung.Kapitel) ' Kapitel
                         Kapitel(idxKapitel) = CLng(DS_Ereignis.Fields("T48_ReferenzID").Value)
                         bolFound = False
@@ -743,6 +743,10 @@ Module S1_Ereignis
                 Next
                 If Not bolExists Then Create_CrossRefEreignisRec(ER_ID, CByte(en_Beziehung.Kapitel), lngKapitel)
             Next
+            ' A place chosen for an event that had links but no place yet gets its row here.
+            If Not bolOrt And Form_Ereignis.t_Ort_ID.Text > "0" Then
+                Create_CrossRefEreignisRec(ER_ID, CByte(2), CLng(Form_Ereignis.t_Ort_ID.Text))
+            End If
         Else
             ' The event has no active links yet, so every listed character, the place and each
             ' chapter are created fresh.

@@ -72,10 +72,20 @@ Public Module Issue13Jobs
     Public Sub Ereignis()
         Todo.Enqueue(Sub() Say("BLOCK " & Block("Hafen").Text.Replace(vbCrLf, "|")))
         Edit(Sub() Menu("Form_Terminkalender", "cm_Termine", Hour(10), "tsbtn_Create_Ereignis"), "Training", Sub(f) Series(f, "rb_wöchentlich", 5))
+        ' a place, chosen for the first event (which has links, but no place yet) as it is made multi-day; the day view
+        ' then lists it on its first day
+        Todo.Enqueue(Sub() Click(Frm("Form_Schreibtisch"), "btn_Create_Ort"))
+        Todo.Enqueue(Sub()
+            C(Frm("Form_Orte"), "t_Bezeichnung").Text = "Kai"
+            Click(Frm("Form_Orte"), "btn_Save_Ort")
+        End Sub)
         Edit(Sub() Click(Block("Hafen")), "Treffen am Hafen", Sub(f)
             C(f, "rb_mehrtägig").Checked = True
             C(f, "dt_EndDatum").Value = New Date(1990, 3, 7)
+            Click(f, "btn_Select")
+            CType(C(f, "dgv_Orte"), DataGridView).Rows(0).Selected = True
         End Sub)
+        Todo.Enqueue(Sub() Say("GANZTAG " & (Find(C(Frm("Form_Terminkalender"), "pan_GanztägigeTermine"), Function(x) x.Text = "Treffen am Hafen") IsNot Nothing)))
         Todo.Enqueue(Sub() Day(19))
         Todo.Enqueue(Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
         Todo.Enqueue(Sub() Return)
@@ -129,12 +139,15 @@ Public Module Issue13Jobs
         Todo.Enqueue(Sub() Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text))
     End Sub
 
-    ' series (count 0: no end, up to the calendar's end) and an event whose end (15:30) lies before its start (16:00)
+    ' series (count 0: no end, up to the calendar's end), a series switched off again, and an event whose end (15:30)
+    ' lies before its start (16:00)
     Public Sub Serien()
         Edit(Sub() Click(Hour(8)), "Täglich", Sub(f) Series(f, "rb_täglich", 3))
         Edit(Sub() Click(Hour(9)), "Monatlich", Sub(f) Series(f, "rb_monatlich", 3))
         Edit(Sub() Click(Hour(11)), "Jährlich", Sub(f) Series(f, "rb_jährlich", 0))
         Edit(Sub() Click(Hour(12)), "Alle 10 Tage", Sub(f) Series(f, "rb_X_Tage", 3))
+        Edit(Sub() Click(Hour(13)), "Einmal", Sub(f) Series(f, "rb_wöchentlich", 3))
+        Edit(Sub() Click(Block("Einmal")), "Einmal", Sub(f) C(f, "ch_Loop").Checked = False)
         Edit(Sub() Click(Hour(16)), "Verkehrt", Sub(f) C(f, "cb_ZeitBis").SelectedIndex = 15)
         Todo.Enqueue(Sub() Say("BLOCK " & Block("Verkehrt").Height & " " & Block("Verkehrt").Text.Replace(vbCrLf, "|")))
     End Sub
@@ -310,6 +323,7 @@ Public Class Issue13Tests
     Public Sub DayView_SavesItsText_AndShowsTheDaysEvent()
         Dim seen = Run("Ereignis")
         Assert.Contains("J13 TAG Regen in der Stadt", seen)
+        Assert.Contains("J13 GANZTAG True", seen)
         Assert.Contains("J13 BLOCK 14:00  -  14:30|Treffen am Hafen|Beteiligte: Anna Berg, Bert Klee, 0 Titelei (Vorschaltseiten)", seen)
         Assert.Equal({"1990-03-05 00:00|Regen in der Stadt"}, Rows("Ereignis", "select T43_Datum, T43_BeschreibungNeu from T43_Kalendertag"))
     End Sub
@@ -320,7 +334,7 @@ Public Class Issue13Tests
         Assert.DoesNotContain(seen, Function(l) l.StartsWith("J13 ERR"))
         Assert.Equal({"Treffen am Hafen|3|1990-03-05 14:00|1990-03-07 14:30|0", "Training|1|1990-03-05 10:00|1990-03-05 10:30|1"},
                      Rows("Ereignis", "select T05_Beschreibung, T05_Dauer, T05_DatumVon, T05_DatumBis, T05_Filter from T05_Ereignis"))
-        Assert.Equal({"1|1", "1|2", "3|1"}, Rows("Ereignis", "select T48_Tabelle, T48_ReferenzID from T48_CrossRefEreignis where T48_EreignisRef = 1 order by 1, 2"))
+        Assert.Equal({"1|1", "1|2", "2|1", "3|1"}, Rows("Ereignis", "select T48_Tabelle, T48_ReferenzID from T48_CrossRefEreignis where T48_EreignisRef = 1 order by 1, 2"))
         Assert.Equal({"1990-03-12 10:00|1", "1990-03-19 10:00|1", "1990-03-26 10:00|1", "1990-04-02 10:00|1"},
                      Rows("Ereignis", "select T06_Datum, T06_Filter from T06_Wiederholung where T06_EreignisRef = 2"))
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Möchtest Du das Ursprungs-Ereignis und ALLE Wiederholungen löschen"))
@@ -335,12 +349,14 @@ Public Class Issue13Tests
         Assert.Contains("J13 KARTE True Bert Klee", seen)
     End Sub
 
-    ' daily, monthly, every 10 days ending after 3 dates; yearly without end up to the calendar's last year
+    ' daily, monthly, every 10 days ending after 3 dates; yearly without end up to the calendar's last year; none left of
+    ' a series switched off
     <Fact>
     Public Sub Series_FollowTheirInterval_AndEndAfterNDatesOrAtTheCalendarsEnd()
         Run("Serien")
         Assert.Equal({"1|3|1990-03-06,1990-03-07", "3|3|1990-04-05,1990-05-05", "4|-1|1991-03-05,1992-03-05,1993-03-05,1994-03-05,1995-03-05", "20|3|1990-03-15,1990-03-25"},
                      Rows("Serien", "select T05_Interval, T05_LoopCount, group_concat(substr(T06_Datum, 1, 10)) from T05_Ereignis, T06_Wiederholung where T06_EreignisRef = T05_ID group by T05_ID"))
+        Assert.Empty(Rows("Serien", "select T06_ID from T06_Wiederholung where T06_Filter = 0 and T06_Datum like '1990-03-12%'"))
     End Sub
 
     ' stored as entered; the day view draws it from its start with the least height
