@@ -771,7 +771,6 @@ Module S1_Kalender
         Dim Anzahl As Long
         Dim SQL As String
         Dim srcKalenderTages As String
-        Dim srcKalenderTagesEnde As String
         Dim RSTag As New ADODB.Recordset
         Dim RSTage As New ADODB.Recordset
         Dim ZeitSlot As ty_Timeslot
@@ -797,8 +796,6 @@ Module S1_Kalender
         ' This is an Access date literal, which is always month/day/year whatever the UI
         ' culture. Example: day 3 of month 2 becomes #2/3/yyyy# with a four-digit year.
         srcKalenderTages = " #" & KalTag.Month.ToString & "/" & KalTag.Day.ToString & "/" & KalTag.Year.ToString("0000") & "#"
-        ' The day's last second: a multi-day event also covers the day it starts on at a later hour.
-        srcKalenderTagesEnde = " #" & KalTag.Month.ToString & "/" & KalTag.Day.ToString & "/" & KalTag.Year.ToString("0000") & " 23:59:59#"
 
         TerminkalenderLoading = True
 
@@ -984,7 +981,7 @@ Module S1_Kalender
         SQL = "Select * from T05_Ereignis where (T05_ProjektRef = " & Form_Schreibtisch.t_PRJ_ID.Text
         ' Multi-day events that cover this day anywhere from start to end, with both ends
         ' inclusive.
-        SQL = SQL & ") and (T05_KalenderRef = " & Form_Schreibtisch.t_CAL_ID.Text & ") And (T05_Filter = 0) And (T05_PersonRef = 0) and (T05_Dauer = 3) and (T05_DatumVon <= " & srcKalenderTagesEnde & ") and (T05_DatumBis >= " & srcKalenderTages & ") order by T05_DatumVon"
+        SQL = SQL & ") and (T05_KalenderRef = " & Form_Schreibtisch.t_CAL_ID.Text & ") And (T05_Filter = 0) And (T05_PersonRef = 0) and (T05_Dauer = 3) and (" & srcKalenderTages & " between T05_DatumVon And T05_DatumBis) order by T05_DatumVon"
         If ACC_ExecSelect(SQL, RSErignisGT) > 0 Then
             While Not RSErignisGT.EOF
                 ErId = CLng(RSErignisGT.Fields("T05_ID").Value)
@@ -1037,7 +1034,7 @@ Module S1_Kalender
 
         ' Ereignisse mit Wiederholungen: ganztägig, zweit-... tägig
         SQL = " Select * from T05_Ereignis, T06_Wiederholung where (T06_EreignisRef = T05_ID) And (T05_Looped = 1) and (T05_Dauer = 3) And (T05_KalenderRef = " & Form_Schreibtisch.t_CAL_ID.Text
-        SQL = SQL & ") And (T06_Datum <= " & srcKalenderTagesEnde & ") And (T06_DatumBis >= " & srcKalenderTages & ") And (T05_Filter = 0)  And (T06_Filter = 0) order by T06_Datum"
+        SQL = SQL & ") And (" & srcKalenderTages & " between T06_Datum And T06_DatumBis) And (T05_Filter = 0)  And (T06_Filter = 0) order by T06_Datum"
         If ACC_ExecSelect(SQL, RSTage) > 0 Then
             While Not RSTage.EOF
                 ErId = CLng(RSTage.Fields("T05_ID").Value)

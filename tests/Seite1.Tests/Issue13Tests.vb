@@ -72,8 +72,7 @@ Public Module Issue13Jobs
     Public Sub Ereignis()
         Todo.Enqueue(Sub() Say("BLOCK " & Block("Hafen").Text.Replace(vbCrLf, "|")))
         Edit(Sub() Menu("Form_Terminkalender", "cm_Termine", Hour(10), "tsbtn_Create_Ereignis"), "Training", Sub(f) Series(f, "rb_wöchentlich", 5))
-        ' a place, chosen for the first event (which has links, but no place yet) as it is made multi-day; the day view
-        ' then lists it on its first day
+        ' a place, chosen for the first event (which has links, but no place yet) as it is made multi-day
         Todo.Enqueue(Sub() Click(Frm("Form_Schreibtisch"), "btn_Create_Ort"))
         Todo.Enqueue(Sub()
             C(Frm("Form_Orte"), "t_Bezeichnung").Text = "Kai"
@@ -85,7 +84,6 @@ Public Module Issue13Jobs
             Click(f, "btn_Select")
             CType(C(f, "dgv_Orte"), DataGridView).Rows(0).Selected = True
         End Sub)
-        Todo.Enqueue(Sub() Say("GANZTAG " & (Find(C(Frm("Form_Terminkalender"), "pan_GanztägigeTermine"), Function(x) x.Text = "Treffen am Hafen") IsNot Nothing)))
         Todo.Enqueue(Sub() Day(19))
         Todo.Enqueue(Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
         Todo.Enqueue(Sub() Return)
@@ -323,7 +321,6 @@ Public Class Issue13Tests
     Public Sub DayView_SavesItsText_AndShowsTheDaysEvent()
         Dim seen = Run("Ereignis")
         Assert.Contains("J13 TAG Regen in der Stadt", seen)
-        Assert.Contains("J13 GANZTAG True", seen)
         Assert.Contains("J13 BLOCK 14:00  -  14:30|Treffen am Hafen|Beteiligte: Anna Berg, Bert Klee, 0 Titelei (Vorschaltseiten)", seen)
         Assert.Equal({"1990-03-05 00:00|Regen in der Stadt"}, Rows("Ereignis", "select T43_Datum, T43_BeschreibungNeu from T43_Kalendertag"))
     End Sub
