@@ -118,6 +118,8 @@ Public Class Form_Album
     End Sub
 
     Private Sub cms_Delete_Click(sender As Object, e As EventArgs) Handles cms_Delete.Click
+        ' The titles typed so far are stored first, as on closing, since the delete reloads them from the table.
+        Form_Album_Closing(Me, Nothing)
         DeletePicture(PicBoxSelected, False)
     End Sub
     Private Sub btn_OK_Album_Click(sender As Object, e As EventArgs) Handles btn_OK_Album.Click

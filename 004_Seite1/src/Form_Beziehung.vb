@@ -104,6 +104,9 @@ Public Class Form_Beziehung
             Load_BeziehungszielListe(en_Beziehung.Charakter)
             Load_BeziehungszielListe(en_Beziehung.[Ort])
             Load_BeziehungszielListe(en_Beziehung.Ding)
+            ' Ends the dialog (under Mono Hide alone leaves the other forms disabled); only now, as the reloads
+            ' have cleared the change flag that Closing asks about.
+            DialogResult = DialogResult.OK
 
         End If
 
@@ -120,6 +123,7 @@ Public Class Form_Beziehung
             Load_BeziehungszielListe(en_Beziehung.Charakter)
             Load_BeziehungszielListe(en_Beziehung.[Ort])
             Load_BeziehungszielListe(en_Beziehung.Ding)
+            DialogResult = DialogResult.OK
 
         End If
 

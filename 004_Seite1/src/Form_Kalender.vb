@@ -19,6 +19,7 @@ Public Class Form_Kalender
     Private Sub btn_Save_Kalender_Click(sender As Object, e As EventArgs) Handles btn_Save_Kalender.Click
         S1_Kalender.Save_Kalender()
         ' Only hidden, not closed like the delete path, so the form instance stays alive.
+        DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -341,17 +341,16 @@ Public Class Form_Objekte
 
             Form_Beziehung.ShowDialog()
 
-            ' The grid is refreshed only for a button whose colour equals Col_SelectedButton. If
-            ' none matches, it is not reloaded.
-            If btn_Charaktere.BackColor = Col_SelectedButton Then
+            ' The grid is refreshed for the button whose border of 1 marks the list shown.
+            If btn_Charaktere.FlatAppearance.BorderSize = 1 Then
                 btn_Charaktere.PerformClick()
             End If
 
-            If btn_Orte.BackColor = Col_SelectedButton Then
+            If btn_Orte.FlatAppearance.BorderSize = 1 Then
                 btn_Orte.PerformClick()
             End If
 
-            If btn_Dinge.BackColor = Col_SelectedButton Then
+            If btn_Dinge.FlatAppearance.BorderSize = 1 Then
                 btn_Dinge.PerformClick()
             End If
 

@@ -493,10 +493,10 @@ Public Class Form_Orte
             Form_Beziehung.ShowDialog()
 
             ' After the dialog the list is reloaded by clicking again the category button whose
-            ' back colour is Col_SelectedButton.
-            If btn_Charaktere.BackColor = Col_SelectedButton Then btn_Charaktere.PerformClick()
-            If btn_Orte.BackColor = Col_SelectedButton Then btn_Orte.PerformClick()
-            If btn_Dinge.BackColor = Col_SelectedButton Then btn_Dinge.PerformClick()
+            ' border of 1 marks the list shown.
+            If btn_Charaktere.FlatAppearance.BorderSize = 1 Then btn_Charaktere.PerformClick()
+            If btn_Orte.FlatAppearance.BorderSize = 1 Then btn_Orte.PerformClick()
+            If btn_Dinge.FlatAppearance.BorderSize = 1 Then btn_Dinge.PerformClick()
         End If
     End Sub
     Private Sub btn_Create_Beziehung_Click(sender As Object, e As EventArgs) Handles btn_Create_Beziehung.Click

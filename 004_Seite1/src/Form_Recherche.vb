@@ -109,7 +109,7 @@ Public Class Form_Recherche
 
         For Each PanelBtn In pan_Buttons.Controls
             If btn.Equals(PanelBtn) Then
-                PanelBtn.BackColor = Col_Orte
+                PanelBtn.BackColor = Col_Recherche
                 PanelBtn.ForeColor = Color.Black
             Else
                 PanelBtn.BackColor = Col_Undefined

@@ -10,6 +10,7 @@ Public Class Form_Texteingabe
 
     Private Sub btn_OK_Click(sender As Object, e As EventArgs) Handles btn_OK.Click
         BildTitel = Trim(t_Eingabe.Text)
+        DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

@@ -332,8 +332,10 @@ Module S1_Album
             rec.Fields("T41_Filename").Value = Filename
             rec.Fields("T41_Weblink").Value = ""
 
-            ' The Tag carries the record ID, which DeletePicture reads back.
+            ' The Tag carries the record ID, which DeletePicture reads back; the title box gets it
+            ' too, so a title changed now is stored on closing.
             PicBox.Tag = CLng(rec.Fields("T41_ID").Value)
+            If Not IsNothing(teCtr) Then teCtr.Tag = PicBox.Tag
             rec.Update()
             rec.Close()
 

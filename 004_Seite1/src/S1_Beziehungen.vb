@@ -53,7 +53,8 @@ Module S1_Beziehungen
         Dim FieldID As String = ""
         Dim NeedToCloseDBCon As Boolean = False
         ' CLng throws if t_FromRef is empty or not numeric, so the mask has to be filled first.
-        Dim FromRef As Long = CLng(Form_Beziehung.t_FromRef.Text)
+        ' Only a list of the source's own type has the source to leave out.
+        Dim FromRef As Long = If(CLng(Val(Form_Beziehung.t_FromTyp.Text)) = Typ, CLng(Form_Beziehung.t_FromRef.Text), 0)
 
 
         ' The source object itself is left out of its own target list.
@@ -84,15 +85,14 @@ Module S1_Beziehungen
             NeedToCloseDBCon = True
         End If
         AnzRecs = ACC_ExecSelect(SQL, DBRS)
-        ' With no rows the combobox and Bez_IDs keep the contents of the previous load.
-        If AnzRecs > 0 Then
-            ' Index 0 stands for the empty first combobox entry, so slot i matches item i; for 3
-            ' rows the array gets the indexes 0 to 3.
-            ReDim Bez_IDs(AnzRecs)
+        ' Index 0 stands for the empty first combobox entry, so slot i matches item i; for 3
+        ' rows the array gets the indexes 0 to 3. With no rows only the empty entry is left.
+        ReDim Bez_IDs(AnzRecs)
 
-            Form_Beziehung.cb_BeziehungZu.Items.Clear()
-            Form_Beziehung.cb_BeziehungZu.Items.Add("")
-            Bez_IDs(0) = 0
+        Form_Beziehung.cb_BeziehungZu.Items.Clear()
+        Form_Beziehung.cb_BeziehungZu.Items.Add("")
+        Bez_IDs(0) = 0
+        If AnzRecs > 0 Then
             Do While Not DBRS.EOF
                 Form_Beziehung.cb_BeziehungZu.Items.Add(DBRS.Fields(TableName).Value)
                 Bez_IDs(AktRec) = DBRS.Fields(FieldID).Value
@@ -101,11 +101,11 @@ Module S1_Beziehungen
                 DBRS.MoveNext()
             Loop
             DBRS.Close()
-
-            ' ID-Liste immer in die Combobox schreiben, um in der Speicherung verwendet zu werden.
-            Form_Beziehung.cb_BeziehungZu.Tag = DirectCast(Bez_IDs, Object)
-            Form_Beziehung.cb_BeziehungZu.SelectedIndex = 0
         End If
+
+        ' ID-Liste immer in die Combobox schreiben, um in der Speicherung verwendet zu werden.
+        Form_Beziehung.cb_BeziehungZu.Tag = DirectCast(Bez_IDs, Object)
+        Form_Beziehung.cb_BeziehungZu.SelectedIndex = 0
         If NeedToCloseDBCon Then
             CloseDBCon()
         End If
@@ -210,9 +210,9 @@ Module S1_Beziehungen
             End If
 
 
-            ' Wurde eine Beziehungsart selektiert?
+            ' Wurde eine Beziehungsart selektiert? (Index 0 is the empty entry, no target.)
             '-------------------------------------
-            If .cb_BeziehungZu.SelectedIndex >= 0 Then
+            If .cb_BeziehungZu.SelectedIndex > 0 Then
                 DB_OpenForWriting(False)
 
                 ' Existiert die Beziehung bereits?
@@ -320,9 +320,10 @@ Module S1_Beziehungen
                           "Beziehung zwischen Kartei-Objekten löschen")
         If DoDelete = MsgBoxResult.Yes Then
             ' The counter-record is flagged only when exactly one live record points back from
-            ' t_ToRef to the source.
+            ' t_ToRef (of the target's type) to the source.
             If ACC_ExecSelect("Select * from T07_Beziehung where (T07_ToRef = " & CLng(Val(FromRef)) &
                                 ") and (T07_ToTyp = " & CByte(FromTyp) & ") and " &
+                                "(T07_FromTyp = " & CByte(GetDBTableValue("T07_Beziehung", CLng(ID), "T07_ToTyp")) & ") and " &
                                 "(T07_FromRef = " & CLng(Val(Form_Beziehung.t_ToRef.Text)) & ") and (T07_Filter = 0)", DBRS) = 1 Then
                 DBRS.Fields("T07_Filter").Value = 1
                 DBRS.Update()

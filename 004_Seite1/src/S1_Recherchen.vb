@@ -185,6 +185,11 @@ Module S1_Recherchen
 
         CloseDBCon()
 
+        ' With search text on the desk only the entries whose title contains it stay (case ignored).
+        For Each Row As DataGridViewRow In DGV.Rows.Cast(Of DataGridViewRow).ToList()
+            If InStr(Row.Cells(1).Value.ToString, Form_Schreibtisch.t_Search_Recherche.Text, CompareMethod.Text) = 0 Then DGV.Rows.Remove(Row)
+        Next
+
         ' False when the project has no undeleted entries. The grid is filled by ACC_ExecSelect.
         If Ct > 0 Then Return True Else Return False
 

@@ -170,8 +170,17 @@ Module S1_Suchen
                 If TypeOf Seite.Tag Is ty_KapitelListItem Then
                     For Each ctl As Control In Seite.Controls
                         If Left(ctl.Name, 10) = "Texteditor" Then
-                            Anzahl += Replace_All(CType(ctl, TextControl), AlterName, NeuerName, Optionen)
-                            Geöffnet.Add(CType(Seite.Tag, ty_KapitelListItem).KL_ID)
+                            Dim Ersetzt As Integer = Replace_All(CType(ctl, TextControl), AlterName, NeuerName, Optionen)
+                            Dim KL As ty_KapitelListItem = CType(Seite.Tag, ty_KapitelListItem)
+                            If Ersetzt > 0 Then
+                                ' Marked unsaved as ActivateChangeFlag does, so that saving the manuscript keeps the new name.
+                                If KL.KL_Changed = 0 Then Seite.Text = Left(Seite.Text, Len(Seite.Text) - 1) + "  *"
+                                KL.KL_Changed += 1
+                                Seite.Tag = KL
+                                Form_Manuskript.tsbtn_Save.Enabled = True
+                            End If
+                            Anzahl += Ersetzt
+                            Geöffnet.Add(KL.KL_ID)
                         End If
                     Next
                 End If

@@ -149,6 +149,11 @@ Module S1_Welt
 
         Call CloseDBCon()
 
+        ' With search text on the desk only the topics whose title contains it stay (case ignored).
+        For Each Row As DataGridViewRow In DGV.Rows.Cast(Of DataGridViewRow).ToList()
+            If InStr(Row.Cells(1).Value.ToString, Form_Schreibtisch.t_Search_Welt.Text, CompareMethod.Text) = 0 Then DGV.Rows.Remove(Row)
+        Next
+
         Return lRecCt > 0
 
     End Function

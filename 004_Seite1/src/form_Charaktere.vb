@@ -420,11 +420,10 @@ Public Class Form_Charaktere
             Call Clear_BeziehungMask(t_Name.Text, 0, CType(t_CH_ID.Text, Long), l_BZ_ID)
             Call Load_Beziehung(t_Name.Text, l_BZ_ID)
             Form_Beziehung.ShowDialog()
-            ' After an edit, only the list whose button has Col_SelectedButton as its background
-            ' is reloaded.
-            If btn_Charaktere.BackColor = Col_SelectedButton Then Call btn_Charaktere.PerformClick()
-            If btn_Orte.BackColor = Col_SelectedButton Then Call btn_Orte.PerformClick()
-            If btn_Dinge.BackColor = Col_SelectedButton Then Call btn_Dinge.PerformClick()
+            ' After an edit, the list shown (its button has the border of 1) is reloaded.
+            If btn_Charaktere.FlatAppearance.BorderSize = 1 Then Call btn_Charaktere.PerformClick()
+            If btn_Orte.FlatAppearance.BorderSize = 1 Then Call btn_Orte.PerformClick()
+            If btn_Dinge.FlatAppearance.BorderSize = 1 Then Call btn_Dinge.PerformClick()
         End If
 
     End Sub

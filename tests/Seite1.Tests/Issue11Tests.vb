@@ -186,6 +186,7 @@ Public Module Issue11User
            Sub() See("BEZ " & C("Form_Beziehung", "t_Beschreibung").Text & "|" & C("Form_Beziehung", "btn_Delete_Beziehung").Visible),
            Sub() Click("Form_Beziehung", "btn_Delete_Beziehung"),
            Sub() SeeRows("select T07_FromRef, T07_ToRef, T07_Filter from T07_Beziehung"),
+           Sub() SeeGrid("Form_Charaktere", "dgv_Beziehungen"),
            Sub() Click("Form_Charaktere", "btn_Cancel"))
         Relate("Tante")
         Go(Sub() Click("Form_Charaktere", "btn_Delete_Character"),
@@ -247,9 +248,11 @@ Public Module Issue11User
            Sub() ClickPicture(1, MouseButtons.Left),
            Sub() See("ZOOM " & F("Form_AlbumZoom").Visible & " " & (C("Form_AlbumZoom", "pic_Zoom").Image IsNot Nothing)),
            Sub() F("Form_AlbumZoom").GetType().GetMethod("OnKeyPress", Any).Invoke(F("Form_AlbumZoom"), {New KeyPressEventArgs(ChrW(27))}),
+           Sub() Type("Form_Album", "t_Bildtitel_2", "Haus am See"),
            Sub() ClickPicture(1, MouseButtons.Right),
            Sub() Click("Form_Album", "cms_Delete"),
            Sub() SeeRows("select T41_Bezeichnung, T41_Filter from T41_Album where T41_ID = 1"),
+           Sub() SeeRows("select T41_Bezeichnung from T41_Album where T41_ID = 2"),
            Sub() See("FILES " & String.Join(",", Directory.GetFiles(Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Albumbilder").Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))))
         Clock.Start()
     End Sub
@@ -324,7 +327,11 @@ Public Module Issue11User
            Sub() See("WELT visible " & F("Form_Welt").Visible & " disposed " & F("Form_Welt").IsDisposed),
            Sub() SeeRows("select T20_Bezeichnung from T20_Ort where T20_Filter = 0"),
            Sub() SeeRows("select T30_Bezeichnung from T30_Objekt"),
-           Sub() SeeRows("select T37_Bezeichnung from T37_Welt"))
+           Sub() SeeRows("select T37_Bezeichnung from T37_Welt"),
+           Sub() Type("Form_Schreibtisch", "t_Search_Welt", "xyz"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Welt"),
+           Sub() Type("Form_Schreibtisch", "t_Search_Welt", "SYSTEM"),
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Welt"))
         Clock.Start()
     End Sub
 End Module
@@ -389,6 +396,8 @@ Public Class Issue11Tests
         Assert.Contains("BOX Du hast Daten der Welt verändert. Sollen diese Änderungen gespeichert werden ?", seen)
         Assert.Contains("SEEN WELT visible False disposed False", seen)
         Assert.Contains("SEEN ROW Magiesystem", seen)
+        Assert.Contains("SEEN dgv_Welt: ", seen)
+        Assert.Contains("SEEN dgv_Welt: Magiesystem", seen)
     End Sub
 
     ' Both sides of a relationship are stored and shown on the other card; deleting it asks about the
@@ -403,6 +412,7 @@ Public Class Issue11Tests
         Assert.Contains("BOX Soll die Gegenbeziehung gleich mit gelöscht werden?", seen)
         Assert.Contains("SEEN ROW 1|2|1", seen)
         Assert.Contains("SEEN ROW 2|1|1", seen)
+        Assert.Contains("SEEN dgv_Beziehungen: ", seen)
         Assert.Contains("SEEN ROW Tante|1", seen)
         Assert.Contains("SEEN ROW Tante-Gegen|1", seen)
     End Sub
@@ -418,6 +428,7 @@ Public Class Issue11Tests
                      seen.Where(Function(l) l.StartsWith("SEEN ROW 10|")))
         Assert.Contains("SEEN ZOOM True True", seen)
         Assert.Contains("SEEN ROW Gelöscht|1", seen)
+        Assert.Contains("SEEN ROW Haus am See", seen)
         Assert.Contains("SEEN FILES Bild_2_Haus.png,Bild_3_Hund.png,Bild_4_Auto.png", seen)
     End Sub
 
