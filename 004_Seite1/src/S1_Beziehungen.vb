@@ -320,10 +320,9 @@ Module S1_Beziehungen
                           "Beziehung zwischen Kartei-Objekten löschen")
         If DoDelete = MsgBoxResult.Yes Then
             ' The counter-record is flagged only when exactly one live record points back from
-            ' t_ToRef (of the target's type) to the source.
+            ' t_ToRef to the source.
             If ACC_ExecSelect("Select * from T07_Beziehung where (T07_ToRef = " & CLng(Val(FromRef)) &
                                 ") and (T07_ToTyp = " & CByte(FromTyp) & ") and " &
-                                "(T07_FromTyp = " & CByte(GetDBTableValue("T07_Beziehung", CLng(ID), "T07_ToTyp")) & ") and " &
                                 "(T07_FromRef = " & CLng(Val(Form_Beziehung.t_ToRef.Text)) & ") and (T07_Filter = 0)", DBRS) = 1 Then
                 DBRS.Fields("T07_Filter").Value = 1
                 DBRS.Update()
