@@ -117,6 +117,7 @@ Public Class Form_Farbauswahl
             End If
         End With
         ' Hide keeps the instance alive, so the caller can still read the Selected fields.
+        DialogResult = DialogResult.OK
         Hide()
     End Sub
 

@@ -239,7 +239,7 @@ Partial Public Class Form_Manuskript
             ' The note ID is taken on right-click because the delete menu item works on
             ' AKtNotiz_ID, not on the TextBox.
             AKtNotiz_ID = tmpNotiz.Notiz_ID
-            cm_Notiztext.Show()
+            cm_Notiztext.Show(Cursor.Position)
         End If
 
     End Sub
@@ -474,7 +474,7 @@ Partial Public Class Form_Manuskript
                     ' switched to 48 for the event dialog.
                     EreignisLoading = True
                     ' Listen der Treffer zurücksetzen
-                    Clear_EreignisMask("")
+                    Clear_EreignisMask(tmpName)
 
                     .Left = Me.Left + 340
                     .Top = Me.Top + 60

@@ -465,6 +465,12 @@ Partial Public Class Form_Manuskript
     End Sub
 
 
+    ' Under Mono a right press already selects the row; the toggle below reads the state before it.
+    Private RowWasSelected As Boolean = False
+    Private Sub dgv_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dgv_Charaktere.CellMouseDown, dgv_Orte.CellMouseDown, dgv_Objekte.CellMouseDown
+        If e.RowIndex >= 0 Then RowWasSelected = CType(sender, DataGridView).Rows(e.RowIndex).Selected
+    End Sub
+
     ''' <summary>
     ''' A left click loads details for all selected rows. A right click toggles the clicked row and
     ''' re-marks all selected rows and their aliases in the text.
@@ -520,7 +526,7 @@ Partial Public Class Form_Manuskript
 
             Case MouseButtons.Right
                 'Karteimarkierung vorhanden?
-                If myDataGrid.Rows(RowIndex).Selected = True Then
+                If RowWasSelected = True Then
                     myDataGrid.Rows(RowIndex).Selected = False
                     Select Case myDataGrid.Name
                         Case "dgv_Charaktere"

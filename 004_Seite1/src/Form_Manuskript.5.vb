@@ -283,14 +283,13 @@ Partial Public Class Form_Manuskript
 
         Positon = ManEd.InputPosition.TextPosition
 
-        ' The editor stays in Overwrite mode after this handler. Nothing here restores the
-        ' previous mode.
         ManEd.InsertionMode = NorvoZo.InsertionMode.Overwrite       '1
         ' The selection is collapsed to the caret so that the form feed is inserted there and
         ' replaces no selected text.
         ManEd.Selection.Start = Positon
         ManEd.Selection.Length = 0
         ManEd.Selection.Text = ctrlChar
+        ManEd.InsertionMode = NorvoZo.InsertionMode.InsertText
     End Sub
 
     '---------- Notizen als Karteimarkierung eintragen ----------

@@ -113,6 +113,7 @@ Public Class Form_Objekte
         ' Hide does not raise Closing. On this path the zoom step is therefore not written back to
         ' T00_System.
         If Save_Objekt() = True Then
+            DialogResult = DialogResult.OK
             Me.Hide()
             Call Load_ObjekteListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Objekte)
         End If

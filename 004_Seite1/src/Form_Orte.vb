@@ -100,6 +100,7 @@ Public Class Form_Orte
         If Save_Ort() Then
             ' Hide instead of Close, so the Closing handler and its save prompt are skipped and
             ' the form instance is kept.
+            DialogResult = DialogResult.OK
             Me.Hide()
             Load_OrteListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Orte)
         End If

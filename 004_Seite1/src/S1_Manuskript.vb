@@ -352,7 +352,7 @@ Module S1_Manuskript
             Form_Manuskript.ManEd.Selection.Length = 0
 
             Try
-                ClipboardTxt = Clipboard.GetData(DataFormats.Text).ToString
+                ClipboardTxt = Clipboard.GetText()
 
                 Txt_Laenge = Len(ClipboardTxt)
 
@@ -493,6 +493,7 @@ Module S1_Manuskript
 
             Form_Manuskript.ManEd.EndUndoAction()
             Form_Manuskript.ManEd.Selection.Length = 0
+            Form_Manuskript.ManEd.InsertionMode = NorvoZo.InsertionMode.InsertText
 
         End If
 

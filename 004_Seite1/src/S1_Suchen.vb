@@ -170,8 +170,16 @@ Module S1_Suchen
                 If TypeOf Seite.Tag Is ty_KapitelListItem Then
                     For Each ctl As Control In Seite.Controls
                         If Left(ctl.Name, 10) = "Texteditor" Then
-                            Anzahl += Replace_All(CType(ctl, TextControl), AlterName, NeuerName, Optionen)
-                            Geöffnet.Add(CType(Seite.Tag, ty_KapitelListItem).KL_ID)
+                            Dim KL As ty_KapitelListItem = Seite.Tag
+                            Dim Ersetzt As Integer = Replace_All(CType(ctl, TextControl), AlterName, NeuerName, Optionen)
+                            ' Das Kapitel gilt dann als geändert, damit Speichern (oder die Frage beim Schließen) es übernimmt
+                            If Ersetzt > 0 Then
+                                KL.KL_Changed += 1
+                                Seite.Tag = KL
+                                Form_Manuskript.tsbtn_Save.Enabled = True
+                            End If
+                            Anzahl += Ersetzt
+                            Geöffnet.Add(KL.KL_ID)
                         End If
                     Next
                 End If

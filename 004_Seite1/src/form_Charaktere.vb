@@ -108,7 +108,7 @@ Public Class Form_Charaktere
 
         ' Hide does not raise FormClosing, so neither the save question nor the zoom write-back
         ' runs on this path.
-        If Save_Charakter() Then Me.Hide()
+        If Save_Charakter() Then DialogResult = DialogResult.OK : Me.Hide()
 
     End Sub
 

@@ -263,6 +263,12 @@ Module Issue15Jobs
         Tool("tsbtn_ControlChars")
         P("page", Function() Ed().Text.Contains(ChrW(12)) & " " & Ed().ControlChars)
         Tool("tsbtn_Fussnote")
+        P("mode", Function() Ed().InsertionMode.ToString)
+        Type(" Grüße")
+        Sel("Grüße")
+        Tool("tsbtn_Cut")
+        Tool("tsbtn_Einfügen")
+        P("paste", Function() Ed().Text.Contains("Grüße") & " " & Ed().InsertionMode.ToString)
     End Sub
 
     Private Function Db(sql As String) As String
@@ -325,6 +331,16 @@ Module Issue15Jobs
         P(what, Function() String.Join(" ", {"dgv_Charaktere", "dgv_Orte", "dgv_Objekte"}.Select(Function(g) String.Join(",", Grid(g).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value)))))
     End Sub
 
+    ' A right click on row 0 through the grid's own mouse handling.
+    Private Sub RightClick(g As String)
+        Act(Sub()
+                Dim r = Grid(g).GetCellDisplayRectangle(1, 0, False)
+                Dim a As New MouseEventArgs(MouseButtons.Right, 1, r.X + 2, r.Y + 2, 0)
+                Run(Grid(g), "OnMouseDown", a)
+                Run(Grid(g), "OnMouseUp", a)
+            End Sub)
+    End Sub
+
     Private Sub BackAt(what As String, word As String)
         Sel(word, True)
         P(what, Function() Ed().Selection.TextBackColor.ToArgb().ToString("X"))
@@ -357,6 +373,13 @@ Module Issue15Jobs
         Tool("cmItem_SearchAndOpen")
         Tool("cmItem_NeuesEreignis", "Form_Ereignis")
         P("event", Function() Fm("Form_Ereignis").Text)
+        P("eventname", Function() M(Fm("Form_Ereignis"), "t_Ereignis").Text)
+        Act(Sub() Fm("Form_Ereignis").Close())
+        Act(Sub() Grid("dgv_Objekte").ClearSelection())
+        RightClick("dgv_Objekte")
+        BackAt("rightclick", "Schlüssel")
+        RightClick("dgv_Objekte")
+        BackAt("rightclick", "Schlüssel")
     End Sub
 
     Sub JobSuchen()
@@ -385,6 +408,7 @@ Module Issue15Jobs
         Act(Sub() M(su, "ch_ReplaceAll").Checked = True)
         Click(su, "btn_Ersetzen")
         P("all", Function() Ed().Text)
+        Tool("tsbtn_Save")
         NewCard("Jörg", "cmItem_NeuePerson", "Form_Charaktere", "btn_Save_Charakter")
         Act(Sub() Grid("dgv_Charaktere").Rows(0).Selected = True)
         Go(MouseUp("dgv_Charaktere", MouseButtons.Left))
@@ -393,6 +417,7 @@ Module Issue15Jobs
         Click(Fm("Form_Charaktere"), "btn_Save_Charakter")
         P("renamed", Function() Ed().Text)
         Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Zwei'").Contains("Georg schlief. J\'f6rgs Hut."))
+        P("unsaved", Function() CType(M(Ms(), "tsbtn_Save"), ToolStripItem).Enabled)
     End Sub
 
     Sub JobDrucken()
@@ -462,6 +487,9 @@ Public Class Issue15Tests
         Assert.Equal({"font DejaVu Serif 320", "cut Der bellt laut.|Hund ", "Einfügen Der bellt Hund laut.", "Undo Der bellt laut.",
                       "Redo Der bellt Hund laut.", "copy bellt", "style True True Single True Center 170 152", "colour FFFF0000 FFFFFF00",
                       "page True True", "BOX Die Funktion|>> Fußnote einfügen << | ist noch nicht implementiert"}, seen.SkipWhile(Function(l) Not l.StartsWith("font")).Take(10))
+        ' A page break and a paste leave the editor inserting; the program's own cut text keeps its umlauts.
+        Assert.Contains("mode InsertText", seen)
+        Assert.Contains("paste True InsertText", seen)
     End Sub
 
     ' Chapter notes: new, priority, copy and paste into chapter 2 (ID 3), for all chapters (-1), delete (filter 1).
@@ -478,6 +506,9 @@ Public Class Issue15Tests
         Dim seen = RunJob("Karten")
         Assert.Equal({"lists Jürgen Köln Schlüssel", "marked FF5EA4C9", "unmarked FFFFFF", "cleared FFFFFF", "all True", "update Jürgen Köln Schlüssel",
                       "open True Köln", "BOX ""Dort"" ist keine Karteikarte dieses Projekts.", "event Neues Ereignis anlegen"}, seen.SkipWhile(Function(l) Not l.StartsWith("lists")).Take(9))
+        Assert.Contains("eventname Dort", seen)
+        ' Mono's grid selects the row already on the right press: the click marks, a second one unmarks.
+        Assert.Equal({"rightclick FFDF8A55", "rightclick FFFFFF"}, seen.Where(Function(l) l.StartsWith("rightclick")))
     End Sub
 
     ' Whole words only ("Jürgensohn", "Jörgs" stay); the rename counts the open chapter and the stored one.
@@ -488,6 +519,7 @@ Public Class Issue15Tests
                       "all Jörg sah Jörg. Der Jürgensohn lachte.", "BOX Möchtest Du den Namen im gesamten Text ändern?",
                       "BOX Der Name ""Jörg"" wurde im Manuskript 3-mal durch ""Georg"" ersetzt.", "renamed Georg sah Georg. Der Jürgensohn lachte.",
                       "STORED True"}, seen.SkipWhile(Function(l) Not l.StartsWith("found")).Take(8))
+        Assert.Contains("unsaved True", seen)
     End Sub
 
     ' Needs the CUPS queue FilePrinter (cups-pdf, default printer), which writes PDFs to ~/PDF.
