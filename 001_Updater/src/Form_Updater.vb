@@ -528,7 +528,7 @@ Private Sub btn_Start_Click(ByVal sender As System.Object, ByVal e As System.Eve
                 Case "COMPASS"
                     Process.Start(ProgDir & "Compass.exe")
                 Case "SEITE 1"
-                    Process.Start(ProgDir & "Seite-1.exe")
+                    Process.Start(Replace(ProgDir & "Seite-1.exe", "\", IO.Path.DirectorySeparatorChar))
             End Select
         Catch
             MsgBox("Das Starten von " & Program & " ist fehlgeschlagen", MsgBoxStyle.Exclamation, "Systemfehler")

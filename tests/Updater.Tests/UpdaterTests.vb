@@ -101,7 +101,7 @@ Public Class UpdaterTests
     Public Sub UpdateStarten_InstallsNewVersionKeepsOldOneAndOffersToStartIt()
         Dim seen = RunUpdater("2025.01.01-1", "btn_Start")
 
-        Assert.Equal("Seite 1, Version 2025.06.17-1 (test file)" & vbLf, File.ReadAllText(Install & "System/Bin/Seite-1.exe"))
+        Assert.Equal("Seite 1, Version 2025.06.17-1 (test file)" & vbLf & New String("."c, 3000000), File.ReadAllText(Install & "System/Bin/Seite-1.exe"))
         Assert.Equal("Seite 1 2025.01.01-1", File.ReadAllText(Install & "System/Backup/Seite-1_2025.01.01-1.exe"))
         Assert.False(File.Exists(Install & "Update/Seite-1_NEU.exe"))
         Assert.Equal("Hilfe-Datenbank 2025.06.17-1 (test file)" & vbLf, File.ReadAllText(Install & "System/Help.ecc"))

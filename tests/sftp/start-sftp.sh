@@ -25,6 +25,7 @@ printf '2025.06.17-1' > "$U/Testversion.txt"
   printf '}\n'
 } > "$U/Releasenotes.rtf"
 printf 'Seite 1, Version 2025.06.17-1 (test file)\n' > "$U/Seite-1_NEU.exe"
+head -c 3000000 /dev/zero | tr '\0' '.' >> "$U/Seite-1_NEU.exe"   # about a program's size
 printf 'Hilfe-Datenbank 2025.06.17-1 (test file)\n' > "$U/Help.ecc"
 PNG=iVBORw0KGgoAAAANSUhEUgAAAAEAAAABCAYAAAAfFcSJAAAAC0lEQVR4nGNgAAIAAAUAAXpeqz8AAAAASUVORK5CYII=
 echo "$PNG" | base64 -d > "$U/Graphics/Hilfe_Start.png"
