@@ -1055,7 +1055,6 @@ Namespace NorvoZo
             End If
         End Sub
 
-        ''' <summary>Red wavy lines under the unknown words in the visible part of the text.</summary>
         ''' <summary>Text backgrounds (TextBackColor): Mono's RichTextBox keeps but does not paint them, so they are painted here, with the characters on top.</summary>
         Private Sub DrawBackColors()
             If ops.Count > 0 OrElse fullRender OrElse MyBase.TextLength = 0 Then Return
@@ -1080,6 +1079,7 @@ Namespace NorvoZo
             End Using
         End Sub
 
+        ''' <summary>Red wavy lines under the unknown words in the visible part of the text.</summary>
         Private Sub DrawSpellingMarks()
             If ops.Count > 0 OrElse fullRender OrElse MyBase.TextLength = 0 Then Return
             Dim first = GetCharIndexFromPosition(New Point(0, 0))
