@@ -3,7 +3,7 @@
 # of Seite-1.slnx and runs all tests under Mono and Xvfb. Usage: bash build.sh
 set -euo pipefail
 cd "$(dirname "$0")"
-PKGS="mono-complete libgdiplus xvfb xauth openssh-server hunspell-de-de-frami hyphen-de mythes-de fonts-dejavu-core cups printer-driver-cups-pdf poppler-utils xdotool"
+PKGS="mono-complete libgdiplus xvfb xauth openssh-server hunspell-de-de-frami hyphen-de mythes-de fonts-dejavu-core fonts-crosextra-carlito fonts-crosextra-caladea cups printer-driver-cups-pdf poppler-utils xdotool"
 missing=$(for p in $PKGS; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 if [ -n "$missing" ]; then
   apt-get update -qq

@@ -2,11 +2,11 @@ Imports System.Diagnostics
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' Issue 18: administration, licence and system data, problem report, help. Each test runs Seite 1 from its start
+' Administration, licence and system data, problem report, help. Each test runs Seite 1 from its start
 ' (Driver.vb); S1_DRIVER_JOB names the module below that then plays the user on the open desk.
-Public Class Issue18Tests
+Public Class AdminAndHelpTests
     Implements IDisposable
-    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i18-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-admin-" & Guid.NewGuid().ToString("N")) & "/"
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Install, True)
@@ -40,7 +40,7 @@ Public Class Issue18Tests
     ' Admin mode: table list, one record saved and loaded again, manual SQL (and one that fails).
     <Fact>
     Public Sub Administration_TableList_RecordSaveLoad_ManualSQL()
-        Dim seen = RunSeite1("Issue18Admin", "ADMIN")
+        Dim seen = RunSeite1("AdminJob", "ADMIN")
 
         Assert.Contains(seen, Function(l) l.StartsWith("TABLES ") AndAlso l.Contains("T00_System") AndAlso l.Contains("T01_Projekt"))
         Assert.Equal("Erika Muster", Sql("Select T00_Besitzer from T00_System where T00_ID = 1"))
@@ -58,7 +58,7 @@ Public Class Issue18Tests
         Sql("Alter Table T01_Projekt drop column T01_Papierbreite")
         Sql("Alter Table T01_Projekt drop column T01_Papierhoehe")
 
-        Dim seen = RunSeite1("Issue18Admin", "ADMIN")
+        Dim seen = RunSeite1("AdminJob", "ADMIN")
 
         Assert.Contains(seen, Function(l) l.StartsWith("UPDATELOG Datenbank-Version 30 wird auf Version 31 gebracht"))
         Assert.Equal(31L, Sql("Select T00_DB_Version from T00_System"))
@@ -71,7 +71,7 @@ Public Class Issue18Tests
         RunSeite1("")
         Sql("Update T00_System set T00_Besitzer = 'Erika Muster'")
 
-        Dim seen = RunSeite1("Issue18System")
+        Dim seen = RunSeite1("SystemDataJob")
 
         Assert.Contains("OWNER Erika Muster", seen)
         Assert.Equal("Hamburg", Sql("Select T00_Ort from T00_System"))
@@ -86,7 +86,7 @@ Public Class Issue18Tests
         RunSeite1("")
         Sql("Update T00_System set T00_Besitzer = 'Erika Muster'")
 
-        RunSeite1("Issue18Problem")
+        RunSeite1("ProblemReportJob")
 
         Dim mail = File.ReadAllText(Install & "hostprograms.log")
         Assert.StartsWith("xdg-open mailto:support@contact.example?subject=Fehlermeldung&body=Fehlerbeschreibung:%0DAbsturz 100%25 %26 mehr%0D", mail)
@@ -100,7 +100,7 @@ Public Class Issue18Tests
     ' reports a missing graphic.
     <Fact>
     Public Sub HelpPage_MadeInEditor_ShownAndFound()
-        Dim seen = RunSeite1("Issue18Help", "ADMIN")
+        Dim seen = RunSeite1("HelpJob", "ADMIN")
 
         Assert.Contains("BOX Hilfeseite mit ID= 1 nicht gefunden !", seen)
         Assert.Contains("SAVED 1", seen)
@@ -117,7 +117,7 @@ Public Class Issue18Tests
         RunSeite1("")
         Sql("Insert into T01_Helptext (T01_ID, T01_Title, T01_Text, T01_Parent) values (74, 'Problem melden', 'Siehe {00075:Kontakt}', 0), (75, 'Kontakt', 'Support', 0)", "System/Help.ecc")
 
-        Dim seen = RunSeite1("Issue18F1")
+        Dim seen = RunSeite1("F1HelpJob")
 
         Assert.Contains("F1 74 Problem melden", seen)
         Assert.Contains("LINK 75 Kontakt", seen)
@@ -125,7 +125,7 @@ Public Class Issue18Tests
     End Sub
 End Class
 
-Module Issue18Admin
+Module AdminJob
     Function Find(f As Form, name As String) As Control
         Return f.Controls.Find(name, True).First()
     End Function
@@ -162,7 +162,7 @@ Module Issue18Admin
     End Sub
 End Module
 
-Module Issue18System
+Module SystemDataJob
     Public Function Run(Seite1 As Assembly) As Boolean
         Return PlayAfterTick(Sub() Play(Seite1))
     End Function
@@ -190,7 +190,7 @@ Module Issue18System
     End Sub
 End Module
 
-Module Issue18Problem
+Module ProblemReportJob
     Public Function Run(Seite1 As Assembly) As Boolean
         Return PlayAfterTick(Sub() Play(Seite1))
     End Function
@@ -206,7 +206,7 @@ Module Issue18Problem
     End Sub
 End Module
 
-Module Issue18Help
+Module HelpJob
     Public Function Run(Seite1 As Assembly) As Boolean
         Return PlayAfterTick(Sub() Play(Seite1))
     End Function
@@ -242,7 +242,7 @@ Module Issue18Help
     End Sub
 End Module
 
-Module Issue18F1
+Module F1HelpJob
     Public Function Run(Seite1 As Assembly) As Boolean
         Return PlayAfterTick(Sub() Play(Seite1))
     End Function
@@ -264,7 +264,7 @@ Module Issue18F1
     End Sub
 End Module
 
-Module Issue18Desk
+Module PlayOnDesk
     ' Driver.vb calls a job's Run inside its timer tick; these jobs play the user after that tick, so that the message
     ' boxes they raise are answered, and then close the desk.
     Function PlayAfterTick(play As Action) As Boolean

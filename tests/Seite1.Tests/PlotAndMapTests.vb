@@ -3,10 +3,10 @@ Imports System.Drawing
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' Issue 14's user (Driver.vb runs it at the desk with S1_DRIVER_JOB=Issue14Jobs, S1_Issue14=Plot|Karte): a new project
-' is made and opened through its dialogs, then the plot designer or the maps are used through the forms' own
-' controls and handlers; it reports on stdout.
-Public Module Issue14Jobs
+' The user of the plot and map jobs (Driver.vb runs it at the desk with S1_DRIVER_JOB=PlotAndMapJobs,
+' S1_PlotOrMap=Plot|Karte): a new project is made and opened through its dialogs, then the plot designer or the maps
+' are used through the forms' own controls and handlers; it reports on stdout.
+Public Module PlotAndMapJobs
     Private WithEvents Dialogs As New Timer With {.Interval = 100}
     Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
     Private ReadOnly S1 As Assembly = AppDomain.CurrentDomain.GetAssemblies().First(Function(a) a.GetName().Name = "Seite1")
@@ -18,7 +18,7 @@ Public Module Issue14Jobs
         Raise(C(desk, "pic_New_Projekt"), "OnClick", EventArgs.Empty)
         Raise(C(desk, "pic_Open_Projekt"), "OnClick", EventArgs.Empty)
         Try
-            GetType(Issue14Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_Issue14"), BF).Invoke(Nothing, {desk})
+            GetType(PlotAndMapJobs).GetMethod(Environment.GetEnvironmentVariable("S1_PlotOrMap"), BF).Invoke(Nothing, {desk})
         Catch ex As TargetInvocationException
             Say("ERR " & ex.InnerException.Message)
         End Try
@@ -134,7 +134,7 @@ Public Module Issue14Jobs
                 C(f, "btn_OK").PerformClick()
             Case "DialogForm"
                 Dim ofd = C(Frm("Form_Karte"), "ofd_Karte")
-                C(ofd, "fileNameComboBox").Text = Environment.GetEnvironmentVariable("S1_Issue14Map")
+                C(ofd, "fileNameComboBox").Text = Environment.GetEnvironmentVariable("S1_MapPicture")
                 C(ofd, "openSaveButton").PerformClick()
             Case Else
                 Say("DIALOG " & f.Name) : C(f, "btn_OK").PerformClick()
@@ -183,9 +183,9 @@ Public Module Issue14Jobs
 End Module
 
 ' The jobs run from the program's start in a fresh install folder; each test reads what the user saw and the database.
-Public Class Issue14Tests
+Public Class PlotAndMapTests
     Implements IDisposable
-    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i14-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-plotmap-" & Guid.NewGuid().ToString("N")) & "/"
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Install, True)
@@ -194,7 +194,7 @@ Public Class Issue14Tests
     Private Function RunJob(job As String) As String()
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
-        For Each v In {"S1_InstallPath=" & Install, "MONO_IOMAP=all", "S1_DRIVER_JOB=Issue14Jobs", "S1_Issue14=" & job, "S1_Issue14Map=" & Install & "Insel.png"}
+        For Each v In {"S1_InstallPath=" & Install, "MONO_IOMAP=all", "S1_DRIVER_JOB=PlotAndMapJobs", "S1_PlotOrMap=" & job, "S1_MapPicture=" & Install & "Insel.png"}
             psi.EnvironmentVariables(v.Split("="c)(0)) = v.Substring(v.IndexOf("="c) + 1)
         Next
         ' the graphics the Updater brings, and the user's map picture

@@ -2,10 +2,10 @@ Imports System.Diagnostics
 Imports System.Reflection
 Imports System.Threading
 
-' Chapters and the manuscript editor from the program's start. Issue15Jobs plays the user (Driver.vb runs it
-' with S1_DRIVER_JOB=Issue15Jobs; S1_JOB picks the job): it clicks through the program's own forms on their
+' Chapters and the manuscript editor from the program's start. ManuscriptJobs plays the user (Driver.vb runs it
+' with S1_DRIVER_JOB=ManuscriptJobs; S1_JOB picks the job): it clicks through the program's own forms on their
 ' UI thread and prints what it sees. Message boxes get their first button, or the one queued by Answer.
-Module Issue15Jobs
+Module ManuscriptJobs
     Private S1 As Assembly, Desk As Form, Sync As Control
     Private ReadOnly Answers As New Queue(Of Integer)
     Const Flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
@@ -25,7 +25,7 @@ Module Issue15Jobs
         Desk = Fm("Form_Schreibtisch")
         For i = 1 To 20 : Go(Sub() Desk.Refresh()) : Next     ' the boxes that follow the desk
         Try
-            GetType(Issue15Jobs).GetMethod("Job" & Environment.GetEnvironmentVariable("S1_JOB"), Flags).Invoke(Nothing, Nothing)
+            GetType(ManuscriptJobs).GetMethod("Job" & Environment.GetEnvironmentVariable("S1_JOB"), Flags).Invoke(Nothing, Nothing)
         Catch ex As Exception
             Console.WriteLine("FAIL " & ex.ToString())
         End Try
@@ -432,9 +432,9 @@ Module Issue15Jobs
     End Sub
 End Module
 
-Public Class Issue15Tests
+Public Class ManuscriptTests
     Implements IDisposable
-    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i15-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-manuscript-" & Guid.NewGuid().ToString("N")) & "/"
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Install, True)
@@ -448,7 +448,7 @@ Public Class Issue15Tests
         ' The editor's word counter button shows an installed graphic (the update server delivers them).
         Directory.CreateDirectory(Install & "System/Graphics")
         Using b As New Drawing.Bitmap(24, 24) : b.Save(Install & "System/Graphics/Update.png") : End Using
-        For Each v In {"S1_InstallPath=" & Install, "MONO_IOMAP=all", "S1_DRIVER_JOB=Issue15Jobs", "S1_JOB=" & job}
+        For Each v In {"S1_InstallPath=" & Install, "MONO_IOMAP=all", "S1_DRIVER_JOB=ManuscriptJobs", "S1_JOB=" & job}
             psi.EnvironmentVariables(v.Split("="c)(0)) = v.Split("="c)(1)
         Next
         Using p = Process.Start(psi)

@@ -3,9 +3,9 @@ Imports System.Drawing
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' Issue 12's user at the desk (Driver.vb calls Run with S1_DRIVER_JOB=Issue12Jobs; S1_Issue12Plan names the plan):
-' it works through the desk's own menu items, handlers and modules and reports "J12 ..." lines.
-Public Module Issue12Jobs
+' The user of the desk jobs (Driver.vb calls Run with S1_DRIVER_JOB=DeskJobs; S1_DeskPlan names the plan):
+' it works through the desk's own menu items, handlers and modules and reports "SEEN ..." lines.
+Public Module DeskJobs
     Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
     Private S1 As Assembly = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe"))
     Private Desk As Form
@@ -16,7 +16,7 @@ Public Module Issue12Jobs
     Public Sub Run()
         Desk = F("Form_Schreibtisch")
         Answer.Start()
-        GetType(Issue12Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_Issue12Plan")).Invoke(Nothing, Nothing)
+        GetType(DeskJobs).GetMethod(Environment.GetEnvironmentVariable("S1_DeskPlan")).Invoke(Nothing, Nothing)
     End Sub
 
     ' Driver.vb's timer is busy while Run works: message boxes opened now are answered here, the same way.
@@ -55,7 +55,7 @@ Public Module Issue12Jobs
         Return Desk.Controls.OfType(Of Panel)().Where(Function(c) c.Name = "Notiz" AndAlso Not c.IsDisposed).ToArray()
     End Function
     Private Sub Say(s As String)
-        Console.WriteLine("J12 " & s)
+        Console.WriteLine("SEEN " & s)
     End Sub
     Private Function Mouse(b As MouseButtons) As MouseEventArgs
         Return New MouseEventArgs(b, 1, 20, 5, 0)
@@ -119,7 +119,7 @@ Public Module Issue12Jobs
     Public Sub Look()
         Click(P(Desk, "pic_Einstellungen"))
         Click(P(Desk, "pan_DBCol3"))
-        Desk.GetType().GetField("HintergrundbildPfad").SetValue(Desk, Environment.GetEnvironmentVariable("S1_Issue12Picture"))
+        Desk.GetType().GetField("HintergrundbildPfad").SetValue(Desk, Environment.GetEnvironmentVariable("S1_DeskPicture"))
         Click(P(Desk, "btn_Anwenden"))
         P(Desk, "tb_Sidebars").Value = 100
         Say("SIDEBAR " & P(Desk, "pan_DashboardLinks").BackColor.A)
@@ -147,9 +147,9 @@ Public Module Issue12Jobs
     End Sub
 End Module
 
-Public Class Issue12Tests
+Public Class DeskTests
     Implements IDisposable
-    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i12-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-deskjobs-" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly Sftp As String = Install.TrimEnd("/"c) & "-sftp"
     Private UpdaterStarted As Integer
     Private Shared ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../"))
@@ -166,8 +166,8 @@ Public Class Issue12Tests
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("S1_ServerPath") = "127.0.0.1"
         psi.EnvironmentVariables("S1_ServerPort") = "1"
-        psi.EnvironmentVariables("S1_DRIVER_JOB") = If(plan = "", "", "Issue12Jobs")
-        psi.EnvironmentVariables("S1_Issue12Plan") = plan
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = If(plan = "", "", "DeskJobs")
+        psi.EnvironmentVariables("S1_DeskPlan") = plan
         For Each kv In If(env, New Dictionary(Of String, String))
             psi.EnvironmentVariables(kv.Key) = kv.Value
         Next
@@ -209,13 +209,13 @@ Public Class Issue12Tests
     <Fact>
     Public Sub StickyNotes_KeepTextPriorityAndPlace_AcrossARestart_ThenAllAreDeleted()
         Dim seen = Run("NotesFirst")
-        Assert.Contains("J12 HIDDEN False", seen)
-        Assert.Contains("J12 NOTES 1", seen)
+        Assert.Contains("SEEN HIDDEN False", seen)
+        Assert.Contains("SEEN NOTES 1", seen)
         Assert.Equal({"Kapitel 3 umschreiben!|2|0|600|300", "weg damit|1|1"},
                      Rows("select T09_Text, T09_Prio, T09_Filter" & ", T09_PosX, T09_PosY from T09_Notiz").Select(Function(r) If(r.StartsWith("weg"), String.Join("|", r.Split("|"c).Take(3)), r)))
 
         seen = Run("NotesAgain")
-        Assert.Contains("J12 SHOWN Kapitel 3 umschreiben!@600,300#LightPink", seen)
+        Assert.Contains("SEEN SHOWN Kapitel 3 umschreiben!@600,300#LightPink", seen)
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Es wurden 1 Notizen gelöscht"))
         Assert.Equal({"1", "1"}, Rows("select T09_Filter from T09_Notiz"))
     End Sub
@@ -224,7 +224,7 @@ Public Class Issue12Tests
     Public Sub WritingGoal_ShowsTheWordsOfTheChaptersSinceTheGoalWasSet()
         Directory.CreateDirectory(Install & "System/Bin/HyphenationLists")
         File.Copy("/usr/share/hyphen/hyph_de_DE.dic", Install & "System/Bin/HyphenationLists/hyph_de_DE.dic")
-        Assert.Contains("J12 GOAL 300 Wörter|Bisher erreicht: 13 Wörter|13 Wörter", Run("Goal"))
+        Assert.Contains("SEEN GOAL 300 Wörter|Bisher erreicht: 13 Wörter|13 Wörter", Run("Goal"))
         Assert.Equal({"1900-01-01 00:00:00|0", Today.ToString("yyyy-MM-dd") & " 00:00:00|13"},
                      Rows("select strftime('%Y-%m-%d %H:%M:%S', T49_Datum), T49_Zählerstand from T49_Schreibziel order by T49_ID"))
     End Sub
@@ -235,21 +235,21 @@ Public Class Issue12Tests
         Using b As New Bitmap(70, 40)
             b.Save(pic)
         End Using
-        Dim seen = Run("Look", New Dictionary(Of String, String) From {{"S1_Issue12Picture", pic}})
+        Dim seen = Run("Look", New Dictionary(Of String, String) From {{"S1_DeskPicture", pic}})
         File.Delete(pic)
-        Assert.Contains("J12 SIDEBAR 100", seen)
+        Assert.Contains("SEEN SIDEBAR 100", seen)
         Assert.True(File.Exists(Install & "Userdata/Hintergrundbilder/" & Path.GetFileName(pic)))
         Assert.Equal({"1300|820|70|40|" & Color.FromArgb(59, 126, 154).ToArgb()}, Rows("select T00_DeskSizeX, T00_DeskSizeY, T00_DeskPosX, T00_DeskPosY, T00_DashBoardFarbe from T00_System"))
         ' the picture wins over the colour: the desk is black behind it
-        Assert.Contains("J12 LOOK " & Color.Black.ToArgb() & "|True|1300x820", Run("LookAgain"))
+        Assert.Contains("SEEN LOOK " & Color.Black.ToArgb() & "|True|1300x820", Run("LookAgain"))
     End Sub
 
     <Fact>
     Public Sub CardZoom_IsKeptWhenTheCardOpensAgain()
         Dim seen = Run("Zoom")
-        Dim zoom = seen.Single(Function(l) l.StartsWith("J12 ZOOM")).Split(" "c)(2).Split(">"c)
+        Dim zoom = seen.Single(Function(l) l.StartsWith("SEEN ZOOM")).Split(" "c)(2).Split(">"c)
         Assert.Equal(CInt(CInt(zoom(0)) * 1.05), CInt(zoom(1)))
-        Assert.Contains("J12 REOPENED " & zoom(1), seen)
+        Assert.Contains("SEEN REOPENED " & zoom(1), seen)
         Assert.Equal({"1"}, Rows("select T00_ZoomStep_Charaktere from T00_System"))
     End Sub
 

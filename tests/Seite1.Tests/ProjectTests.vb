@@ -2,9 +2,9 @@ Imports System.Diagnostics
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' The user at the desk for the project jobs (Driver.vb runs it with S1_DRIVER_JOB=Issue10Job). S1_Steps: "step=arg;..."
+' The user at the desk for the project jobs (Driver.vb runs it with S1_DRIVER_JOB=ProjectJob). S1_Steps: "step=arg;..."
 ' done in order through the desk's buttons and dialogs; each dialog is answered when it shows. Prints "SEEN ...".
-Public Module Issue10Job
+Public Module ProjectJob
     Private ReadOnly Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
     Private ReadOnly Seite1 As Assembly = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe"))
     Private WithEvents Watch As New Timer With {.Interval = 200}
@@ -139,7 +139,7 @@ Public Module Issue10Job
 End Module
 
 ' The project jobs from the program's start, in a fresh install folder each.
-Public Class Issue10Tests
+Public Class ProjectTests
     Implements IDisposable
     Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-prj-" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly Saved As String = Directory.CreateDirectory(Install & "Sicherung").FullName
@@ -153,7 +153,7 @@ Public Class Issue10Tests
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue10Job"
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = "ProjectJob"
         psi.EnvironmentVariables("S1_Steps") = steps
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEndAsync()

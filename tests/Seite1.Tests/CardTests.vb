@@ -2,18 +2,18 @@
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' The user of the card jobs (issue 11): Driver calls its Run at the desk (S1_DRIVER_JOB=Issue11User), which starts
-' the scenario that S1_Issue11 names. It does one step per tick of its own timer, so that a step can fill and close
+' The user of the card jobs: Driver calls its Run at the desk (S1_DRIVER_JOB=CardUser), which starts
+' the scenario that S1_CardScenario names. It does one step per tick of its own timer, so that a step can fill and close
 ' the dialog an earlier step opened; Driver answers the message boxes with their first button. It reaches the
 ' program's forms, controls and modules by name and prints "SEEN ..." lines.
-Public Module Issue11User
+Public Module CardUser
     Private WithEvents Clock As New Timer With {.Interval = 150}
     Private ReadOnly Steps As New Queue(Of Object)    ' an Action, or a condition to wait for
     Private ReadOnly S1 As Assembly = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe"))
     Private Const Any = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
     Public Function Run() As Boolean
-        GetType(Issue11User).GetMethod(Environment.GetEnvironmentVariable("S1_Issue11")).Invoke(Nothing, Nothing)
+        GetType(CardUser).GetMethod(Environment.GetEnvironmentVariable("S1_CardScenario")).Invoke(Nothing, Nothing)
         Return True
     End Function
 
@@ -227,7 +227,7 @@ Public Module Issue11User
 
     ' Pictures with titles in a character's album up to the trial's limit of 4 (one without a title is not kept), zoom, delete.
     Sub Album()
-        Dim picture = Path.Combine(Path.GetTempPath(), "issue11-bild.png")
+        Dim picture = Path.Combine(Path.GetTempPath(), "card-bild.png")
         Using b As New Drawing.Bitmap(40, 30)
             b.SetPixel(1, 1, Drawing.Color.Red)
             b.Save(picture, Drawing.Imaging.ImageFormat.Png)
@@ -337,7 +337,7 @@ Public Module Issue11User
 End Module
 
 ' Seite 1 from its start in a fresh install folder, the user above doing the card jobs.
-Public Class Issue11Tests
+Public Class CardTests
     Implements IDisposable
     Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-cards-" & Guid.NewGuid().ToString("N")) & "/"
 
@@ -348,8 +348,8 @@ Public Class Issue11Tests
     Private Function Run(scenario As String) As String()
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.Tests.exe") & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue11User"
-        psi.EnvironmentVariables("S1_Issue11") = scenario
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = "CardUser"
+        psi.EnvironmentVariables("S1_CardScenario") = scenario
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("S1_HostLog") = Install & "host.log"

@@ -2,13 +2,16 @@ Imports System.Reflection
 Imports System.Diagnostics
 Imports Mono.Data.Sqlite
 
-' Issue 13's user, started by Driver.vb (S1_DRIVER_JOB=Issue13Jobs): on the open desk it creates a project,
-' two characters and a calendar, then does the plan S1_TestPlan names through the forms' controls and handlers, one
-' step whenever no message box is open (Driver answers those), reports "J13 ..." lines and ends the program.
-Public Module Issue13Jobs
+' The user of the calendar jobs, started by Driver.vb (S1_DRIVER_JOB=CalendarJobs): on the open desk it creates a
+' project, two characters and a calendar, then does the plan S1_TestPlan names through the forms' controls and
+' handlers, reports "SEEN ..." lines and ends the program. Each step waits until the forms and controls it acts on are
+' there, no message box is open (Driver answers those) and the steps before it have ended, but for one that waits in a
+' dialog it opened.
+Public Module CalendarJobs
     Private WithEvents Steps As New Timer With {.Interval = 150}
-    Private ReadOnly Todo As New Queue(Of Action)
-    Private Busy As Boolean
+    Private ReadOnly Todo As New Queue(Of KeyValuePair(Of Func(Of Object), Action))
+    Private Pending As Boolean
+    Private Running As Integer
     Private S1 As Assembly
     Private Const BF = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
@@ -17,48 +20,48 @@ Public Module Issue13Jobs
         Dim desk = Frm("Form_Schreibtisch")
         ' "0" is the desk's "no project, no calendar", which the code tests for; its designer leaves both boxes empty.
         C(desk, "t_PRJ_ID").Text = "0" : C(desk, "t_CAL_ID").Text = "0"
-        Todo.Enqueue(Sub() Click(desk, "pic_New_Projekt"))
-        Todo.Enqueue(Sub()
+        Act("Form_Schreibtisch", Sub() Click(desk, "pic_New_Projekt"))
+        Act("Form_NeuesProjekt", Sub()
             C(Frm("Form_NeuesProjekt"), "t_Projekttitel").Text = "Roman"
             Click(Frm("Form_NeuesProjekt"), "btn_SaveNewProjekt")
         End Sub)
-        Todo.Enqueue(Sub() Click(desk, "pic_Open_Projekt"))
-        Todo.Enqueue(Sub()
+        Act("!Form_NeuesProjekt", Sub() Click(desk, "pic_Open_Projekt"))
+        Act("Form_Projektauswahl", Sub()
             Raise(C(Frm("Form_Projektauswahl"), "dgv_Projektliste"), "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
             Click(Frm("Form_Projektauswahl"), "btn_OK")
         End Sub)
-        Todo.Enqueue(Sub() Click(Frm("Form_Kapitelmanager"), "btn_OK"))
-        Todo.Enqueue(Sub() Click(desk, "btx_Charaktere"))
+        Act("Form_Kapitelmanager", Sub() Click(Frm("Form_Kapitelmanager"), "btn_OK"))
+        Act("!Form_Kapitelmanager", Sub() Click(desk, "btx_Charaktere"))
         For Each name In {"Anna Berg", "Bert Klee"}
-            Todo.Enqueue(Sub() Click(desk, "btn_Create_Charakter"))
-            Todo.Enqueue(Sub()
+            Act("Form_Schreibtisch", Sub() Click(desk, "btn_Create_Charakter"))
+            Act("Form_Charaktere", Sub()
                 C(Frm("Form_Charaktere"), "t_Name").Text = name
                 Click(Frm("Form_Charaktere"), "btn_Save_Charakter")
             End Sub)
         Next
         ' desk "Kalender": no calendar yet, "Yes" to the question, Form_Kalender
-        Todo.Enqueue(Sub() Click(desk, "pic_Kalender"))
-        Todo.Enqueue(Sub()
+        Act("Form_Schreibtisch", Sub() Click(desk, "pic_Kalender"))
+        Act("Form_Kalender", Sub()
             Dim k = Frm("Form_Kalender")
             C(k, "t_Name").Text = "Romanzeit"
             C(k, "dt_Beginn").Value = New Date(1990, 1, 1) : C(k, "dt_Ende").Value = New Date(1995, 12, 31)
             Click(k, "btn_Save_Kalender")
         End Sub)
-        Todo.Enqueue(Sub() Say("CAL " & C(desk, "t_CAL_ID").Text))
+        Act("!Form_Kalender|Form_Jahresübersicht", Sub() Say("CAL " & C(desk, "t_CAL_ID").Text))
         ' year overview, day 5.3.1990: its text saved, the day opened again; a click on 14:00 opens the event editor
-        Todo.Enqueue(Sub() Day(5))
-        Todo.Enqueue(Sub()
+        Act("Form_Jahresübersicht", Sub() Day(5))
+        Act("Form_Terminkalender", Sub()
             C(Frm("Form_Terminkalender"), "t_Beschreibung").Text = "Regen in der Stadt"
             Click(Frm("Form_Terminkalender"), "btn_Save_Kalendertag")
             Day(5)
         End Sub)
-        Todo.Enqueue(Sub() Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text))
-        Edit(Sub() Click(Hour(14)), "Treffen am Hafen", Sub(f)
+        Act("Form_Terminkalender", Sub() Say("TAG " & C(Frm("Form_Terminkalender"), "t_Beschreibung").Text))
+        Edit(Function() Hour(14), Sub() Click(Hour(14)), "Treffen am Hafen", Sub(f)
             For Each r As DataGridViewRow In C(f, "dgv_Charaktere").Rows : r.Selected = True : Next
             For Each r As DataGridViewRow In C(f, "dgv_Kapitelliste").Rows : r.Selected = True : Next
         End Sub)
-        GetType(Issue13Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
-        Todo.Enqueue(Sub()
+        GetType(CalendarJobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
+        Act("", Sub()
             Say("END")
             Console.Out.Flush()
             Environment.Exit(0)
@@ -70,95 +73,92 @@ Public Module Issue13Jobs
     ' a weekly series from the day view's context item, the first event made multi-day from its block, the series
     ' deleted through the context item on one of its dates
     Public Sub Ereignis()
-        Todo.Enqueue(Sub() Say("BLOCK " & Block("Hafen").Text.Replace(vbCrLf, "|")))
-        Edit(Sub() Menu("Form_Terminkalender", "cm_Termine", Hour(10), "tsbtn_Create_Ereignis"), "Training", Sub(f) Series(f, "rb_wöchentlich", 5))
+        Act(Function() Block("Hafen"), Sub() Say("BLOCK " & Block("Hafen").Text.Replace(vbCrLf, "|")))
+        Edit(Function() Hour(10), Sub() Menu("Form_Terminkalender", "cm_Termine", Hour(10), "tsbtn_Create_Ereignis"), "Training", Sub(f) Series(f, "rb_wöchentlich", 5))
         ' a place, chosen for the first event (which has links, but no place yet) as it is made multi-day
-        Todo.Enqueue(Sub() Click(Frm("Form_Schreibtisch"), "btn_Create_Ort"))
-        Todo.Enqueue(Sub()
+        Act("Form_Schreibtisch", Sub() Click(Frm("Form_Schreibtisch"), "btn_Create_Ort"))
+        Act("Form_Orte", Sub()
             C(Frm("Form_Orte"), "t_Bezeichnung").Text = "Kai"
             Click(Frm("Form_Orte"), "btn_Save_Ort")
         End Sub)
-        Edit(Sub() Click(Block("Hafen")), "Treffen am Hafen", Sub(f)
+        Edit(Function() If(Frm("Form_Orte").Visible, Nothing, Block("Hafen")), Sub() Click(Block("Hafen")), "Treffen am Hafen", Sub(f)
             C(f, "rb_mehrtägig").Checked = True
             C(f, "dt_EndDatum").Value = New Date(1990, 3, 7)
             Click(f, "btn_Select")
             CType(C(f, "dgv_Orte"), DataGridView).Rows(0).Selected = True
         End Sub)
-        Todo.Enqueue(Sub() Day(19))
-        Todo.Enqueue(Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
-        Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
+        Act("Form_Jahresübersicht", Sub() Day(19))
+        Act(Function() Block("Training"), Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
+        Act("Form_Terminkalender", Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
         ' the year overview's marks (tooltips) after its buttons 1991 and 1990
-        Todo.Enqueue(Sub() Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1991")))
-        Todo.Enqueue(Sub()
+        Act(Function() YearButton(1991), Sub() Click(YearButton(1991)))
+        Act(Function() YearButton(1990), Sub()
             Say("YEAR " & Tip(New Date(1991, 3, 5)))
-            Click(CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_1990"))
+            Click(YearButton(1990))
         End Sub)
-        Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
+        Act("Form_Jahresübersicht", Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
     End Sub
 
     ' the calendar (with a series every 10 days) renamed and made longer through the year overview, then deleted there
     Public Sub KalenderBearbeiten()
-        Edit(Sub() Click(Hour(10)), "Training", Sub(f) Series(f, "rb_X_Tage", 0))
-        Todo.Enqueue(Sub() Click(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"))
-        Todo.Enqueue(Sub()
+        Edit(Function() Hour(10), Sub() Click(Hour(10)), "Training", Sub(f) Series(f, "rb_X_Tage", 0))
+        Act("Form_Jahresübersicht", Sub() Click(Frm("Form_Jahresübersicht"), "btn_Open_Kalender"))
+        Act("Form_Kalender", Sub()
             Dim k = Frm("Form_Kalender")
             Say("EDIT " & C(k, "t_Name").Text & " " & CDate(C(k, "dt_Ende").Value).Year)
             C(k, "t_Name").Text = "Romanzeit II" : C(k, "dt_Ende").Value = New Date(1996, 12, 31)
             Click(k, "btn_Save_Kalender")
         End Sub)
-        Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub()
+        Act("!Form_Kalender|Form_Jahresübersicht", Sub()
             Say("TITLE " & Frm("Form_Jahresübersicht").Text)
             Click(Frm("Form_Jahresübersicht"), "btn_Open_Kalender")
         End Sub)
-        Todo.Enqueue(Sub() Click(Frm("Form_Kalender"), "btn_Delete_Kalender"))
-        Todo.Enqueue(Sub() Return)
-        Todo.Enqueue(Sub() Say("AFTER " & Frm("Form_Jahresübersicht").Visible & " " & C(Frm("Form_Schreibtisch"), "t_CAL_ID").Text))
+        Act("Form_Kalender", Sub() Click(Frm("Form_Kalender"), "btn_Delete_Kalender"))
+        Act("!Form_Kalender", Sub() Say("AFTER " & Frm("Form_Jahresübersicht").Visible & " " & C(Frm("Form_Schreibtisch"), "t_CAL_ID").Text))
     End Sub
 
     ' the timeline from the desk; a character's storyline and card from its context items, the storyline from the card
     Public Sub Zeitstrahl()
-        Todo.Enqueue(Sub() Click(Frm("Form_Schreibtisch"), "pic_Zeitstrahl"))
-        Todo.Enqueue(Sub()
+        Act("Form_Schreibtisch", Sub() Click(Frm("Form_Schreibtisch"), "pic_Zeitstrahl"))
+        Act(Function() If(Frm("Form_Zeitstrahl").Visible, Participant("Anna Berg"), Nothing), Sub()
             Say("ZEITSTRAHL " & Frm("Form_Zeitstrahl").Visible & " " & Frm("Form_Zeitstrahl").Text)
-            Menu("Form_Zeitstrahl", "cms_Beteiligte", Find(Frm("Form_Zeitstrahl"), Function(x) x.Text = "Anna Berg"), "tsmItem_Handlungsstrang")
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Participant("Anna Berg"), "tsmItem_Handlungsstrang")
         End Sub)
-        Todo.Enqueue(Sub()
+        Act("Form_Handlungsstrang", Sub()
             Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text)
             Frm("Form_Handlungsstrang").Hide()
-            Menu("Form_Zeitstrahl", "cms_Beteiligte", Find(Frm("Form_Zeitstrahl"), Function(x) x.Text = "Bert Klee"), "tsmItem_Karteikarte")
+            Menu("Form_Zeitstrahl", "cms_Beteiligte", Participant("Bert Klee"), "tsmItem_Karteikarte")
         End Sub)
-        Todo.Enqueue(Sub()
+        Act("Form_Charaktere", Sub()
             Say("KARTE " & Frm("Form_Charaktere").Visible & " " & C(Frm("Form_Charaktere"), "t_Name").Text)
             Click(Frm("Form_Charaktere"), "btn_Handlungsstrang")
         End Sub)
-        Todo.Enqueue(Sub() Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text))
+        Act("Form_Handlungsstrang", Sub() Say("HANDLUNGSSTRANG " & Frm("Form_Handlungsstrang").Visible & " " & Frm("Form_Handlungsstrang").Text))
     End Sub
 
     ' series (count 0: no end, up to the calendar's end), a series switched off again, and an event whose end (15:30)
     ' lies before its start (16:00)
     Public Sub Serien()
-        Edit(Sub() Click(Hour(8)), "Täglich", Sub(f) Series(f, "rb_täglich", 3))
-        Edit(Sub() Click(Hour(9)), "Monatlich", Sub(f) Series(f, "rb_monatlich", 3))
-        Edit(Sub() Click(Hour(11)), "Jährlich", Sub(f) Series(f, "rb_jährlich", 0))
-        Edit(Sub() Click(Hour(12)), "Alle 10 Tage", Sub(f) Series(f, "rb_X_Tage", 3))
-        Edit(Sub() Click(Hour(13)), "Einmal", Sub(f) Series(f, "rb_wöchentlich", 3))
-        Edit(Sub() Click(Block("Einmal")), "Einmal", Sub(f) C(f, "ch_Loop").Checked = False)
-        Edit(Sub() Click(Hour(16)), "Verkehrt", Sub(f) C(f, "cb_ZeitBis").SelectedIndex = 15)
-        Todo.Enqueue(Sub() Say("BLOCK " & Block("Verkehrt").Height & " " & Block("Verkehrt").Text.Replace(vbCrLf, "|")))
+        Edit(Function() Hour(8), Sub() Click(Hour(8)), "Täglich", Sub(f) Series(f, "rb_täglich", 3))
+        Edit(Function() Hour(9), Sub() Click(Hour(9)), "Monatlich", Sub(f) Series(f, "rb_monatlich", 3))
+        Edit(Function() Hour(11), Sub() Click(Hour(11)), "Jährlich", Sub(f) Series(f, "rb_jährlich", 0))
+        Edit(Function() Hour(12), Sub() Click(Hour(12)), "Alle 10 Tage", Sub(f) Series(f, "rb_X_Tage", 3))
+        Edit(Function() Hour(13), Sub() Click(Hour(13)), "Einmal", Sub(f) Series(f, "rb_wöchentlich", 3))
+        Edit(Function() Block("Einmal"), Sub() Click(Block("Einmal")), "Einmal", Sub(f) C(f, "ch_Loop").Checked = False)
+        Edit(Function() Hour(16), Sub() Click(Hour(16)), "Verkehrt", Sub(f) C(f, "cb_ZeitBis").SelectedIndex = 15)
+        Act(Function() Block("Verkehrt"), Sub() Say("BLOCK " & Block("Verkehrt").Height & " " & Block("Verkehrt").Text.Replace(vbCrLf, "|")))
     End Sub
 
-    ' opens the event editor, names the event, sets it up, saves it ("OK") and waits for the editor's dialog to end
-    Private Sub Edit(open As Action, title As String, setup As Action(Of Form))
-        Todo.Enqueue(open)
-        Todo.Enqueue(Sub()
+    ' opens the event editor once the day view and the control to click (target) are there, names the event, sets it
+    ' up and saves it ("OK"); the next step waits for the editor's dialog to end
+    Private Sub Edit(target As Func(Of Control), open As Action, title As String, setup As Action(Of Form))
+        Act(Function() Shown("Form_Terminkalender|!Form_Ereignis") AndAlso target() IsNot Nothing, open)
+        Act("Form_Ereignis", Sub()
             C(Frm("Form_Ereignis"), "t_Ereignis").Text = title
             setup(Frm("Form_Ereignis"))
             Click(Frm("Form_Ereignis"), "btn_Save_Ereignis")
         End Sub)
-        Todo.Enqueue(Sub() Return)
+        Act("!Form_Ereignis", Sub() Return)
     End Sub
 
     Private Sub Series(f As Form, interval As String, count As Integer)
@@ -175,6 +175,15 @@ Public Module Issue13Jobs
 
     Private Function Hour(h As Integer) As Control
         Return CType(C(Frm("Form_Terminkalender"), "pan_Uhrzeiten"), Control).Controls("ZR" & h)
+    End Function
+
+    Private Function YearButton(year As Integer) As Control
+        Return If(Frm("Form_Jahresübersicht").Visible, CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_" & year), Nothing)
+    End Function
+
+    ' the timeline's label of a participant
+    Private Function Participant(name As String) As Control
+        Return Find(Frm("Form_Zeitstrahl"), Function(x) x.Text = name)
     End Function
 
     ' the day view's event block whose text holds text
@@ -205,26 +214,40 @@ Public Module Issue13Jobs
         m.Close()
     End Sub
 
+    ' queues a step that runs once the forms named are shown ("!" before a name: not shown)
+    Private Sub Act(forms As String, stp As Action)
+        Act(Function() Shown(forms), stp)
+    End Sub
+
+    ' queues a step that runs once ready gives True or a control (once that control is there)
+    Private Sub Act(ready As Func(Of Object), stp As Action)
+        Todo.Enqueue(New KeyValuePair(Of Func(Of Object), Action)(ready, stp))
+    End Sub
+
+    Private Function Shown(forms As String) As Boolean
+        Return forms.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries).All(Function(w) w.StartsWith("!") <> Frm(w.TrimStart("!"c)).Visible)
+    End Function
+
     Private Sub Steps_Tick(sender As Object, e As EventArgs) Handles Steps.Tick
-        If Todo.Count = 0 OrElse Busy OrElse BoxOpen() Then Return
-        Dim s = Todo.Dequeue()
-        Busy = True
-        ' Posted, not run in the tick: a step that opens a dialog leaves the timer free; the next step runs when the
-        ' message loop (the dialog's, if one opened) idles with no message box open.
-        Frm("Form_Schreibtisch").BeginInvoke(Sub()
-            Dim idle As EventHandler = Nothing
-            idle = Sub()
-                If BoxOpen() Then Return
-                RemoveHandler Application.Idle, idle
-                Busy = False
-            End Sub
-            AddHandler Application.Idle, idle
+        If Todo.Count = 0 OrElse Pending OrElse BoxOpen() Then Return
+        ' A step still running waits in a dialog (the next step acts in it) or is between two of its message boxes.
+        If Running > 0 AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Visible AndAlso f.Modal) Then Return
+        Dim ready = Todo.Peek().Key.Invoke()
+        If ready Is Nothing OrElse False.Equals(ready) Then Return
+        Dim s = Todo.Dequeue().Value
+        Pending = True
+        ' Posted, not run in the tick: a step that opens a modal dialog leaves the timer free for the next steps.
+        Frm("Form_Schreibtisch").BeginInvoke(New MethodInvoker(Sub()
+            Pending = False
+            Running += 1
             Try
                 s()
             Catch ex As Exception
                 Say("ERR " & ex.ToString().Replace(vbLf, "|"))
+            Finally
+                Running -= 1
             End Try
-        End Sub)
+        End Sub))
     End Sub
 
     Private Function BoxOpen() As Boolean
@@ -249,13 +272,13 @@ Public Module Issue13Jobs
     End Sub
 
     Private Sub Say(text As String)
-        Console.WriteLine("J13 " & text)
+        Console.WriteLine("SEEN " & text)
     End Sub
 End Module
 
-' Issue 13's jobs from the program's start; each plan runs once, in its own fresh install folder.
-Public Class Issue13Tests
-    Implements IClassFixture(Of Issue13Tests.Folders)
+' The calendar jobs from the program's start; each plan runs once, in its own fresh install folder.
+Public Class CalendarTests
+    Implements IClassFixture(Of CalendarTests.Folders)
     Public Class Folders
         Implements IDisposable
         Public Shared ReadOnly Runs As New Dictionary(Of String, String())
@@ -265,7 +288,7 @@ Public Class Issue13Tests
     End Class
 
     Private Shared Function Install(plan As String) As String
-        Return Path.Combine(Path.GetTempPath(), "s1-i13-" & plan & "-" & Process.GetCurrentProcess().Id) & "/"
+        Return Path.Combine(Path.GetTempPath(), "s1-calendar-" & plan & "-" & Process.GetCurrentProcess().Id) & "/"
     End Function
 
     Private Shared Function Run(plan As String) As String()
@@ -275,7 +298,7 @@ Public Class Issue13Tests
                     .UseShellExecute = False, .RedirectStandardOutput = True}
                 psi.EnvironmentVariables("S1_InstallPath") = Install(plan)
                 psi.EnvironmentVariables("MONO_IOMAP") = "all"
-                psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue13Jobs"
+                psi.EnvironmentVariables("S1_DRIVER_JOB") = "CalendarJobs"
                 psi.EnvironmentVariables("S1_TestPlan") = plan
                 Using p = Process.Start(psi)
                     Dim output = p.StandardOutput.ReadToEndAsync()
@@ -304,46 +327,46 @@ Public Class Issue13Tests
     <Fact>
     Public Sub Calendar_CreatedEditedAndDeleted()
         Dim seen = Run("KalenderBearbeiten")
-        Assert.Contains("J13 CAL 1", seen)
-        Assert.Contains("J13 EDIT Romanzeit 1995", seen)
-        Assert.Contains("J13 TITLE Jahresübersicht des Kalenders 'Romanzeit II'", seen)
+        Assert.Contains("SEEN CAL 1", seen)
+        Assert.Contains("SEEN EDIT Romanzeit 1995", seen)
+        Assert.Contains("SEEN TITLE Jahresübersicht des Kalenders 'Romanzeit II'", seen)
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Der Kalender 'Romanzeit II' mit:||   2 Ereignis(sen)|"))
-        Assert.Contains("J13 AFTER False 1", seen)
+        Assert.Contains("SEEN AFTER False 1", seen)
         Assert.Equal({"1|1|1"}, Rows("KalenderBearbeiten", "select distinct T04_Filter, T05_Filter, (select min(T06_Filter) from T06_Wiederholung) from T04_Kalender, T05_Ereignis"))
     End Sub
 
     <Fact>
     Public Sub YearOverview_MarksTheEventsDays_InItsYearOnly()
-        Assert.Equal({"J13 YEAR ", "J13 YEAR Mehrtägig: Treffen am Hafen, 1. Tag|/Mehrtägig: Treffen am Hafen, 2. Tag|"}, Run("Ereignis").Where(Function(l) l.StartsWith("J13 YEAR")))
+        Assert.Equal({"SEEN YEAR ", "SEEN YEAR Mehrtägig: Treffen am Hafen, 1. Tag|/Mehrtägig: Treffen am Hafen, 2. Tag|"}, Run("Ereignis").Where(Function(l) l.StartsWith("SEEN YEAR")))
     End Sub
 
     <Fact>
     Public Sub DayView_SavesItsText_AndShowsTheDaysEvent()
         Dim seen = Run("Ereignis")
-        Assert.Contains("J13 TAG Regen in der Stadt", seen)
-        Assert.Contains("J13 BLOCK 14:00  -  14:30|Treffen am Hafen|Beteiligte: Anna Berg, Bert Klee, 0 Titelei (Vorschaltseiten)", seen)
+        Assert.Contains("SEEN TAG Regen in der Stadt", seen)
+        Assert.Contains("SEEN BLOCK 14:00  -  14:30|Treffen am Hafen|Beteiligte: Anna Berg, Bert Klee, 0 Titelei (Vorschaltseiten)", seen)
         Assert.Equal({"1990-03-05 00:00|Regen in der Stadt"}, Rows("Ereignis", "select T43_Datum, T43_BeschreibungNeu from T43_Kalendertag"))
     End Sub
 
     <Fact>
     Public Sub EventEditor_CreatesEditsAndDeletes_WithParticipantsAndChapters()
         Dim seen = Run("Ereignis")
-        Assert.DoesNotContain(seen, Function(l) l.StartsWith("J13 ERR"))
+        Assert.DoesNotContain(seen, Function(l) l.StartsWith("SEEN ERR"))
         Assert.Equal({"Treffen am Hafen|3|1990-03-05 14:00|1990-03-07 14:30|0", "Training|1|1990-03-05 10:00|1990-03-05 10:30|1"},
                      Rows("Ereignis", "select T05_Beschreibung, T05_Dauer, T05_DatumVon, T05_DatumBis, T05_Filter from T05_Ereignis"))
         Assert.Equal({"1|1", "1|2", "2|1", "3|1"}, Rows("Ereignis", "select T48_Tabelle, T48_ReferenzID from T48_CrossRefEreignis where T48_EreignisRef = 1 order by 1, 2"))
         Assert.Equal({"1990-03-12 10:00|1", "1990-03-19 10:00|1", "1990-03-26 10:00|1", "1990-04-02 10:00|1"},
                      Rows("Ereignis", "select T06_Datum, T06_Filter from T06_Wiederholung where T06_EreignisRef = 2"))
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Möchtest Du das Ursprungs-Ereignis und ALLE Wiederholungen löschen"))
-        Assert.Contains("J13 AFTERDELETE True", seen)
+        Assert.Contains("SEEN AFTERDELETE True", seen)
     End Sub
 
     <Fact>
     Public Sub Timeline_ListsTheParticipants_AndOpensTheirStorylineAndCard()
         Dim seen = Run("Zeitstrahl")
-        Assert.Contains("J13 ZEITSTRAHL True Zeitstrahl des Kalenders 'Romanzeit'", seen)
-        Assert.Equal(2, seen.Count(Function(l) l = "J13 HANDLUNGSSTRANG True Handlungsstrang"))
-        Assert.Contains("J13 KARTE True Bert Klee", seen)
+        Assert.Contains("SEEN ZEITSTRAHL True Zeitstrahl des Kalenders 'Romanzeit'", seen)
+        Assert.Equal(2, seen.Count(Function(l) l = "SEEN HANDLUNGSSTRANG True Handlungsstrang"))
+        Assert.Contains("SEEN KARTE True Bert Klee", seen)
     End Sub
 
     ' daily, monthly, every 10 days ending after 3 dates; yearly without end up to the calendar's last year; none left of
@@ -359,7 +382,7 @@ Public Class Issue13Tests
     ' stored as entered; the day view draws it from its start with the least height
     <Fact>
     Public Sub EventEndingBeforeItsStart_IsShownAsAShortBlock()
-        Assert.Contains("J13 BLOCK 15 16:00  -  15:30|Verkehrt", Run("Serien"))
+        Assert.Contains("SEEN BLOCK 15 16:00  -  15:30|Verkehrt", Run("Serien"))
         Assert.Equal({"1990-03-05 16:00|1990-03-05 15:30"}, Rows("Serien", "select T05_DatumVon, T05_DatumBis from T05_Ereignis where T05_Beschreibung = 'Verkehrt'"))
     End Sub
 End Class

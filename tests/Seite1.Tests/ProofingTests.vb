@@ -4,11 +4,11 @@ Imports System.Reflection
 Imports System.Text
 Imports Mono.Data.Sqlite
 
-' Issue 16: spell check and user dictionary, the spell-check options, the thesaurus, word repetitions and filler
-' words, each from the program's start (Driver.vb, with S1_DRIVER_JOB = Issue16Jobs) in a fresh install folder.
-Public Class Issue16Tests
+' Spell check and user dictionary, the spell-check options, the thesaurus, word repetitions and filler
+' words, each from the program's start (Driver.vb, with S1_DRIVER_JOB = ProofingJobs) in a fresh install folder.
+Public Class ProofingTests
     Implements IDisposable
-    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i16-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-proofing-" & Guid.NewGuid().ToString("N")) & "/"
     Private Shared ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../.."))
 
     Public Sub New()
@@ -30,7 +30,7 @@ Public Class Issue16Tests
             .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Encoding.UTF8}
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue16Jobs"
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = "ProofingJobs"
         psi.EnvironmentVariables("S1_JOB16") = job
         psi.EnvironmentVariables("S1_JOB16_TEXT") = text
         Using p = Process.Start(psi)
@@ -113,7 +113,7 @@ Public Class Issue16Tests
 End Class
 
 ' The user's steps, called by Driver once the desk is up; program members are Friend, so they are reached by name.
-Public Class Issue16Jobs
+Public Class ProofingJobs
     Private Shared Asm As Assembly
     Private Const All As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 

@@ -2,11 +2,11 @@ Imports System.Diagnostics
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' Issue 17's user (Driver.vb with S1_DRIVER_JOB=Issue17Jobs): on the open desk it creates a project
-' with three chapters (Neues Projekt, Projektauswahl, Kapitel-Manager, typing in the Manuskript-Direktor), then
+' The user of the script manager, export and print jobs (Driver.vb with S1_DRIVER_JOB=ExportJobs): on the open desk
+' it creates a project with three chapters (Neues Projekt, Projektauswahl, Kapitel-Manager, typing in the Manuskript-Direktor), then
 ' runs the plan S1_TestPlan names. A step waits for its windows and for no open message box (Driver answers
-' those with their first button). Lines "J17 ..." go to stdout; the program ends after the last step.
-Public Module Issue17Jobs
+' those with their first button). Lines "SEEN ..." go to stdout; the program ends after the last step.
+Public Module ExportJobs
     Private WithEvents Steps As New Timer With {.Interval = 150}
     Private ReadOnly Todo As New Queue(Of KeyValuePair(Of String, Action))
     Private S1 As Assembly
@@ -48,7 +48,7 @@ Public Module Issue17Jobs
                                    End Sub)
         Next
         Act("Form_Manuskript", Sub() Click("Form_Manuskript", "tsbtn_Save"))
-        GetType(Issue17Jobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
+        GetType(ExportJobs).GetMethod(Environment.GetEnvironmentVariable("S1_TestPlan")).Invoke(Nothing, Nothing)
         Act("", Sub()
                     Say("END")
                     Environment.Exit(0)
@@ -178,21 +178,21 @@ Public Module Issue17Jobs
     End Sub
 
     Private Sub Say(text As String)
-        Console.WriteLine("J17 " & text)
+        Console.WriteLine("SEEN " & text)
         Console.Out.Flush()
     End Sub
 
     Private Sub Shot(name As String)
         If Environment.GetEnvironmentVariable("S1_Shots") Is Nothing Then Return
         Application.DoEvents()
-        Process.Start("import", "-window root " & Environment.GetEnvironmentVariable("S1_Shots") & "issue17-" & name & ".png").WaitForExit()
+        Process.Start("import", "-window root " & Environment.GetEnvironmentVariable("S1_Shots") & "export-" & name & ".png").WaitForExit()
     End Sub
 End Module
 
-' Issue 17's jobs from the program's start: the script manager, the export manager, printing.
-Public Class Issue17Tests
+' The script manager, export and print jobs from the program's start: the script manager, the export manager, printing.
+Public Class ExportTests
     Implements IDisposable
-    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-i17-" & Guid.NewGuid().ToString("N")) & "/"
+    Private ReadOnly Install As String = Path.Combine(Path.GetTempPath(), "s1-export-" & Guid.NewGuid().ToString("N")) & "/"
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Install, True)
@@ -205,14 +205,14 @@ Public Class Issue17Tests
             .UseShellExecute = False, .RedirectStandardOutput = True}
         psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        psi.EnvironmentVariables("S1_DRIVER_JOB") = "Issue17Jobs"
+        psi.EnvironmentVariables("S1_DRIVER_JOB") = "ExportJobs"
         psi.EnvironmentVariables("S1_TestPlan") = plan
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEndAsync()
             If Not p.WaitForExit(240000) Then p.Kill()
             Dim seen = output.Result.Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries)
-            Assert.DoesNotContain(seen, Function(l) l.StartsWith("J17 ERR"))
-            Assert.True(seen.Contains("J17 END"), String.Join(vbLf, seen))
+            Assert.DoesNotContain(seen, Function(l) l.StartsWith("SEEN ERR"))
+            Assert.True(seen.Contains("SEEN END"), String.Join(vbLf, seen))
             Return seen
         End Using
     End Function
@@ -236,8 +236,8 @@ Public Class Issue17Tests
     Public Sub ScriptManager_SavesAndAppliesToAllChapters()
         Dim seen = RunJob("Skript")
 
-        Assert.Contains("J17 MONAT 30000", seen)
-        Assert.Contains("J17 TEXT1 Anna sagte: »Guten Morgen.« Der Tag begann.|Absatz zwei von Kapitel 1.", seen)
+        Assert.Contains("SEEN MONAT 30000", seen)
+        Assert.Contains("SEEN TEXT1 Anna sagte: »Guten Morgen.« Der Tag begann.|Absatz zwei von Kapitel 1.", seen)
         Assert.Equal("35", Db("Select T01_Rand_links from T01_Projekt"))
         Assert.Equal("1", Db("Select T01_ReLi_spiegeln from T01_Projekt"))
         Assert.Equal("2", Db("Select T01_Anfuehrungszeichen from T01_Projekt"))
@@ -277,7 +277,7 @@ Public Class Issue17Tests
     Public Sub Print_ToTheFilePrinter()
         Dim pdfs = New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
         Dim since = Date.Now, text = ""
-        Assert.Contains("J17 PRINT OK", RunJob("Drucken"))
+        Assert.Contains("SEEN PRINT OK", RunJob("Drucken"))
         For i = 1 To 60
             Threading.Thread.Sleep(500)
             pdfs.Refresh()
