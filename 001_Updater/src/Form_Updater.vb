@@ -108,7 +108,9 @@ If (ISDebug) Then MsgBox("Update für Programm " & Program)
 
                  if (ISDebug) Then MsgBox(Program & "Pfadinitialisierungen...")        'Pfadinitialisierungen 
 
-                InstallDir = If(System.Environment.GetEnvironmentVariable("S1_InstallPath"), "C:\Seite-1\")
+                InstallDir = System.Environment.GetEnvironmentVariable("S1_InstallPath")
+                If InstallDir Is Nothing OrElse InstallDir.Trim = "" Then InstallDir = "C:\Seite-1\"
+                If Not (InstallDir.EndsWith("\") Or InstallDir.EndsWith("/")) Then InstallDir &= "/"
                 SystemDir = InstallDir & "System\"
 
                 ProgDir = SystemDir & "Bin\"

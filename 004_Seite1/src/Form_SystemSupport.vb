@@ -308,16 +308,16 @@ Public Class Form_SystemSupport
                     iYPos = 100 + iSpaltenZähler * 50
                 ElseIf iSpaltenZähler < 20 Then
                     iXPos = 210
-                    iYPos = 100 + iSpaltenZähler Mod 10 * 50
+                    iYPos = 100 + (iSpaltenZähler Mod 10) * 50
                 ElseIf iSpaltenZähler < 30 Then
                     iXPos = 410
-                    iYPos = 100 + iSpaltenZähler Mod 10 * 50
+                    iYPos = 100 + (iSpaltenZähler Mod 10) * 50
                 ElseIf iSpaltenZähler < 40 Then
                     iXPos = 610
-                    iYPos = 100 + iSpaltenZähler Mod 10 * 50
+                    iYPos = 100 + (iSpaltenZähler Mod 10) * 50
                 ElseIf iSpaltenZähler < 50 Then
                     iXPos = 810
-                    iYPos = 100 + iSpaltenZähler Mod 10 * 50
+                    iYPos = 100 + (iSpaltenZähler Mod 10) * 50
                 End If
                 ' Textboxen generieren und platzieren
                 If IsNothing(TextBoxArray(iSpaltenZähler)) Then

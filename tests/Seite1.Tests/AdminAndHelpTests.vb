@@ -37,12 +37,13 @@ Public Class AdminAndHelpTests
         End Using
     End Function
 
-    ' Admin mode: table list, one record saved and loaded again, manual SQL (and one that fails).
+    ' Admin mode: table list and its fields' places, one record saved and loaded again, manual SQL (and one that fails).
     <Fact>
     Public Sub Administration_TableList_RecordSaveLoad_ManualSQL()
         Dim seen = RunSeite1("AdminJob", "ADMIN")
 
         Assert.Contains(seen, Function(l) l.StartsWith("TABLES ") AndAlso l.Contains("T00_System") AndAlso l.Contains("T01_Projekt"))
+        Assert.Contains("ROWS 10", seen)     ' five columns of ten fields
         Assert.Equal("Erika Muster", Sql("Select T00_Besitzer from T00_System where T00_ID = 1"))
         Assert.Contains("LOADED Erika Muster", seen)
         Assert.Contains("SQL 1", seen)
@@ -146,7 +147,9 @@ Module AdminJob
         Dim tables = CType(Find(f, "cb_Tabelle"), ComboBox)
         Console.WriteLine("TABLES " & String.Join(",", tables.Items.Cast(Of String)()))
         tables.SelectedItem = "T00_System"
-        Dim index = Array.FindIndex(CType(f.GetType().GetField("LabelArray").GetValue(f), Label()), Function(l) l IsNot Nothing AndAlso l.Text = "T00_Besitzer")
+        Dim labels = CType(f.GetType().GetField("LabelArray").GetValue(f), Label())
+        Console.WriteLine("ROWS " & labels.Where(Function(l) l IsNot Nothing).Select(Function(l) l.Top).Distinct().Count())
+        Dim index = Array.FindIndex(labels, Function(l) l IsNot Nothing AndAlso l.Text = "T00_Besitzer")
         Dim owner = CType(f.GetType().GetField("TextBoxArray").GetValue(f), TextBox())(index)
         owner.Text = "Erika Muster"
         Click(f, "btn_SaveDBSet_Click")

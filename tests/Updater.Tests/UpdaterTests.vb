@@ -70,11 +70,11 @@ Public Class UpdaterTests
 
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Updater.Tests.exe") & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("S1_InstallPath") = Install
         For Each kv In If(settings, Server.Settings)
             psi.EnvironmentVariables(kv.Key) = kv.Value
         Next
         psi.EnvironmentVariables.Remove("S1_VersionPath")
-        psi.EnvironmentVariables("S1_InstallPath") = Install
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("S1TEST_CLICK") = click
         Using p = Process.Start(psi)
@@ -85,9 +85,11 @@ Public Class UpdaterTests
         End Using
     End Function
 
+    ' The install folder set without its trailing "/", as Seite 1 takes it too.
     <Fact>
     Public Sub Start_ShowsInstalledAndAvailableVersionAndReleaseNotes()
-        Dim seen = RunUpdater("2025.01.01-1", "")
+        Dim settings As New Dictionary(Of String, String)(Server.Settings) From {{"S1_InstallPath", Install.TrimEnd("/"c)}}
+        Dim seen = RunUpdater("2025.01.01-1", "", settings)
 
         Assert.Equal("BOX ACHTUNG: Verwendet eine ComponentPro-SFTP-Testversion !!", seen(0))
         Assert.Contains("WINDOW SEITE 1|2025.01.01-1|2025.06.17-1|True", seen)
