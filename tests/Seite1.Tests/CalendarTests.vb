@@ -92,11 +92,11 @@ Public Module CalendarJobs
         Act("Form_Terminkalender", Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
         ' the year overview's marks (tooltips) after its buttons 1991 and 1990
         Act(Function() YearButton(1991), Sub() Click(YearButton(1991)))
-        Act(Function() YearButton(1990), Sub()
+        Act(Function() Marked() AndAlso YearButton(1990) IsNot Nothing, Sub()
             Say("YEAR " & Tip(New Date(1991, 3, 5)))
             Click(YearButton(1990))
         End Sub)
-        Act("Form_Jahresübersicht", Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
+        Act(Function() Marked(), Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
     End Sub
 
     ' the calendar (with a series every 10 days) renamed and made longer through the year overview, then deleted there
@@ -179,6 +179,11 @@ Public Module CalendarJobs
 
     Private Function YearButton(year As Integer) As Control
         Return If(Frm("Form_Jahresübersicht").Visible, CType(C(Frm("Form_Jahresübersicht"), "pan_Buttons"), Control).Controls("Jahr_" & year), Nothing)
+    End Function
+
+    ' the year overview's marks are drawn (its timer marks the events of a year shortly after the year is shown)
+    Private Function Marked() As Boolean
+        Return Frm("Form_Jahresübersicht").Visible AndAlso Not CType(C(Frm("Form_Jahresübersicht"), "tim_MarkEvents"), Timer).Enabled
     End Function
 
     ' the timeline's label of a participant
