@@ -295,6 +295,8 @@ Module S1_Suchen
 
         If AlleErsetzen Then
             Anzahl = Replace_All(TE, Suchtext, Ersatz, Optionen)
+            ' Marked unsaved here: the editor's change handler is not attached while this dialog has the focus.
+            If Anzahl > 0 Then Form_Manuskript.ActivateChangeFlag()
             MsgBox("""" & Suchtext & """ wurde " & Anzahl.ToString & "-mal ersetzt.", MsgBoxStyle.Information, C_INFO)
             Return 0
         End If
@@ -305,6 +307,7 @@ Module S1_Suchen
             Return 0
         End If
         TE.Selection.Text = Ersatz
+        Form_Manuskript.ActivateChangeFlag()
         TE.Selection.Start = Pos
         TE.Selection.Length = Len(Ersatz)
         Return Pos + Len(Ersatz)

@@ -420,6 +420,26 @@ Module ManuscriptJobs
         P("unsaved", Function() CType(M(Ms(), "tsbtn_Save"), ToolStripItem).Enabled)
     End Sub
 
+    ' The chapter is opened anew, so its editor never had the focus: the search dialog replaces, the close saves.
+    Sub JobErsetzen()
+        Project({"Eins"}, 1)
+        Type("Der Himmel über Köln.")
+        Tool("tsbtn_Save")
+        Tool("cmItem_CloseKapitel")
+        SelectChapters({1})
+        Click(Km(), "btn_Open_Kapitel")
+        Tool("tsbtn_Suchen")
+        Dim su = Fm("Form_SuchenImText")
+        Act(Sub()
+                M(su, "ch_Replace").Checked = True
+                M(su, "t_Suchtext").Text = "Himmel"
+                M(su, "t_ErsetzenDurch").Text = "Meer"
+            End Sub)
+        Click(su, "btn_Ersetzen")
+        Tool("cmItem_CloseKapitel")
+        Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Eins'").Contains("Der Meer \'fcber K\'f6ln."))
+    End Sub
+
     Sub JobDrucken()
         Project({"Über die Brücke"}, 1)
         Type(Said)
@@ -520,6 +540,13 @@ Public Class ManuscriptTests
                       "BOX Der Name ""Jörg"" wurde im Manuskript 3-mal durch ""Georg"" ersetzt.", "renamed Georg sah Georg. Der Jürgensohn lachte.",
                       "STORED True"}, seen.SkipWhile(Function(l) Not l.StartsWith("found")).Take(8))
         Assert.Contains("unsaved True", seen)
+    End Sub
+
+    <Fact>
+    Public Sub FindReplace_InAReopenedChapter_IsSavedOnClose()
+        Dim seen = RunJob("Ersetzen")
+        Assert.Contains("BOX Der Text in diesem Kapitel wurde geändert. Soll er gespeichert werden?", seen)
+        Assert.Contains("STORED True", seen)
     End Sub
 
     ' Needs the CUPS queue FilePrinter (cups-pdf, default printer), which writes PDFs to ~/PDF.
