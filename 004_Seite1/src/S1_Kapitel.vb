@@ -459,9 +459,9 @@ Module S1_Kapitel
                 Case 0
                     .ParagraphFormat.Alignment = HorizontalAlignment.Left
                 Case 1
-                    .ParagraphFormat.Alignment = HorizontalAlignment.Right
-                Case 2
                     .ParagraphFormat.Alignment = HorizontalAlignment.Center
+                Case 2
+                    .ParagraphFormat.Alignment = HorizontalAlignment.Right
             End Select
             .Text = Titel
         End With
@@ -1129,9 +1129,9 @@ Module S1_Kapitel
                                             Case 0
                                                 .ParagraphFormat.Alignment = HorizontalAlignment.Left
                                             Case 1
-                                                .ParagraphFormat.Alignment = HorizontalAlignment.Right
-                                            Case 2
                                                 .ParagraphFormat.Alignment = HorizontalAlignment.Center
+                                            Case 2
+                                                .ParagraphFormat.Alignment = HorizontalAlignment.Right
                                         End Select
                                         .Text = KapiHeader
                                     End With
@@ -1500,9 +1500,9 @@ Schluss:
                             Case 0
                                 .ParagraphFormat.Alignment = HorizontalAlignment.Left
                             Case 1
-                                .ParagraphFormat.Alignment = HorizontalAlignment.Right
-                            Case 2
                                 .ParagraphFormat.Alignment = HorizontalAlignment.Center
+                            Case 2
+                                .ParagraphFormat.Alignment = HorizontalAlignment.Right
                         End Select
                     End With
                 End If

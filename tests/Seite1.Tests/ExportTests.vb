@@ -71,7 +71,10 @@ Public Module ExportJobs
                                 Shot("skript")
                                 Click("Form_Projekt", "btn_ExecuteChanges")
                             End Sub)
-        Act("Form_Manuskript", Sub() Say("TEXT1 " & Editor(0, False).Text.Replace(vbCr, "").Replace(vbLf, "|")))
+        Act("Form_Manuskript", Sub()
+                                   Say("TEXT1 " & Editor(0, False).Text.Replace(vbCr, "").Replace(vbLf, "|"))
+                                   Say("TITLE " & CType(Editor(0, False), NorvoZo.TextControl).Sections(1).HeadersAndFooters.GetItem(NorvoZo.HeaderFooterType.Header).Selection.ParagraphFormat.Alignment.ToString)
+                               End Sub)
     End Sub
 
     ' Export manager: low-high quotes saved for the project; chapters 0, 1, 3 ticked, preview, then each format.
@@ -242,6 +245,7 @@ Public Class ExportTests
         Assert.Equal("1", Db("Select T01_ReLi_spiegeln from T01_Projekt"))
         Assert.Equal("2", Db("Select T01_Anfuehrungszeichen from T01_Projekt"))
         Assert.Equal("1", Db("Select T01_HL_Align from T01_Projekt"))
+        Assert.Contains("SEEN TITLE Center", seen)
         Assert.Contains("\'bbGuten Morgen.\'ab", Db("Select T02_Text from T02_Kapitel where T02_Titel = 'Der Anfang'"))
     End Sub
 
