@@ -1,8 +1,8 @@
 ' Stand-in for the outside library NorvoZo (rich-text editor), which can't be had here.
 ' The document model behind the text control, its headers, footers and text frames: the text
-' (a paragraph break is one position, "\n"; a page break is a form feed), a character format for
-' every position and a format for every paragraph. RTF, HTML and PDF are written from it, so no
-' formatting depends on what Mono's RichTextBox can keep.
+' (a paragraph break is one position, "\n"; a page break is a form feed and ends its paragraph
+' too), a character format for every position and a format for every paragraph. RTF, HTML and PDF
+' are written from it, so no formatting depends on what Mono's RichTextBox can keep.
 Namespace NorvoZo
 
     ''' <summary>Formatting of one character; immutable and shared between characters.</summary>
@@ -181,7 +181,7 @@ Namespace NorvoZo
             Dim n As Integer = 0
             Dim lim = Math.Min(pos, Text.Length)
             For i = 0 To lim - 1
-                If Text(i) = vbLf Then n += 1
+                If Text(i) = vbLf OrElse Text(i) = ChrW(12) Then n += 1
             Next
             Return n
         End Function
@@ -190,7 +190,7 @@ Namespace NorvoZo
         Friend Function ParaStarts() As List(Of Integer)
             Dim r As New List(Of Integer) From {0}
             For i = 0 To Text.Length - 1
-                If Text(i) = vbLf Then r.Add(i + 1)
+                If Text(i) = vbLf OrElse Text(i) = ChrW(12) Then r.Add(i + 1)
             Next
             Return r
         End Function
@@ -203,7 +203,7 @@ Namespace NorvoZo
             ' removed paragraph breaks join paragraphs: the first keeps its format
             Dim removedBreaks = 0
             For i = start To start + len - 1
-                If Text(i) = vbLf Then removedBreaks += 1
+                If Text(i) = vbLf OrElse Text(i) = ChrW(12) Then removedBreaks += 1
             Next
             If len > 0 Then
                 Text.Remove(start, len)
@@ -215,7 +215,7 @@ Namespace NorvoZo
                 Fmt.InsertRange(start, Enumerable.Repeat(f, s.Length))
                 Dim added = 0
                 For Each c In s
-                    If c = vbLf Then added += 1
+                    If c = vbLf OrElse c = ChrW(12) Then added += 1
                 Next
                 ' a split paragraph: the new ones take the format of the one split
                 For k = 1 To added
@@ -282,7 +282,7 @@ Namespace NorvoZo
             first = ParaIndexAt(start)
             last = first
             For i = start To start + len - 1
-                If Text(i) = vbLf AndAlso i < start + len - 1 Then last += 1
+                If (Text(i) = vbLf OrElse Text(i) = ChrW(12)) AndAlso i < start + len - 1 Then last += 1
             Next
         End Sub
 

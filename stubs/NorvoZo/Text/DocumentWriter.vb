@@ -77,7 +77,6 @@ Namespace NorvoZo
                     o.Append(""">")
                     For Each c In m.Text.ToString(run.Item1, run.Item2)
                         Select Case c
-                            Case ChrW(12) : o.Append("</span></p>").Append(vbLf).Append("<div style=""page-break-after:always""></div>").Append(vbLf).Append("<p><span>")
                             Case vbTab : o.Append("&emsp;")
                             Case Selection.FieldMark
                             Case Else : o.Append(Esc(c.ToString))
@@ -86,6 +85,7 @@ Namespace NorvoZo
                     o.Append("</span>")
                 Next
                 o.Append("</p>").Append(vbLf)
+                If pe < m.Length AndAlso m.Text(pe) = ChrW(12) Then o.Append("<div style=""page-break-after:always""></div>").Append(vbLf)
             Next
             o.Append("</body></html>").Append(vbLf)
             Return o.ToString

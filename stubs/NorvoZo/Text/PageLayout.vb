@@ -176,6 +176,7 @@ Namespace NorvoZo
                     y += ln.Height
                 Next
                 y += pd.BottomDistance.Value / 20.0
+                If pe < model.Length AndAlso model.Text(pe) = ChrW(12) Then newPage(sec, basePos + pe + 1)
             Next
             If pl.Pages.Count = 0 Then newPage(tc.SectionList(0), 0)
             Return pl

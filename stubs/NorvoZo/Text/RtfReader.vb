@@ -165,10 +165,10 @@ Namespace NorvoZo
             st.Target.Fmt.Add(lastFmt)
         End Sub
 
-        Private Sub FinishParagraph(m As DocModel, last As Boolean)
+        Private Sub FinishParagraph(m As DocModel, last As Boolean, Optional break As String = vbLf)
             m.Paras(m.Paras.Count - 1) = st.Para.Clone
             If Not last Then
-                m.Text.Append(vbLf)
+                m.Text.Append(break)
                 m.Fmt.Add(If(m.Fmt.Count > 0, m.Fmt(m.Fmt.Count - 1), CurrentFormat()))
                 m.Paras.Add(New ParaData)
             End If
@@ -389,15 +389,13 @@ Namespace NorvoZo
                 Case "sl"
                     If num <> 0 Then st.Para.LineSpacing = CInt(Math.Round(Math.Abs(num) * 100.0 / 240))
                 ' breaks and special characters
-                Case "par", "line", "row"
-                    If Not st.Skip AndAlso st.Target IsNot Nothing AndAlso st.Dest <> "fonttbl" AndAlso st.Dest <> "colortbl" AndAlso st.Dest <> "nz" Then FinishParagraph(st.Target, False)
+                Case "par", "line", "row", "page"
+                    If Not st.Skip AndAlso st.Target IsNot Nothing AndAlso st.Dest <> "fonttbl" AndAlso st.Dest <> "colortbl" AndAlso st.Dest <> "nz" Then FinishParagraph(st.Target, False, If(word = "page", ChrW(12), vbLf))
                 Case "sect"
                     If Not st.Skip AndAlso st.Target Is main Then
                         FinishParagraph(main, False)
                         sectionStarts.Add(main.Text.Length)
                     End If
-                Case "page"
-                    Emit(ChrW(12))
                 Case "tab", "cell"
                     Emit(vbTab)
                 Case "emdash" : Emit(ChrW(&H2014))

@@ -205,6 +205,8 @@ Namespace NorvoZo
                     End If
                     If ns IsNot Nothing Then
                         o.Append("\sect").Append(vbCrLf).Append(SectionProps(owner, ns))
+                    ElseIf m.Text(pe) = ChrW(12) Then
+                        o.Append("\page").Append(vbCrLf)
                     Else
                         o.Append("\par").Append(vbCrLf)
                     End If

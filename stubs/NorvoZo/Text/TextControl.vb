@@ -195,6 +195,11 @@ Namespace NorvoZo
                     Exit For
                 End If
             Next
+            ' a section break inside a paragraph ends that paragraph, as a page break does
+            If pos > 0 AndAlso Model.Text(pos - 1) <> vbLf AndAlso Model.Text(pos - 1) <> ChrW(12) Then
+                Model.Replace(pos, 0, vbLf, Model.FormatAt(pos))
+                pos += 1
+            End If
             Dim ns As New Section(Me, pos) With {.BreakKind = kind}
             Dim prev = SectionAt(pos)
             ns.Format.Landscape = prev.Format.Landscape
@@ -658,7 +663,7 @@ Namespace NorvoZo
                         Select Case op.Kind
                             Case OpKind.Replace
                                 MyBase.Select(op.Pos, op.Len)
-                                MyBase.SelectedText = op.NewText
+                                MyBase.SelectedText = op.NewText.Replace(ChrW(12), vbLf)
                                 ApplyFormats(op.Pos, op.NewText.Length)
                                 ApplyAlignments(op.Pos, op.NewText.Length)
                             Case OpKind.Format
@@ -667,7 +672,7 @@ Namespace NorvoZo
                                 ApplyAlignments(0, Model.Length)
                         End Select
                     Next
-                    If MyBase.Text <> Model.GetText() Then RenderAll()
+                    If MyBase.Text <> Model.GetText().Replace(ChrW(12), vbLf) Then RenderAll()
                 End If
                 ops.Clear()
                 fullRender = False
@@ -683,7 +688,8 @@ Namespace NorvoZo
         End Sub
 
         Private Sub RenderAll()
-            MyBase.Text = Model.GetText()
+            ' a page break is shown as a line break (Mono's RichTextBox ends a line only there)
+            MyBase.Text = Model.GetText().Replace(ChrW(12), vbLf)
             ApplyFormats(0, Model.Length)
             ApplyAlignments(0, Model.Length)
         End Sub
@@ -704,7 +710,9 @@ Namespace NorvoZo
 
         Private Sub ApplyFormats(start As Integer, len As Integer)
             For Each run In Model.Runs(start, len)
-                MyBase.Select(run.Item1, run.Item2)
+                ' a run's closing break is left out: Mono's RichTextBox fails on a selection that ends at the start of a line
+                Dim last = Model.Text(run.Item1 + run.Item2 - 1)
+                MyBase.Select(run.Item1, run.Item2 - If(last = vbLf OrElse last = ChrW(12), 1, 0))
                 Dim f = run.Item3
                 MyBase.SelectionFont = FontFor(f)
                 MyBase.SelectionColor = f.ForeColor
@@ -761,7 +769,7 @@ Namespace NorvoZo
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             If suppress > 0 Then Return
             Dim nt = MyBase.Text
-            Dim ot = Model.GetText()
+            Dim ot = Model.GetText().Replace(ChrW(12), vbLf)
             If nt = ot Then Return
             Dim p = 0
             Dim lim = Math.Min(nt.Length, ot.Length)
