@@ -128,7 +128,7 @@ Namespace NorvoZo
             Dim curSection As Section = Nothing
 
             Dim newPage = Sub(sec As Section, firstPos As Integer)
-                              Dim mg = If(sec.Format.PageMargins.IsSet, sec.Format.PageMargins, tc.PageMargins)
+                              Dim mg = If(sec.Format.PageMargins.SetAt > tc.PageMargins.SetAt, sec.Format.PageMargins, tc.PageMargins)
                               page = New LayoutPage With {.FirstPos = firstPos, .Section = sec, .Width = pw, .Height = ph,
                                   .MarginLeft = tc.UnitToPoints(mg.Left), .MarginRight = tc.UnitToPoints(mg.Right),
                                   .MarginTop = tc.UnitToPoints(mg.Top), .MarginBottom = tc.UnitToPoints(mg.Bottom)}

@@ -352,10 +352,21 @@ Namespace NorvoZo
         End Property
     End Class
 
-    ''' <summary>Page margins, in millimetres once the control's PageUnit is set (see MeasuringUnit). A section's margins count once one is set.</summary>
+    ''' <summary>
+    ''' Page margins, in millimetres once the control's PageUnit is set (see MeasuringUnit). A section's margins count once one
+    ''' is set; the page layout (PDF, printing) takes the control's own instead where those were set later.
+    ''' </summary>
     Public Class PageMargins
         Private t, l, r, b As Double
         Friend IsSet As Boolean
+        Friend SetAt As Integer         ' when one was last set (0: never), to tell the later of two
+        Private Shared sets As Integer
+
+        Private Sub MarkSet()
+            IsSet = True
+            sets += 1
+            SetAt = sets
+        End Sub
 
         Public Sub New()
         End Sub
@@ -369,7 +380,7 @@ Namespace NorvoZo
                 Return t
             End Get
             Set(value As Double)
-                t = value : IsSet = True
+                t = value : MarkSet()
             End Set
         End Property
 
@@ -378,7 +389,7 @@ Namespace NorvoZo
                 Return l
             End Get
             Set(value As Double)
-                l = value : IsSet = True
+                l = value : MarkSet()
             End Set
         End Property
 
@@ -387,7 +398,7 @@ Namespace NorvoZo
                 Return r
             End Get
             Set(value As Double)
-                r = value : IsSet = True
+                r = value : MarkSet()
             End Set
         End Property
 
@@ -396,7 +407,7 @@ Namespace NorvoZo
                 Return b
             End Get
             Set(value As Double)
-                b = value : IsSet = True
+                b = value : MarkSet()
             End Set
         End Property
     End Class

@@ -140,7 +140,7 @@ Namespace NorvoZo
     ' Sections, headers, footers, page numbers
     '---------------------------------------------------------------------------------------
 
-    ''' <summary>Page settings of a section. Its margins count once one of them is set.</summary>
+    ''' <summary>Page settings of a section. Its margins count once one of them is set (see PageMargins).</summary>
     Public Class SectionFormat
         Public ReadOnly Property PageMargins As New PageMargins
         Public Property Landscape As Boolean
