@@ -37,10 +37,11 @@ Namespace NorvoZo
             Dim r As Font = Nothing
             SyncLock fonts
                 If Not fonts.TryGetValue(key, r) Then
+                    ' sizes in the page's own unit (points): Mono's GDI+ draws a Point font a third larger on a page in points
                     Try
-                        r = New Font(f.FontName, f.Size / 20.0F, f.Style, GraphicsUnit.Point)
+                        r = New Font(f.FontName, f.Size / 20.0F, f.Style, GraphicsUnit.World)
                     Catch ex As Exception
-                        r = New Font(FontFamily.GenericSansSerif, f.Size / 20.0F, f.Style, GraphicsUnit.Point)
+                        r = New Font(FontFamily.GenericSansSerif, f.Size / 20.0F, f.Style, GraphicsUnit.World)
                     End Try
                     fonts(key) = r
                 End If
@@ -61,9 +62,8 @@ Namespace NorvoZo
         End Function
 
         Friend Overrides Function LineHeight(f As CharFormat) As Double
-            SyncLock widths
-                Return FontOf(f).GetHeight(g)
-            End SyncLock
+            Dim r = FontOf(f)
+            Return r.Size * r.FontFamily.GetLineSpacing(r.Style) / r.FontFamily.GetEmHeight(r.Style)
         End Function
     End Class
 
@@ -138,6 +138,9 @@ Namespace NorvoZo
                                                        pl.Pages(pl.Pages.Count - 1).IndexInSection + 1, 1)
                               pl.Pages.Add(page)
                               y = page.MarginTop
+                              ' a header that needs more room than the top margin pushes the text down
+                              Dim hdr = HeaderFooterFor(page, pl.Pages.Count, False)
+                              If hdr IsNot Nothing Then y = Math.Max(y, Math.Max(hdr.Distance / 20.0, 18) + pl.HeaderFooterLines(hdr, page, 1).Sum(Function(l) l.Height))
                           End Sub
 
             For i = 0 To starts.Count - 1
