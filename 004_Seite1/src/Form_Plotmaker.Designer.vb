@@ -468,7 +468,7 @@ Partial Class Form_Plotmaker
         '
         'Form_Plotmaker
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(15.0!, 37.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 18.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ClientSize = New System.Drawing.Size(1738, 691)

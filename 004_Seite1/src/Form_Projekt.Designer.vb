@@ -1116,7 +1116,7 @@ Partial Class Form_Projekt
         '
         'Form_Projekt
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(15.0!, 37.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 18.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
