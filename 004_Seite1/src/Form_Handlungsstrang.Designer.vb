@@ -276,7 +276,7 @@ Partial Class Form_Handlungsstrang
         'Form_Handlungsstrang
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ClientSize = New System.Drawing.Size(884, 741)
         Me.Controls.Add(Me.pic_ScrollRight)
