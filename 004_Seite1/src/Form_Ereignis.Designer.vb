@@ -182,7 +182,7 @@ Partial Class Form_Ereignis
         Me.pan_Uhrzeit.Controls.Add(Me.cb_MinuteBis)
         Me.pan_Uhrzeit.Location = New System.Drawing.Point(255, 95)
         Me.pan_Uhrzeit.Name = "pan_Uhrzeit"
-        Me.pan_Uhrzeit.Size = New System.Drawing.Size(365, 30)
+        Me.pan_Uhrzeit.Size = New System.Drawing.Size(365, 33)
         '
         'lbl_Von
         '
