@@ -69,7 +69,6 @@ Partial Class Form_Texteingabe
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.CancelButton = Me.btn_Cancel
         Me.ClientSize = New System.Drawing.Size(400, 115)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lbl_Eingabe)
         Me.Controls.Add(Me.t_Eingabe)
         Me.Controls.Add(Me.btn_Cancel)
@@ -83,6 +82,7 @@ Partial Class Form_Texteingabe
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Bildtitel"
+        Me.ControlBox = False
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
