@@ -124,6 +124,7 @@ Partial Class Form_Kapitelmanager
         Me.dgv_Kapitelliste.EnableHeadersVisualStyles = False
         Me.dgv_Kapitelliste.Location = New System.Drawing.Point(10, 58)
         Me.dgv_Kapitelliste.Name = "dgv_Kapitelliste"
+        Me.dgv_Kapitelliste.ReadOnly = True
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle4.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

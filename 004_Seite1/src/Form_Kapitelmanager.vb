@@ -50,7 +50,17 @@ Public Class Form_Kapitelmanager
         GlobalHelp_ID = LastHelp_ID
     End Sub
 
-    Private Sub dgv_Kapitelliste_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv_Kapitelliste.CellMouseUp
+    ''' <summary>
+    ''' Mono draws a check box cell ticked only for True or CheckState.Checked: the 0/1 written into
+    ''' a check box column is held as its CheckState, which reads back as 0/1.
+    ''' </summary>
+    Private Sub dgv_Kapitelliste_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_Kapitelliste.CellValueChanged
+        Dim Zelle As DataGridViewCell = dgv_Kapitelliste.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        If TypeOf Zelle Is DataGridViewCheckBoxCell AndAlso Not TypeOf Zelle.Value Is CheckState Then Zelle.Value = CType(CInt(Zelle.Value), CheckState)
+    End Sub
+
+    ' Mono raises ColumnHeaderMouseClick for a header click, not CellMouseUp with row -1.
+    Private Sub dgv_Kapitelliste_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv_Kapitelliste.CellMouseUp, dgv_Kapitelliste.ColumnHeaderMouseClick
         Dim CurrentRow As Integer = e.RowIndex
         Dim CurrentCol As Integer = e.ColumnIndex
         Dim ChkFertig As Byte = 0

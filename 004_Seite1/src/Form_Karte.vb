@@ -154,7 +154,7 @@ Public Class Form_Karte
         Dim MapDescription As String
 
         'Neuen Kartenname und Grafik bestimmen
-        ofd_Karte.ShowDialog()
+        If ofd_Karte.ShowDialog() <> DialogResult.OK Then Exit Sub
         NewMapFN = ofd_Karte.FileName
         ' Any non-empty file name counts as a selection.
         If NewMapFN > "" Then

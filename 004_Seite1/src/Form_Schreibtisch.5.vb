@@ -200,7 +200,7 @@ Partial Public Class Form_Schreibtisch
         Dim AnzNotizen As Integer = 0
 
         If MsgBox("Sollen wirklich ALLE Notizen auf dem Schreibtisch gelöscht werden?", vbYesNo, "Sicherheitsnachfrage") = vbYes Then
-            For Each ctrl In Me.Controls
+            For Each ctrl In Me.Controls.Cast(Of Control).ToArray()
                 ' Every control whose name starts with "Notiz" must be a Panel whose Tag holds the
                 ' note ID, or the cast fails.
                 If Strings.Left(ctrl.Name, 5) = "Notiz" Then
@@ -210,8 +210,8 @@ Partial Public Class Form_Schreibtisch
                     SetDBTableValue1("T09_Notiz",
                                      ID,
                                      "T09_Filter", 1, False)
-                    ' Panels are only hidden here, not disposed.
-                    CurrPanel.Hide()
+                    ' Disposed with its text box, as a single note's delete does (the loop runs over a copy).
+                    CurrPanel.Dispose()
                     AnzNotizen += 1
                 End If
             Next

@@ -2701,7 +2701,7 @@ Partial Class Form_Schreibtisch
         Me.MinimumSize = New System.Drawing.Size(1340, 730)
         Me.Name = "Form_Schreibtisch"
         Me.ShowIcon = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = " "
         Me.pan_Orte.ResumeLayout(False)
         Me.pan_Orte.PerformLayout()

@@ -169,9 +169,10 @@ Module S1_Database
     End Function
 
     ''' <summary>
-    ''' Fills the grid with the rows of the query, value by value into the grid's own columns in
-    ''' order (query columns beyond them are left out). Returns the number of rows. The third
-    ''' argument is not used.
+    ''' Fills the grid with the rows of the query, value by value into the grid's columns in order;
+    ''' a grid with fewer columns than the query gets the missing ones. A check box column gets the
+    ''' CheckState of its 0/1 value (Mono draws a tick only for True or Checked). Returns the number
+    ''' of rows. The third argument is not used.
     ''' </summary>
     Public Function ACC_ExecSelect(ByVal SQL As String, ByVal DGV As DataGridView, Optional ByVal Reserved As Object = Nothing) As Long
         Dim RS As New Recordset
@@ -180,10 +181,14 @@ Module S1_Database
         Anzahl = ACC_ExecSelect(SQL, RS)
         DGV.Rows.Clear()
         If Anzahl > 0 AndAlso DGV.ColumnCount > 0 Then
+            Do While DGV.ColumnCount < RS.Fields.Count
+                DGV.Columns.Add(RS.Fields(DGV.ColumnCount).Name, RS.Fields(DGV.ColumnCount).Name)
+            Loop
             Dim Werte(Math.Min(DGV.ColumnCount, RS.Fields.Count) - 1) As Object
             Do Until RS.EOF
                 For i As Integer = 0 To Werte.Length - 1
                     Werte(i) = RS.Fields(i).Value
+                    If TypeOf DGV.Columns(i) Is DataGridViewCheckBoxColumn Then Werte(i) = CType(CInt(Werte(i)), CheckState)
                 Next
                 DGV.Rows.Add(Werte)
                 RS.MoveNext()

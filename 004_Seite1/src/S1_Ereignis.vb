@@ -432,6 +432,8 @@ Module S1_Ereignis
                 bytDauer = 2
             ElseIf .rb_mehrtägig.Checked Then
                 bytDauer = 3
+                ' A multi-day event begins with its first day (the day view finds it from that day's 00:00).
+                datumVon = .dt_StartDatum.Value.ToShortDateString
             End If
             ' Loop checken
             '-------------

@@ -322,7 +322,7 @@ Module S1_Kalender
             Form_Jahresübersicht.pic_ScrollLeft.Tag = 1
 
 
-            If Jahr + 10 >= JÜ_KalEnde.Year Then
+            If JÜ_KalEnde.Year >= Jahr + 10 Then
                 ' -------------------- Anfang
                 With Form_Jahresübersicht
                     pic = .pic_ScrollRight

@@ -315,15 +315,14 @@ Module S1_Karten
 
     Public Function Create_MapMarker(PageNr As Integer, MapMarker_ID As Long, Typ As Byte, Optional MarkerText As String = "Textfeld", Optional FontColor As Integer = 0, Optional WasChanged As Boolean = False, Optional MMLeft As Integer = 20, Optional MMTop As Integer = 40, Optional MMLocDir As Byte = 0, Optional BGColor As Integer = 0, Optional EckMarkerColor As Integer = 0, Optional BGFilename As String = "") As Boolean
 
-        Dim PanName As String = "pan_Karte" & PageNr.ToString
-        Dim Pan As Panel = Form_Karte.tab_Karten.TabPages(PageNr).Controls(PanName)
-
-        ' The check reads the selected tab's Tag. When no map is there, nothing is created and
-        ' False is returned.
-        If IsNothing(Form_Karte.tab_Karten.TabPages(Form_Karte.tab_Karten.SelectedIndex).Tag) Then
+        ' The check reads the selected tab's Tag. When no map is there (no plan: no tab), nothing
+        ' is created and False is returned.
+        If Form_Karte.tab_Karten.SelectedIndex < 0 OrElse IsNothing(Form_Karte.tab_Karten.TabPages(Form_Karte.tab_Karten.SelectedIndex).Tag) Then
             MsgBox("Es wurde noch kein Kartenbild hinterlegt!", MsgBoxStyle.Exclamation, " ! ! WARNUNG ! !")
             Return False
         End If
+        Dim PanName As String = "pan_Karte" & PageNr.ToString
+        Dim Pan As Panel = Form_Karte.tab_Karten.TabPages(PageNr).Controls(PanName)
         Dim Karte As ty_Karte = Form_Karte.tab_Karten.TabPages(PageNr).Tag
 
         Dim MMPanel As Panel = Create_MapMarkerPanel(MMLeft, MMTop, BGColor, BGFilename, EckMarkerColor, MarkerText, FontColor, MMLocDir)

@@ -140,6 +140,10 @@ Module S1_Schreibziel
 
             End If
             CloseDBCon()
+            ' The counts in memory as a project with a goal sets them when it opens.
+            AnzWorteImProjekt = GetZählerstand(PRJ_ID)
+            WortZählerstandGestern = GetZählerstandVonGestern(PRJ_ID, AnzWorteImProjekt)
+            WortZählerstandStart = GetStartZählerstand(PRJ_ID)
             .pan_Schreibziel.Visible = False
             .Show_Fortschritt()
         End With
