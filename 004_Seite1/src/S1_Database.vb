@@ -170,7 +170,8 @@ Module S1_Database
 
     ''' <summary>
     ''' Fills the grid with the rows of the query, value by value into the grid's columns in order;
-    ''' a grid with fewer columns than the query gets the missing ones. A check box column gets the
+    ''' a grid with fewer columns than the query gets the missing ones (shown only where the grid shows
+    ''' all of its own, as the manual SQL grid does). A check box column gets the
     ''' CheckState of its 0/1 value (Mono draws a tick only for True or Checked). Returns the number
     ''' of rows. The third argument is not used.
     ''' </summary>
@@ -181,8 +182,9 @@ Module S1_Database
         Anzahl = ACC_ExecSelect(SQL, RS)
         DGV.Rows.Clear()
         If Anzahl > 0 AndAlso DGV.ColumnCount > 0 Then
+            Dim Sichtbar As Boolean = DGV.Columns.Cast(Of DataGridViewColumn).All(Function(Spalte) Spalte.Visible)
             Do While DGV.ColumnCount < RS.Fields.Count
-                DGV.Columns.Add(RS.Fields(DGV.ColumnCount).Name, RS.Fields(DGV.ColumnCount).Name)
+                DGV.Columns(DGV.Columns.Add(RS.Fields(DGV.ColumnCount).Name, RS.Fields(DGV.ColumnCount).Name)).Visible = Sichtbar
             Loop
             Dim Werte(Math.Min(DGV.ColumnCount, RS.Fields.Count) - 1) As Object
             Do Until RS.EOF
