@@ -153,7 +153,7 @@ Module AdminJob
         owner.Text = ""
         Click(f, "btn_LoadDBSet_Click")
         Console.WriteLine("LOADED " & owner.Text)
-        Find(f, "t_SQL_Check").Text = "Select * from T00_System"
+        Find(f, "t_SQL_Check").Text = "Select * from T00_System, T42_Papierformat where T42_ID = 10"
         Click(f, "btn_ManualSQL_Click")
         Console.WriteLine("SQL " & Find(f, "lbl_RecsFound").Text)
         Find(f, "t_SQL_Check").Text = "Select * from T99_Nichts"

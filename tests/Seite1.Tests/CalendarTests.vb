@@ -87,6 +87,7 @@ Public Module CalendarJobs
             Click(f, "btn_Select")
             CType(C(f, "dgv_Orte"), DataGridView).Rows(0).Selected = True
         End Sub)
+        Act("Form_Terminkalender", Sub() Say("ALLDAY " & String.Join(",", CType(C(Frm("Form_Terminkalender"), "pan_GanztägigeTermine"), Control).Controls.Cast(Of Control)().Select(Function(p) p.Controls(1).Text))))
         Act("Form_Jahresübersicht", Sub() Day(19))
         Act(Function() Block("Training"), Sub() Menu("Form_Terminkalender", "cm_Termine", Block("Training"), "tsbtn_Delete_Ereignis"))
         Act("Form_Terminkalender", Sub() Say("AFTERDELETE " & (Block("Training") Is Nothing)))
@@ -97,6 +98,10 @@ Public Module CalendarJobs
             Click(YearButton(1990))
         End Sub)
         Act("Form_Jahresübersicht", Sub() Say("YEAR " & Tip(New Date(1990, 3, 5)) & "/" & Tip(New Date(1990, 3, 6))))
+        ' opened again at 1991 (the year last used): 1991 to 1995 are all in view, so the right arrow is an end
+        Act(Function() YearButton(1991), Sub() Click(YearButton(1991)))
+        Act("Form_Jahresübersicht", Sub() Click(Frm("Form_Schreibtisch"), "pic_Kalender"))
+        Act(Function() YearButton(1991), Sub() Say("RIGHT " & CType(C(Frm("Form_Jahresübersicht"), "pic_ScrollRight"), Control).Tag.ToString()))
     End Sub
 
     ' the calendar (with a series every 10 days) renamed and made longer through the year overview, then deleted there
@@ -338,6 +343,7 @@ Public Class CalendarTests
     <Fact>
     Public Sub YearOverview_MarksTheEventsDays_InItsYearOnly()
         Assert.Equal({"SEEN YEAR ", "SEEN YEAR Mehrtägig: Treffen am Hafen, 1. Tag|/Mehrtägig: Treffen am Hafen, 2. Tag|"}, Run("Ereignis").Where(Function(l) l.StartsWith("SEEN YEAR")))
+        Assert.Contains("SEEN RIGHT 0", Run("Ereignis"))
     End Sub
 
     <Fact>
@@ -352,7 +358,9 @@ Public Class CalendarTests
     Public Sub EventEditor_CreatesEditsAndDeletes_WithParticipantsAndChapters()
         Dim seen = Run("Ereignis")
         Assert.DoesNotContain(seen, Function(l) l.StartsWith("SEEN ERR"))
-        Assert.Equal({"Treffen am Hafen|3|1990-03-05 14:00|1990-03-07 14:30|0", "Training|1|1990-03-05 10:00|1990-03-05 10:30|1"},
+        ' made multi-day, it begins with its first day, where the day view lists it
+        Assert.Contains("SEEN ALLDAY Treffen am Hafen", seen)
+        Assert.Equal({"Treffen am Hafen|3|1990-03-05 00:00|1990-03-07 14:30|0", "Training|1|1990-03-05 10:00|1990-03-05 10:30|1"},
                      Rows("Ereignis", "select T05_Beschreibung, T05_Dauer, T05_DatumVon, T05_DatumBis, T05_Filter from T05_Ereignis"))
         Assert.Equal({"1|1", "1|2", "2|1", "3|1"}, Rows("Ereignis", "select T48_Tabelle, T48_ReferenzID from T48_CrossRefEreignis where T48_EreignisRef = 1 order by 1, 2"))
         Assert.Equal({"1990-03-12 10:00|1", "1990-03-19 10:00|1", "1990-03-26 10:00|1", "1990-04-02 10:00|1"},

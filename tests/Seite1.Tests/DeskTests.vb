@@ -85,13 +85,18 @@ Public Module DeskJobs
         Say("NOTES " & Notes().Where(Function(n) n.Visible).Count())
     End Sub
 
-    ' After a restart: what the desk shows, then all notes deleted.
+    ' After a restart: what the desk shows, then a second note, all notes deleted, notes hidden and shown again.
     Public Sub NotesAgain()
         Say("SHOWN " & String.Join("|", Notes().Select(Function(n) n.Controls("Notiztext").Text & "@" & n.Left & "," & n.Top & "#" & n.BackColor.Name)))
+        Click(P(Desk, "tsm_NeueNotiz"))
         Click(P(Desk, "tsm_Delete_All"))
+        Click(P(Desk, "tsm_Ausblenden"))
+        Click(P(Desk, "tsm_Ausblenden"))
+        Say("LEFT " & Notes().Count(Function(n) n.Visible))
     End Sub
 
-    ' A project with a chapter, a 7-day goal of 300 words, 13 words in the chapter, the manuscript saved.
+    ' A project with a chapter (ticked in the chapter manager), a 7-day goal of 300 words, 13 words in the chapter, the
+    ' manuscript saved; then the goal set anew.
     Public Sub Goal()
         Call1("S1_Projekt", "ClearProjektMaske")
         P(F("Form_NeuesProjekt"), "t_Projekttitel").Text = "Roman"
@@ -105,6 +110,13 @@ Public Module DeskJobs
         P(km, "t_PRJ_ID").Text = "1"
         Call1("S1_Kapitel", "Load_Kapitelliste", "1", dgv, CByte(0))
         Click(P(km, "btn_New_Kapitel"))
+        ' chapter 1 ticked "Fertig" by a click in its cell, all ticked for export by a click on the "Export" header
+        km.Show()
+        Dim cell = dgv.GetCellDisplayRectangle(7, dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(1).Value) = 1).Index, False)
+        MouseClick(dgv, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2)
+        MouseClick(dgv, cell.Right + cell.Width \ 2, dgv.ColumnHeadersHeight \ 2)
+        P(km, "rb_NurFertige").Checked = True
+        Say("FERTIG " & P(km, "lbl_Ct_Kapitel").Text & "|" & String.Join(",", dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells(7).Value) & "" & CInt(r.Cells(8).Value))))
         dgv.ClearSelection()
         dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(1).Value) = 1).Selected = True
         Click(P(km, "btn_Open_Kapitel"))
@@ -113,6 +125,17 @@ Public Module DeskJobs
         Call1("S1_Database", "SetDBTableValue1", "T02_Kapitel", 2L, "T02_AnzahlWorte", 13, False)
         Click(P(ms, "tsbtn_Save"))
         Say("GOAL " & P(Desk, "lbl_ZielWörter").Text & "|" & P(Desk, "lbl_Erreicht").Text & "|" & P(Desk, "lbl_HeuteErreicht").Text)
+        ' the goal set again, counting anew from today (Yes): the 13 words are its start
+        Click(P(Desk, "pic_Schreibziel"))
+        Click(P(Desk, "btn_OK"))
+        Say("GOAL " & P(Desk, "lbl_ZielWörter").Text & "|" & P(Desk, "lbl_Erreicht").Text & "|" & P(Desk, "lbl_HeuteErreicht").Text)
+    End Sub
+
+    Private Sub MouseClick(c As Control, x As Integer, y As Integer)
+        Call1(c, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Call1(c, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Call1(c, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Application.DoEvents()
     End Sub
 
     ' Colour 3, then a picture of the user's, saved without a project; sidebars made see-through; desk moved.
@@ -216,16 +239,23 @@ Public Class DeskTests
 
         seen = Run("NotesAgain")
         Assert.Contains("SEEN SHOWN Kapitel 3 umschreiben!@600,300#LightPink", seen)
-        Assert.Contains(seen, Function(l) l.StartsWith("BOX Es wurden 1 Notizen gelöscht"))
-        Assert.Equal({"1", "1"}, Rows("select T09_Filter from T09_Notiz"))
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Es wurden 2 Notizen gelöscht"))
+        Assert.Contains("SEEN LEFT 0", seen)
+        Assert.Equal({"1", "1", "1"}, Rows("select T09_Filter from T09_Notiz"))
     End Sub
 
     <Fact>
     Public Sub WritingGoal_ShowsTheWordsOfTheChaptersSinceTheGoalWasSet()
         Directory.CreateDirectory(Install & "System/Bin/HyphenationLists")
         File.Copy("/usr/share/hyphen/hyph_de_DE.dic", Install & "System/Bin/HyphenationLists/hyph_de_DE.dic")
-        Assert.Contains("SEEN GOAL 300 Wörter|Bisher erreicht: 13 Wörter|13 Wörter", Run("Goal"))
-        Assert.Equal({"1900-01-01 00:00:00|0", Today.ToString("yyyy-MM-dd") & " 00:00:00|13"},
+        Dim seen = Run("Goal")
+        Assert.Contains("SEEN GOAL 300 Wörter|Bisher erreicht: 13 Wörter|13 Wörter", seen)
+        Assert.Contains("SEEN GOAL 300 Wörter|Bisher erreicht: 0 Wörter|13 Wörter", seen)
+        ' chapter manager: 1 finished chapter, its cells hold 0/1 as the code writes them
+        Assert.Contains("SEEN FERTIG 1|01,11", seen)
+        Assert.Equal({"0|0|1", "1|1|1"}, Rows("select T02_KapitelNr, T02_Fertig, T02_Export from T02_Kapitel order by 1"))
+        ' the start row holds the words when the goal was set anew; yesterday's row the count when it was first set
+        Assert.Equal({"1900-01-01 00:00:00|13", Today.AddDays(-1).ToString("yyyy-MM-dd") & " 00:00:00|0", Today.ToString("yyyy-MM-dd") & " 00:00:00|13"},
                      Rows("select strftime('%Y-%m-%d %H:%M:%S', T49_Datum), T49_Zählerstand from T49_Schreibziel order by T49_ID"))
     End Sub
 

@@ -74,7 +74,9 @@ Public Module PlotAndMapJobs
     Private Sub Karte(desk As Form)
         Raise(C(desk, "pic_Plans"), "OnClick", EventArgs.Empty)
         Dim fk = Frm("Form_Karte")
+        C(fk, "tsmItem_New_MapMarker").PerformClick()
         C(fk, "tsmItem_New_Plan").PerformClick()
+        C(fk, "tsmItem_New_Plan").PerformClick()   ' the second picture dialog is cancelled
         Dim pan As Panel = C(fk, "tab_Karten").TabPages(0).Controls("pan_Karte0")
         C(fk, "tsmItem_New_MapMarker").PerformClick()
         Dim mm As Panel = pan.Controls("MMPanel_1")
@@ -115,6 +117,7 @@ Public Module PlotAndMapJobs
     ' the program's own dialogs and message boxes (first button), answered as the user would, each from a timer of
     ' its own: a timer waits while its dialog runs
     Private ReadOnly Answered As New HashSet(Of Form)
+    Private Pictures As Integer
     Private Sub Dialogs_Tick(sender As Object, e As EventArgs) Handles Dialogs.Tick
         Answered.RemoveWhere(Function(f) Not f.Visible)
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not Answered.Contains(x)).ToArray()
@@ -134,8 +137,11 @@ Public Module PlotAndMapJobs
                 C(f, "btn_OK").PerformClick()
             Case "DialogForm"
                 Dim ofd = C(Frm("Form_Karte"), "ofd_Karte")
+                Pictures += 1
+                If Pictures = 2 Then C(ofd, "cancelButton").PerformClick() : Return
                 C(ofd, "fileNameComboBox").Text = Environment.GetEnvironmentVariable("S1_MapPicture")
                 C(ofd, "openSaveButton").PerformClick()
+                Answered.Remove(f)   ' the same dialog comes again for the next plan
             Case Else
                 Say("DIALOG " & f.Name) : C(f, "btn_OK").PerformClick()
         End Select
@@ -245,6 +251,7 @@ Public Class PlotAndMapTests
     Public Sub Map_PictureMarkerLines_SavedReopenedAndDeleted_MovedMarkerKeepsPlaceAndTexture()
         Dim seen = RunJob("Karte")
 
+        Assert.Contains("BOX Es wurde noch kein Kartenbild hinterlegt!", seen)
         Assert.Equal({"Insel|00001_Insel.png|1"}, Rows("Select T51_Mapname, T51_Filename, T51_Filter from T51_Map"))
         Assert.True(File.Exists(Install & "Userdata/Karten/00001_Insel.png"))
         ' distance line: straight start; route: ring start, turned into an arrow; both end in an arrow
