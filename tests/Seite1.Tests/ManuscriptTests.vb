@@ -13,6 +13,9 @@ Module ManuscriptJobs
 
     Sub Start(seite1 As Assembly)
         S1 = seite1
+        ' The display is opened by a timer first, as the other drivers open it: opened by a control's theme first, Mono
+        ' now and then fails to open it ("Could not open display", seen in about 1 of 40 starts).
+        Call New Windows.Forms.Timer().Start()
         Sync = New Control()
         Sync.CreateControl()
         Call New Thread(AddressOf Script) With {.IsBackground = True}.Start()
