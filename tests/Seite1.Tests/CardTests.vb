@@ -227,7 +227,7 @@ Public Module CardUser
 
     ' Pictures with titles in a character's album up to the trial's limit of 4 (one without a title is not kept), zoom, delete.
     Sub Album()
-        Dim picture = Path.Combine(Path.GetTempPath(), "card-bild.png")
+        Dim picture = Environment.GetEnvironmentVariable("S1_InstallPath") & "card-bild.png"
         Using b As New Drawing.Bitmap(40, 30)
             b.SetPixel(1, 1, Drawing.Color.Red)
             b.Save(picture, Drawing.Imaging.ImageFormat.Png)
@@ -259,7 +259,7 @@ Public Module CardUser
 
     ' A research note with a PDF attached (copied into its folder) and opened.
     Sub Research()
-        Dim pdf = Path.Combine(Path.GetTempPath(), "Zoll Akte.pdf")
+        Dim pdf = Environment.GetEnvironmentVariable("S1_InstallPath") & "Zoll Akte.pdf"
         File.WriteAllText(pdf, "%PDF-1.4 Zollakte")
         NewProject()
         Go(Sub() Click("Form_Schreibtisch", "btx_Recherche"),
