@@ -163,11 +163,6 @@ Namespace NorvoZo
                 Dim lines = pl.BreakLines(model, ps, pe, pd, page.Width - page.MarginLeft - page.MarginRight)
                 For li = 0 To lines.Count - 1
                     Dim ln = lines(li)
-                    If ln Is Nothing Then
-                        ' page break character
-                        newPage(sec, basePos + ps)
-                        Continue For
-                    End If
                     If y + ln.TextHeight > page.Height - page.MarginBottom AndAlso page.Lines.Count > 0 Then
                         newPage(sec, basePos + ps)
                     End If
@@ -185,7 +180,7 @@ Namespace NorvoZo
             Return pl
         End Function
 
-        ''' <summary>Breaks one paragraph into lines; Nothing in the list stands for a page break.</summary>
+        ''' <summary>Breaks one paragraph into lines.</summary>
         Friend Function BreakLines(model As DocModel, ps As Integer, pe As Integer, pd As ParaData, width As Double) As List(Of LayoutLine)
             Dim result As New List(Of LayoutLine)
             ' tokens: words and spaces with their formats
@@ -196,17 +191,12 @@ Namespace NorvoZo
                 While k < t.Length
                     Dim c = t(k)
                     Dim j = k + 1
-                    If c = ChrW(12) Then
-                        tokens.Add(Nothing)
-                        k = j
-                        Continue While
-                    End If
                     If c = " "c OrElse c = vbTab Then
                         tokens.Add(New Fragment With {.Text = If(c = vbTab, "    ", " "), .Format = run.Item3})
                         k = j
                         Continue While
                     End If
-                    While j < t.Length AndAlso t(j) <> " "c AndAlso t(j) <> vbTab AndAlso t(j) <> ChrW(12)
+                    While j < t.Length AndAlso t(j) <> " "c AndAlso t(j) <> vbTab
                         j += 1
                     End While
                     tokens.Add(New Fragment With {.Text = t.Substring(k, j - k), .Format = run.Item3})
@@ -268,12 +258,6 @@ Namespace NorvoZo
 
             startLine()
             For Each tok In tokens
-                If tok Is Nothing Then
-                    finish(True)
-                    result.Add(Nothing)
-                    startLine()
-                    Continue For
-                End If
                 Dim cur = tok
                 Dim w = measure.Width(cur.Text, cur.Format)
                 Dim isSpace = cur.Text.Trim = ""
@@ -338,7 +322,6 @@ Namespace NorvoZo
             For p = 0 To starts.Count - 1
                 Dim pe = If(p + 1 < starts.Count, starts(p + 1) - 1, m.Length)
                 For Each ln In BreakLines(m, starts(p), pe, m.ParaEffective(p), page.Width - page.MarginLeft - page.MarginRight)
-                    If ln Is Nothing Then Continue For
                     For Each fr In ln.Fragments
                         fr.X += page.MarginLeft
                     Next

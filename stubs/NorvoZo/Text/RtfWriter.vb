@@ -227,7 +227,6 @@ Namespace NorvoZo
                 Case "{"c : o.Append("\{")
                 Case "}"c : o.Append("\}")
                 Case vbTab : o.Append("\tab ")
-                Case ChrW(12) : o.Append("\page ")
                 Case ChrW(&HA0) : o.Append("\~")
                 Case Else
                     If code < 32 Then
