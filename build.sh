@@ -3,11 +3,17 @@
 # of Seite-1.slnx and runs all tests under Mono and Xvfb. Usage: bash build.sh
 set -euo pipefail
 cd "$(dirname "$0")"
-PKGS="mono-complete libgdiplus xvfb xauth openssh-server hunspell-de-de-frami hyphen-de mythes-de fonts-dejavu-core fonts-crosextra-carlito fonts-crosextra-caladea cups printer-driver-cups-pdf poppler-utils xdotool"
+PKGS="mono-complete libgdiplus xvfb xauth openssh-server hunspell-de-de-frami hyphen-de mythes-de fonts-dejavu-core fonts-crosextra-carlito fonts-crosextra-caladea fonts-courier-prime fonts-wine cups printer-driver-cups-pdf poppler-utils xdotool"
 missing=$(for p in $PKGS; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 if [ -n "$missing" ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
+fi
+# fonts-wine's Tahoma lies in a folder fontconfig does not search: made known to it.
+if ! fc-list | grep -q tahoma.ttf; then
+  mkdir -p /usr/local/share/fonts
+  ln -sf /usr/share/wine/fonts/tahoma.ttf /usr/share/wine/fonts/tahomabd.ttf /usr/local/share/fonts/
+  fc-cache -f >/dev/null
 fi
 # The file printer the print jobs print to: a CUPS-PDF queue FilePrinter (PDFs in ~/PDF), made the default.
 pgrep -x cupsd >/dev/null || cupsd

@@ -77,7 +77,7 @@ Public Module ExportJobs
                                End Sub)
     End Sub
 
-    ' Export manager: low-high quotes saved for the project; chapters 0, 1, 3 ticked, preview, then each format.
+    ' Export manager: low-high quotes saved for the project; chapters 0, 1, 3 ticked, preview on the standard page, then each format.
     Public Sub Export()
         Act("Form_Manuskript", Sub() Click("Form_Manuskript", "bty_Projektmanager"))
         Act("Form_Projekt", Sub()
@@ -94,6 +94,7 @@ Public Module ExportJobs
                                C(Frm("Form_Export"), "ch_Autor").Checked = True
                                C(Frm("Form_Export"), "t_Autor").Text = "Erika Muster"
                                Click("Form_Export", "btn_Vorschau")
+                               Click("Form_Export", "btn_Normseite")
                                Shot("vorschau")
                            End Sub)
         For Each rb In {"rb_PlainText", "rb_PDF", "rb_HTML", "rb_RichText", "rb_Word", "rb_ebook"}
@@ -250,7 +251,8 @@ Public Class ExportTests
     End Sub
 
     ' Chapters 0, 1 and 3 ticked for export ("Die Mitte" left out, which the check only asks about);
-    ' the project's low-high quotes turn the straight ones into low-high ones. Each written file holds the chapters.
+    ' the project's low-high quotes turn the straight ones into low-high ones. Each written file holds the chapters;
+    ' RTF and Word have the standard page's margins (45/30 mm), not the preview's.
     <Fact>
     Public Sub Export_WritesEachFormat_WithTheTickedChapters()
         Dim seen = RunJob("Export")
@@ -267,6 +269,10 @@ Public Class ExportTests
         Next
         Assert.Contains("Anna sagte: " & ChrW(8222) & "Guten Morgen." & ChrW(8220) & " Der Tag begann.", texts(0))
         Assert.Contains("\u8222\'84Guten Morgen.\u8220\'93", texts(2))
+        For Each rtf In {texts(2), texts(3)}
+            Assert.Contains("\margl1701\margr1701\margt2551\margb2551", rtf)
+            Assert.DoesNotContain("sxn", rtf)
+        Next
         Assert.Contains("Erika Muster: ""Der", texts(4))
         Assert.False(File.Exists(Install & "Export/HTML-Temp/Die_Mitte.html"))
         Dim opf = File.ReadAllText(ex & ".opf")

@@ -443,9 +443,26 @@ Module ManuscriptJobs
         Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Eins'").Contains("Der Meer \'fcber K\'f6ln."))
     End Sub
 
+    ' A chapter opened anew: closed unchanged it asks nothing; its first keystroke marks it, and the close saves it.
+    Sub JobErsteAenderung()
+        Project({"Eins"}, 1)
+        Type("Der Himmel.")
+        Tool("tsbtn_Save")
+        For Each key In {"", "X"}
+            Tool("cmItem_CloseKapitel")
+            SelectChapters({1})
+            Click(Km(), "btn_Open_Kapitel")
+            Type(key)
+        Next
+        Tool("cmItem_CloseKapitel")
+        Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Eins'").Contains("XDer Himmel."))
+    End Sub
+
+    ' Printed after a save, which takes the heading out of the text and puts it back.
     Sub JobDrucken()
         Project({"Über die Brücke"}, 1)
         Type(Said)
+        Tool("tsbtn_Save")
         Dim print As ToolStripItem = M(Ms(), "tsbtn_Drucken")
         Go(Sub() Sync.BeginInvoke(Sub() print.PerformClick()), "DialogForm")
         Dim pd = Opened("DialogForm")
@@ -552,9 +569,16 @@ Public Class ManuscriptTests
         Assert.Contains("STORED True", seen)
     End Sub
 
+    <Fact>
+    Public Sub FirstEditAfterOpening_IsSaved_UnchangedChapterAsksNothing()
+        Dim seen = RunJob("ErsteAenderung")
+        Assert.Single(seen, "BOX Der Text in diesem Kapitel wurde geändert. Soll er gespeichert werden?")
+        Assert.Contains("STORED True", seen)
+    End Sub
+
     ' Needs the CUPS queue FilePrinter (cups-pdf, default printer), which writes PDFs to ~/PDF.
     <Fact>
-    Public Sub Print_ToTheFilePrinter()
+    Public Sub Print_AfterASave_WithTheChapterHeading()
         Dim pdfs = New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
         Dim since = Date.Now, text = ""
         Assert.Contains("printer FilePrinter", RunJob("Drucken"))
@@ -569,5 +593,6 @@ Public Class ManuscriptTests
             If text.Contains("Jürgen") Then Exit For
         Next
         Assert.Contains("sagte Jürgen. Die Straße war weiß.", text)
+        Assert.Contains("Über die Brücke", text)
     End Sub
 End Class

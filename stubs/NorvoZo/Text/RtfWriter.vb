@@ -115,7 +115,7 @@ Namespace NorvoZo
             Dim r As New StringBuilder("\sectd")
             If (s.BreakKind And SectionBreakKind.OddPageSectionBreak) <> 0 Then r.Append("\sbkodd")
             Dim m = s.Format.PageMargins
-            If m.IsSet Then
+            If m.SetAt > owner.PageMargins.SetAt Then
                 r.Append("\marglsxn").Append(Twips(owner, m.Left)).Append("\margrsxn").Append(Twips(owner, m.Right))
                 r.Append("\margtsxn").Append(Twips(owner, m.Top)).Append("\margbsxn").Append(Twips(owner, m.Bottom))
             End If

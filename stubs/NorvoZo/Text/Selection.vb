@@ -50,7 +50,8 @@ Namespace NorvoZo
     ''' <summary>
     ''' The selected range of a text part, or the caret when Length is 0. Start and Length count a
     ''' paragraph break as one position. Setting Text replaces the selection (or inserts at the
-    ''' caret) and leaves the caret after the new text; a Length greater than 0 set right after that
+    ''' caret) and leaves the caret after the new text (in a header, footer or text frame the new
+    ''' text stays selected); a Length greater than 0 set right after that
     ''' counts from where the new text begins, so the new text can be selected and formatted.
     ''' Format properties set on a caret apply to the text inserted there next.
     ''' </summary>
@@ -354,16 +355,14 @@ Namespace NorvoZo
 
     ''' <summary>
     ''' Page margins, in millimetres once the control's PageUnit is set (see MeasuringUnit). A section's margins count once one
-    ''' is set; the page layout (PDF, printing) takes the control's own instead where those were set later.
+    ''' is set; the page layout (PDF, printing) and the RTF take the control's own instead where those were set later.
     ''' </summary>
     Public Class PageMargins
         Private t, l, r, b As Double
-        Friend IsSet As Boolean
         Friend SetAt As Integer         ' when one was last set (0: never), to tell the later of two
         Private Shared sets As Integer
 
         Private Sub MarkSet()
-            IsSet = True
             sets += 1
             SetAt = sets
         End Sub

@@ -19,6 +19,12 @@ Namespace NorvoZo
         Friend Overrides Sub BeforeEdit()
             If Owner IsNot Nothing Then Owner.NotifyChanged()
         End Sub
+
+        ''' <summary>Text set through the selection stays selected: the program reads a header's title back from it and formats it.</summary>
+        Friend Overrides Sub AfterTextSet()
+            SelLength = SelStart - InsertAnchor
+            SelStart = InsertAnchor
+        End Sub
     End Class
 
     '---------------------------------------------------------------------------------------

@@ -63,6 +63,10 @@ Namespace NorvoZo
         End Structure
         Private ReadOnly ops As New List(Of DisplayOp)
         Private fullRender As Boolean = True
+        ' A new or loaded document is reported as one change once it is shown and focused with a listener; one report
+        ' for the documents shown together (the manuscript swallows the first change after it opens its chapters).
+        Private Shared shownCount, reportedCount As Integer
+        Private shownAt As Integer
         Private selPending As Boolean
         Private flushScheduled As Boolean
         Private ReadOnly fontCache As New Dictionary(Of String, Font)
@@ -550,6 +554,8 @@ Namespace NorvoZo
             FramesChanged()
             ScheduleFlush()
             NotifyChanged()
+            shownCount += 1
+            shownAt = shownCount
         End Sub
 
         ''' <summary>Appends text (plain or RTF) at the end; the caret goes to the end.</summary>
@@ -685,6 +691,18 @@ Namespace NorvoZo
                 suppress -= 1
             End Try
             StatusBar?.Invalidate()
+            ReportShown()
+        End Sub
+
+        Private Sub ReportShown()
+            If shownAt <= reportedCount OrElse fullRender OrElse ChangedEvent Is Nothing Then Return
+            reportedCount = shownCount
+            NotifyChanged()
+        End Sub
+
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            ReportShown()
         End Sub
 
         Private Sub RenderAll()
@@ -755,6 +773,8 @@ Namespace NorvoZo
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
             fullRender = True
+            shownCount += 1
+            shownAt = shownCount
             ScheduleFlush()
         End Sub
 
