@@ -234,6 +234,21 @@ Public Class ExportTests
         End Using
     End Function
 
+    ' The text of a PDF the CUPS queue FilePrinter (cups-pdf, default printer) wrote to ~/PDF since a time, the one that holds
+    ' mark once it is there (waits up to 30 s).
+    Friend Shared Function PrintedText(since As Date, mark As String) As String
+        Dim pdfs = New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")), text = ""
+        For i = 1 To 60
+            Threading.Thread.Sleep(500)
+            pdfs.Refresh()
+            For Each pdf In If(pdfs.Exists, pdfs.GetFiles().Where(Function(f) f.LastWriteTime > since), {})
+                text = PdfText(pdf.FullName)
+                If text.Contains(mark) Then Return text
+            Next
+        Next
+        Return text
+    End Function
+
     ' Margins, mirroring, title alignment and chevrons are saved and applied to the open chapters
     ' (straight quotes become » «); the monthly goal follows the weekly one (7000 / 7 * 30).
     <Fact>
@@ -282,21 +297,11 @@ Public Class ExportTests
         Assert.Equal("0 200x300", Db("Select T01_PapierformatRef || ' ' || T01_Papierbreite || 'x' || T01_Papierhoehe from T01_Projekt"))
     End Sub
 
-    ' Needs the CUPS queue FilePrinter (cups-pdf, default printer), which writes PDFs to ~/PDF.
     <Fact>
     Public Sub Print_ToTheFilePrinter()
-        Dim pdfs = New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
-        Dim since = Date.Now, text = ""
+        Dim since = Date.Now
         Assert.Contains("SEEN PRINT OK", RunJob("Drucken"))
-        For i = 1 To 60
-            Threading.Thread.Sleep(500)
-            pdfs.Refresh()
-            For Each pdf In If(pdfs.Exists, pdfs.GetFiles().Where(Function(f) f.LastWriteTime > since), {})
-                text = PdfText(pdf.FullName)
-                If text.Contains("Am Ende schlief") Then Exit For
-            Next
-            If text.Contains("Am Ende schlief") Then Exit For
-        Next
+        Dim text = PrintedText(since, "Am Ende schlief")
         Assert.Contains("Der Tag begann.", text)
         Assert.Contains("Am Ende schlief", text)
     End Sub

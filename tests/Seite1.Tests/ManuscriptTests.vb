@@ -576,22 +576,11 @@ Public Class ManuscriptTests
         Assert.Contains("STORED True", seen)
     End Sub
 
-    ' Needs the CUPS queue FilePrinter (cups-pdf, default printer), which writes PDFs to ~/PDF.
     <Fact>
     Public Sub Print_AfterASave_WithTheChapterHeading()
-        Dim pdfs = New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
-        Dim since = Date.Now, text = ""
+        Dim since = Date.Now
         Assert.Contains("printer FilePrinter", RunJob("Drucken"))
-        For i = 1 To 60
-            Threading.Thread.Sleep(500)
-            pdfs.Refresh()
-            Dim pdf = If(pdfs.Exists, pdfs.GetFiles().FirstOrDefault(Function(f) f.LastWriteTime > since), Nothing)
-            If pdf Is Nothing Then Continue For
-            Using p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                text = p.StandardOutput.ReadToEnd()
-            End Using
-            If text.Contains("Jürgen") Then Exit For
-        Next
+        Dim text = ExportTests.PrintedText(since, "Jürgen")
         Assert.Contains("sagte Jürgen. Die Straße war weiß.", text)
         Assert.Contains("Über die Brücke", text)
     End Sub
