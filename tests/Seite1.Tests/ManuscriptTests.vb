@@ -443,16 +443,24 @@ Module ManuscriptJobs
         Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Eins'").Contains("Der Meer \'fcber K\'f6ln."))
     End Sub
 
-    ' A chapter opened anew: closed unchanged it asks nothing; its first keystroke marks it, and the close saves it.
+    ' A chapter opened anew: right-clicked and closed unchanged it asks nothing; its first change, pasted from the
+    ' right-click menu before any left click, marks it, and the close saves it.
     Sub JobErsteAenderung()
         Project({"Eins"}, 1)
         Type("Der Himmel.")
         Tool("tsbtn_Save")
-        For Each key In {"", "X"}
+        Act(Sub() Clipboard.SetText("X"))
+        For Each paste In {False, True}
             Tool("cmItem_CloseKapitel")
             SelectChapters({1})
             Click(Km(), "btn_Open_Kapitel")
-            Type(key)
+            Act(Sub()
+                    Dim e As New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0)
+                    Run(Ed(), "OnMouseDown", e)
+                    Run(Ed(), "OnMouseUp", e)
+                End Sub)
+            If paste Then Click(Ms(), "cmItem_Paste2")
+            Act(Sub() M(Ms(), "cm_Datenbank").Close())
         Next
         Tool("cmItem_CloseKapitel")
         Console.WriteLine("STORED " & Db("select T02_Text from T02_Kapitel where T02_Titel = 'Eins'").Contains("XDer Himmel."))

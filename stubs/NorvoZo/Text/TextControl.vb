@@ -866,6 +866,7 @@ Namespace NorvoZo
 
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             Flush()
+            If e.Button = MouseButtons.Right Then Focus()
             MyBase.OnMouseDown(e)
         End Sub
 
