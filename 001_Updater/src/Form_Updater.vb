@@ -74,6 +74,7 @@ For Each CMD_Para As String In cmdline
                 End If
 
             Case Else
+                Program = ""
                 Exit For
         End Select
 
@@ -212,7 +213,7 @@ Application.AddMessageFilter(Releasenotes_Filter)
 
         If CS_WebAccess.FTP_DownloadFile(ClientVersionPath, WebDownloadFile, ComponentPro.IO.FileTransferType.Ascii) Then  'FTP-Übertragung als Ascii-Text ('LocalFile ist auf dem PC, WebExeFile auf dem Webserver)
             Dim NewVersionSR As New StreamReader(ClientVersionPath)
-            NewVersion = NewVersionSR.ReadToEnd
+            NewVersion = NewVersionSR.ReadToEnd.Trim()
             lb_NewVersion.Text = NewVersion
             NewVersionSR.Close()
 
