@@ -223,7 +223,7 @@ Partial Class Form_Album
         Me.t_Bildtitel_1.BackColor = System.Drawing.Color.AliceBlue
         Me.t_Bildtitel_1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.t_Bildtitel_1.Location = New System.Drawing.Point(4, 251)
-        Me.t_Bildtitel_1.MaxLength = 36
+        Me.t_Bildtitel_1.MaxLength = 100
         Me.t_Bildtitel_1.Name = "t_Bildtitel_1"
         Me.t_Bildtitel_1.ShortcutsEnabled = False
         Me.t_Bildtitel_1.Size = New System.Drawing.Size(320, 26)
