@@ -64,7 +64,7 @@ Public Class Form_Album
     Private Sub pic_Album_1_DragDrop(sender As Object, e As DragEventArgs) Handles pic_Album_1.DragDrop,
        pic_Album_2.DragDrop, pic_Album_3.DragDrop, pic_Album_4.DragDrop, pic_Album_5.DragDrop, pic_Album_6.DragDrop, pic_Album_7.DragDrop,
       pic_Album_8.DragDrop
-        InsertPicture(PicBoxSelected, "", True)
+        InsertPicture(CType(sender, PictureBox), "", True)
     End Sub
     Private Sub pic_Album_DragEnter(sender As Object, e As DragEventArgs) Handles pic_Album_1.DragEnter,
        pic_Album_2.DragEnter, pic_Album_3.DragEnter, pic_Album_4.DragEnter, pic_Album_5.DragEnter, pic_Album_6.DragEnter, pic_Album_7.DragEnter,
