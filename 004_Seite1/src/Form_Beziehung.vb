@@ -98,7 +98,7 @@ Public Class Form_Beziehung
 
         If Save_Beziehung() Then
 
-            btn_Save_Beziehung.Tag = 1
+            btn_Save_Beziehung.Tag = 0
             Me.Hide() ' Formular verbergen
 
             Load_BeziehungszielListe(en_Beziehung.Charakter)
