@@ -14,7 +14,11 @@ Public Class Form_Farbauswahl
     End Sub
 
     Private Sub Form_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
-
+        If BG_Transparent.Visible Then
+            e.Graphics.DrawRectangle(Pens.Black, SelectedBackRect)
+        Else
+            e.Graphics.DrawRectangle(Pens.Black, SelectedForeRect)
+        End If
     End Sub
 
     Private Sub Form_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
@@ -42,6 +46,7 @@ Public Class Form_Farbauswahl
         Else
             G.DrawRectangle(Pens.Black, SelectedForeRect)       'Vordergrundfarbe
         End If
+        G.Dispose()
 
     End Sub
 
