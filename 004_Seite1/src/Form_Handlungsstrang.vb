@@ -227,7 +227,7 @@ Public Class Form_Handlungsstrang
                 ' An empty summary is replaced by a fixed notice, so the box never shows only the
                 ' title.
                 If KapitelZusammenfassung = "" Then KapitelZusammenfassung = "Für dieses Kapitel ist keine Kurzfassung verfügbar."
-                t_KapKurzRich.Rtf = "{\rtf1\b " & S1_Database.GetDBTableValue("T02_Kapitel", KapitelKey, "T02_Titel").ToString & "\b0 \par " & KapitelZusammenfassung & "}"
+                t_KapKurzRich.Rtf = "{\rtf1\b " & RtfEscape(S1_Database.GetDBTableValue("T02_Kapitel", KapitelKey, "T02_Titel").ToString) & "\b0 \par " & RtfEscape(KapitelZusammenfassung) & "}"
                 pan_Kurzfassung.Visible = True
 
                 ' Offsets add up down the nesting: scroll panel 95, month panel 400, row 30, label
@@ -247,6 +247,10 @@ Public Class Form_Handlungsstrang
     Public Sub Kapitel_MouseLeave(sender As Object, e As EventArgs)
         pan_Kurzfassung.Visible = False
     End Sub
+
+    Private Function RtfEscape(ByVal Text As String) As String
+        Return Text.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
+    End Function
 
     'Button blendet das Fenster aus
     '------------------------------
