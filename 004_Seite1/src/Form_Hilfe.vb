@@ -29,6 +29,9 @@ Public Class Form_Hilfe
     End Sub
 
     Private Sub Form_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        'Scroll-wheel-message-filter wieder einhängen (nur einmal)
+        Application.RemoveMessageFilter(HELP_Filter)
+        Application.AddMessageFilter(HELP_Filter)
     End Sub
     Private Sub Form_Deactivate(sender As Object, e As EventArgs) Handles Me.Deactivate
         'Remove scroll-wheel-message-filter 
