@@ -445,7 +445,7 @@ Partial Class Form_Kapitel
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = " Kapiteldaten bearbeiten"
         Me.TopMost = True
-        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         Me.pan_Farben.ResumeLayout(False)
         Me.pan_Zeitrahmen.ResumeLayout(False)
         Me.pan_Zeitrahmen.PerformLayout()
