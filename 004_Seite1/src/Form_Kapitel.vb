@@ -43,12 +43,16 @@ Public Class Form_Kapitel
         If CByte(btn_Save_KapitelData.Tag) = 1 Then ' File Changed ?
             If MsgBox("Du hast Daten der Kapitel-Info verändert. Sollen diese gespeichert werden ?",
                       MsgBoxStyle.YesNo, "Sicherheitsnachfrage") = MsgBoxResult.Yes Then
-                Save_KapitelData()
+                If Not Save_KapitelData() Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
             End If
             Form_Manuskript.KapInfoIsShown = False
         Else
             ' An unchanged dialog always closes with Cancel.
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+            Form_Manuskript.KapInfoIsShown = False
         End If
 
     End Sub
