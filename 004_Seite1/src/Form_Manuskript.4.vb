@@ -102,6 +102,7 @@ Partial Public Class Form_Manuskript
                         FirstPos = ManEd.Find("«", ip.TextPosition, searchOptions)
                         If FirstPos > 0 Then
                             SecondPos = ManEd.Find("»", ip.TextPosition, searchOptions)
+                            ManEd.InputPosition = ip
                             If SecondPos > 0 Then
                                 If (SecondPos > FirstPos) Then
                                     ManEd.Selection.Text = "«"
@@ -111,10 +112,12 @@ Partial Public Class Form_Manuskript
                                     e.Handled = True
                                 End If
                             Else
+                                ManEd.Selection.Text = "«"
                                 e.Handled = True
                             End If
                         Else
                             SecondPos = ManEd.Find("»", ip.TextPosition, searchOptions)
+                            ManEd.InputPosition = ip
                             If SecondPos > 0 Then
                                 ManEd.Selection.Text = "«"
                                 e.Handled = True
@@ -128,6 +131,7 @@ Partial Public Class Form_Manuskript
                         FirstPos = ManEd.Find(Chr(147).ToString, ip.TextPosition, searchOptions)
                         If FirstPos > 0 Then
                             SecondPos = ManEd.Find(Chr(132).ToString, ip.TextPosition, searchOptions)
+                            ManEd.InputPosition = ip
                             If SecondPos > 0 Then
                                 If (SecondPos > FirstPos) Then
                                     ManEd.Selection.Text = Chr(147).ToString
@@ -137,10 +141,12 @@ Partial Public Class Form_Manuskript
                                     e.Handled = True
                                 End If
                             Else
+                                ManEd.Selection.Text = Chr(147).ToString
                                 e.Handled = True
                             End If
                         Else
                             SecondPos = ManEd.Find(Chr(132).ToString, ip.TextPosition, searchOptions)
+                            ManEd.InputPosition = ip
                             If SecondPos > 0 Then
                                 ManEd.Selection.Text = Chr(147).ToString
                                 e.Handled = True
