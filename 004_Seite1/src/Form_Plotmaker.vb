@@ -258,14 +258,18 @@ Public Class Form_Plotmaker
                 AktPen = New Pen(AktColor)
                 AktPen.Width = 1.0!
                 g.DrawLine(AktPen, 1, i, (actpanel.Width), i)
+                AktPen.Dispose()
             Else
                 AktColor.Color = Color.White
                 AktPen = New Pen(AktColor)
                 AktPen.Width = 1.0!
                 AktPen.DashStyle = Drawing2D.DashStyle.Dash
                 g.DrawLine(AktPen, 1, i, (actpanel.Width), i)
+                AktPen.Dispose()
             End If
         Next i
+        g.Dispose()
+        AktColor.Dispose()
 
     End Sub
 
@@ -407,7 +411,7 @@ Public Class Form_Plotmaker
 
     Public Sub Handle_KartenPanel_MouseEnter(sender As Object, e As EventArgs)
         Dim AktKarte As Panel = CType(sender, Panel)
-        Cursor = Cursors.SizeNS()
+        Cursor = Cursors.Arrow()
         Helppage = 15
     End Sub
 
@@ -1013,9 +1017,9 @@ Public Class Form_Plotmaker
     Private Sub lbl_SRight_Click(sender As Object, e As EventArgs) Handles lbl_SRight.Click
         Dim AktDX As Integer = C_Plotspaltenbreite
         Dim MaxLeft = Get_MaximalXPos()
-        ' Stops only when the last column's right edge lies exactly on the right edge of
+        ' Stops when the last column's right edge lies on or inside the right edge of
         ' BGHScroll.
-        If (MaxLeft + C_Plotspaltenbreite) = BGHScroll.Width Then Exit Sub
+        If (MaxLeft + C_Plotspaltenbreite) <= BGHScroll.Width Then Exit Sub
         StartSpalte += 1
         lbl_SRight.Enabled = False
         For j As Integer = 1 To (AktDX \ 10)
