@@ -134,8 +134,7 @@ Public Class Form_Recherche
     End Sub
 
     Private Sub btn_Save_Recherche_Click(sender As Object, e As EventArgs) Handles btn_Save_Recherche.Click
-        Save_Recherche()
-        Me.Hide()
+        If Save_Recherche() Then Me.Hide()
 
     End Sub
 
@@ -210,7 +209,7 @@ Public Class Form_Recherche
                     Case ChrW(Keys.A - &H40) ' all
                         txc_Recherchetext.SelectAll()
                     Case ChrW(Keys.C - &H40) ' Copy
-                        My.Computer.Clipboard.SetText(txc_Recherchetext.Selection.Text)
+                        If Not String.IsNullOrEmpty(txc_Recherchetext.Selection.Text) Then My.Computer.Clipboard.SetText(txc_Recherchetext.Selection.Text)
                     Case ChrW(Keys.V - &H40) ' Paste
                         If Clipboard.ContainsText Then CheckAndHandleHyperlinks(txc_Recherchetext, False)
                 End Select
@@ -229,6 +228,7 @@ Public Class Form_Recherche
             ' The entry list on the desk form is reloaded before closing so it no longer shows the
             ' deleted entry.
             Load_RecherchenListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Recherche)
+            btn_Save_Recherche.Tag = 0
             Me.Close()
         End If
     End Sub
