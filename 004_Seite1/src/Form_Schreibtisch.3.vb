@@ -316,7 +316,8 @@ Partial Public Class Form_Schreibtisch
                                                                                 Handles Me.Closing
 
         Dim KL_List_Item As New ty_KapitelListItem
-        ' Closing is never cancelled in this handler, so answering No to any question below
+        ' Closing is cancelled only when saving a chapter fails and the user chooses not to quit.
+        ' Otherwise answering No to any question below
         ' discards those changes and the window still closes. For manuscript chapters the question
         ' is asked only once: after Yes, every later changed chapter is saved without asking, and
         ' No leaves the loop so no further chapter is saved.
@@ -338,8 +339,8 @@ Partial Public Class Form_Schreibtisch
             ' Tabs without a Tag carry no chapter and are skipped.
             For TabCnt As Integer = 0 To Form_Manuskript.Tab_Kapitel.TabPages.Count - 1
                 If Not IsNothing(Form_Manuskript.Tab_Kapitel.TabPages(TabCnt).Tag) Then
-                    ' A failed cast or save on one tab is swallowed, and the loop goes on with the
-                    ' next tab.
+                    ' A failed cast or save on one tab is reported. Unless the user then cancels
+                    ' closing, the loop goes on with the next tab.
                     Try
                         KL_List_Item = CType(Form_Manuskript.Tab_Kapitel.TabPages(TabCnt).Tag, S1_Definitions.ty_KapitelListItem)
                         If KL_List_Item.KL_Changed > 0 Then
@@ -358,8 +359,20 @@ Partial Public Class Form_Schreibtisch
                         End If
                     Catch
                         '------------------------------------------------------------------------
-                        ' nothing to do
+                        ' Speichern fehlgeschlagen?
                         '------------------------------------------------------------------------
+                        If MsgBox("Fehler " & Err.Number.ToString & ": " & Err.Description & vbNewLine &
+                                  "Soll das Programm trotzdem beendet werden?",
+                                  MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation,
+                                  " # DATENBANK-FEHLER # ") = MsgBoxResult.No Then
+                            Application.AddMessageFilter(DGV_Charaktere_Filter)
+                            Application.AddMessageFilter(DGV_Orte_Filter)
+                            Application.AddMessageFilter(DGV_Objekte_Filter)
+                            Application.AddMessageFilter(DGV_Recherche_Filter)
+                            Application.AddMessageFilter(DGV_Welt_Filter)
+                            e.Cancel = True
+                            Exit Sub
+                        End If
                     End Try
                 End If
             Next
@@ -454,8 +467,9 @@ Partial Public Class Form_Schreibtisch
         '-----------------------------------------------------
         ' Programmbereich-Einstellungen in den Optionen speichern
         '-----------------------------------------------------
-        SetDBTableValues("T00_System", 1, "T00_DeskPosX", Me.Left, "T00_DeskPosY", Me.Top)
-        SetDBTableValues("T00_System", 1, "T00_DeskSizeX", Me.Width, "T00_DeskSizeY", Me.Height)
+        Dim DeskBounds As Rectangle = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
+        SetDBTableValues("T00_System", 1, "T00_DeskPosX", DeskBounds.Left, "T00_DeskPosY", DeskBounds.Top)
+        SetDBTableValues("T00_System", 1, "T00_DeskSizeX", DeskBounds.Width, "T00_DeskSizeY", DeskBounds.Height)
         SetDBTableValues("T00_System", 1, "T00_DashBoardFarbe", Me.BackColor.ToArgb, "T00_DashBoardBild",
                          HintergrundbildPfad)
 
