@@ -250,7 +250,7 @@ Public Class Form_Zeitstrahl
                 End If
 
                 ' The title is bold and the summary follows on a new paragraph.
-                t_KapKurzRich.Rtf = "{\rtf1\b " & GetDBTableValue("T02_Kapitel", Kap_ID, "T02_Titel").ToString & "\b0 \par " & TextString & "}"
+                t_KapKurzRich.Rtf = "{\rtf1\b " & RtfEscape(GetDBTableValue("T02_Kapitel", Kap_ID, "T02_Titel").ToString) & "\b0 \par " & RtfEscape(TextString) & "}"
 
                 pan_Kurzfassung.Visible = True
                 ' This converts to form coordinates. Example: scroll panel 95 + month 200 + row 60
@@ -267,6 +267,10 @@ Public Class Form_Zeitstrahl
     Public Sub Kapitel_MouseLeave(sender As Object, e As EventArgs)
         pan_Kurzfassung.Visible = False
     End Sub
+
+    Private Function RtfEscape(Text As String) As String
+        Return Text.Replace("\", "\\").Replace("{", "\{").Replace("}", "\}")
+    End Function
 
     Private Sub btn_Save_Ereignis_Click(sender As Object, e As EventArgs) Handles btn_OK.Click
         ' OK only hides the window, while Escape closes it.
@@ -348,6 +352,7 @@ Public Class Form_Zeitstrahl
             pan_Scrollpanel.Visible = False
 
             For Each Ctrl As Control In pan_Scrollpanel.Controls      'JahresPanel durchsuchen nach  Panels
+                panHeight = 0
                 If Strings.Left(Ctrl.Name, 5) = "Monat" Then
                     Pan = CType(Ctrl, Panel)
 
@@ -387,6 +392,7 @@ Public Class Form_Zeitstrahl
             pan_Scrollpanel.Visible = False
 
             For Each Ctrl As Control In pan_Scrollpanel.Controls        'JahresPanel durchsuchen nach  Panels
+                panHeight = 0
                 If Strings.Left(Ctrl.Name, 5) = "Monat" Then
                     Pan = CType(Ctrl, Panel)
 
