@@ -126,8 +126,8 @@ Module S1_Charaktere
             Found = ACC_ExecSelect(SQL, DGV, Nothing)
         Else
             Found = ACC_ExecSelect(SQL, RSP)
+            DGV.Rows.Clear()
             If Found > 0 Then
-                DGV.Rows.Clear()
                 While Not RSP.EOF
                     DBName = RSP.Fields("T10_Name").Value.ToString
                     DBRolle = RSP.Fields("T10_Rolle").Value.ToString
@@ -416,6 +416,7 @@ Module S1_Charaktere
                 ' Show_Charakter and cleared by Clear_CharaktereMask.
                 If MsgBox("Möchtest Du den Namen im gesamten Text ändern?", MsgBoxStyle.YesNo, "Automatische Umbenennung") = MsgBoxResult.Yes Then ChangeNamesAllover(Form_Schreibtisch.t_PRJ_ID.Text, CurrentName, .t_Name.Text, "Der Name")
             End If
+            CurrentName = .t_Name.Text
         End With
         CloseDBCon()
 
@@ -659,6 +660,9 @@ Module S1_Charaktere
                 RS_AL.Close()
             Else
                 MsgBox("Charakter mit ID " & NewCharakterID.ToString & " nicht gefunden!", vbExclamation, " # DATENBANK-FEHLER # ")
+                RS_NewCH.Close()
+                RS_CH.Close()
+                CloseDBCon()
                 Return False
             End If
             RS_CH.MoveNext()
@@ -743,12 +747,12 @@ Module S1_Charaktere
                     RecCt = ACC_ExecSelect("Select * from T41_Album where (T41_TX_Typ = " & en_TX_Typ.Charakter & ") and (T41_TX_Ref = " & OrigCharakterID & ") and (T41_Filter = 0)", RS_AL)
                     If RecCt > 0 Then
                         While Not RS_AL.EOF
-                            TF.WriteLine("## BILD")
                             'Wenn Bild physikalisch nicht existiert, wird es nicht aufgenommen!
                             TheImage = New System.IO.FileInfo(AlbumPath & RS_AL.Fields("T41_Filename").Value.ToString)
                             ' Only images whose file exists get their fields written and are
                             ' copied to DestPath under the same file name.
                             If TheImage.Exists Then
+                                TF.WriteLine("## BILD")
                                 TF.WriteLine("T41_Bezeichnung=" & RS_AL.Fields("T41_Bezeichnung").Value.ToString)
                                 TF.WriteLine("T41_Filename=" & RS_AL.Fields("T41_Filename").Value.ToString)
                                 TF.WriteLine("T41_Weblink=" & RS_AL.Fields("T41_Weblink").Value.ToString)
