@@ -92,6 +92,7 @@ Module S1_Customization
 		Dim IconsDistHori As Integer = 30 			' Horizontaler Abstand Panels
 		Dim IconsDistVert As Integer = 8 			' Vertikaler Abstand Panels
 		Dim LinePen As New Pen(Color.DarkGray, 2)	' Definition der Stiftfarbe und -breite der Trennstriche-Bitmap
+		LinePen.Dispose()
 
 		Dim IconOverlapp As Integer = 72        ' Breite der Schaltfläche immer in Bezug auf das Icon fixieren; größer als Icon
 		Dim Iconsize As Integer = 72		' Größe des Icons / Bildes
@@ -691,7 +692,8 @@ Module S1_Customization
 						End Select
 					End With
 
-				Case "lbx"		' Listbox
+				Case "lb"		' Listbox
+					If TypeOf c Is ListBox Then
 					With CType(c, ListBox)
 						Try
 							T = .Tag
@@ -712,6 +714,7 @@ Module S1_Customization
 								.ForeColor = TextEditDisabledFC
 						End Select
 					End With
+					End If
 
 				Case "fr"    ' Groupboxes
 					With CType(c, GroupBox)
