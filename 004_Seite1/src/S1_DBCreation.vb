@@ -285,13 +285,14 @@ Module S1_DBCreation
 		' Unlike the overload that takes NewPRJ_ID, this one calls DB_OpenForWriting before the
 		' insert and CloseDBCon after it. Callers must not assume DBConn is in the state they left
 		' it once this returns.
+		Dim PrjRef As Long = CLng(Form_Schreibtisch.t_PRJ_ID.Text)
 		DB_OpenForWriting(False)
 		myRecordset.Open("T08_Aliasname", DBConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockPessimistic)
 		myRecordset.AddNew()
 		' The project comes from the text box on the default Form_Schreibtisch instance, not from
 		' an argument. CLng throws InvalidCastException when that text is empty or not numeric.
 		' The Update below is then never reached.
-		myRecordset.Fields("T08_ProjektRef").Value = CLng(Form_Schreibtisch.t_PRJ_ID.Text)
+		myRecordset.Fields("T08_ProjektRef").Value = PrjRef
 		myRecordset.Fields("T08_Bezeichnung").Value = Bez
 		' DataTyp is a Byte, so values above 255 cannot be passed.
 		myRecordset.Fields("T08_DataTyp").Value = DataTyp
