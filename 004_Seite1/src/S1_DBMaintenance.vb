@@ -257,7 +257,7 @@ Module S1_DBMaintenance
                     '-----------------------------------------------------------------------------------
                     Case 0      'CHRs
                         SQL = "Select * from T10_Person"
-                        If ACC_ExecSelect(SQL, DBRec2) > 1 Then
+                        If ACC_ExecSelect(SQL, DBRec2) > 0 Then
                             DBRec.Fields("T08_ProjektRef").Value = DBRec2.Fields("T10_ProjektRef").Value
                             DBRec2.Close()
                         End If
