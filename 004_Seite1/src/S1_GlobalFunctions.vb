@@ -229,6 +229,8 @@ Module S1_GlobalFunctions
                 SQL += " from T08_Aliasname where (T08_DataTyp = " & CByte(en_TX_Typ.Ort) & ") and (T08_DataRef = " & AliasRef.ToString & ")"
             Case en_TX_Typ.Ding
                 SQL += " from T08_Aliasname where (T08_DataTyp = " & CByte(en_TX_Typ.Ding) & ") and (T08_DataRef = " & AliasRef.ToString & ")"
+            Case Else
+                SQL = ""
         End Select
 
         If SQL > "" Then
@@ -263,6 +265,8 @@ Module S1_GlobalFunctions
                 SQL += " from T08_Aliasname where T08_DataTyp = " & CByte(en_TX_Typ.Ding)
             Case Else
                 MsgBox("Unbekanter Aliasnamen-Typ!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly,  " ! ! WARNUNG ! !")
+                CloseDBCon
+                Return False
         End Select
 
         ' Single quotes in SearchStr are doubled so the term stays inside the SQL literal. The
@@ -297,11 +301,13 @@ Module S1_GlobalFunctions
                 PicControl.Image = Nothing
             End If
 
-            Dim ImgStream As New FileStream(Path, FileMode.Open)
             Dim ImgObj As System.Drawing.Image
 
-            ImgObj = System.Drawing.Bitmap.FromStream(ImgStream)
-            ImgStream.Close
+            Using ImgStream As New FileStream(Path, FileMode.Open)
+                Using SrcImg As System.Drawing.Image = System.Drawing.Bitmap.FromStream(ImgStream)
+                    ImgObj = New System.Drawing.Bitmap(SrcImg)
+                End Using
+            End Using
 
             PicControl.BackgroundImage = ImgObj
             PicControl.Tag = Status
@@ -324,10 +330,11 @@ Module S1_GlobalFunctions
         Dim Fi As New FileInfo(Path)
 
         If  Fi.Exists Then
-            Dim ImgStream As New FileStream(Path, FileMode.Open)
-
-            TheIcon = System.Drawing.Bitmap.FromStream(ImgStream)
-            ImgStream.Close
+            Using ImgStream As New FileStream(Path, FileMode.Open)
+                Using SrcImg As System.Drawing.Image = System.Drawing.Bitmap.FromStream(ImgStream)
+                    TheIcon = New System.Drawing.Bitmap(SrcImg)
+                End Using
+            End Using
         Else
             MsgBox("Die Grafik im Pfad " & vbCrLf & _
                 Path & vbCrLf & _
@@ -353,7 +360,8 @@ Module S1_GlobalFunctions
             Dim ImgStream As New FileStream(Path, FileMode.Open)
             Try
                 Dim ImgObj As System.Drawing.Image = System.Drawing.Bitmap.FromStream(ImgStream)
-                PicControl.Image = ImgObj
+                PicControl.Image = New System.Drawing.Bitmap(ImgObj)
+                ImgObj.Dispose
             Catch ex As Exception
                 MsgBox("Ungültiges Dateiformat", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly , " + INFORMATION + ")
             End Try
@@ -384,7 +392,8 @@ Module S1_GlobalFunctions
             Dim ImgStream As New FileStream(Path, FileMode.Open)
             Try
                 Dim ImgObj As System.Drawing.Image = System.Drawing.Bitmap.FromStream(ImgStream)
-                BGI = ImgObj
+                BGI = New System.Drawing.Bitmap(ImgObj)
+                ImgObj.Dispose
             Catch ex As Exception
                 MsgBox("Ungültiges Dateiformat", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly , " + INFORMATION + ")
             End Try
@@ -427,6 +436,8 @@ Module S1_GlobalFunctions
                 SQL += " from T08_Aliasname where (T08_DataTyp = " & CByte(en_TX_Typ.Ort) & ") and (T08_DataRef = " & AliasRef.ToString & ")"
             Case en_TX_Typ.Ding
                 SQL += " from T08_Aliasname where (T08_DataTyp = " & CByte(en_TX_Typ.Ding) & ") and (T08_DataRef = " & AliasRef.ToString & ")"
+            Case Else
+                SQL = ""
         End Select
 
         If SQL > "" Then
@@ -451,6 +462,7 @@ Module S1_GlobalFunctions
                 ' "keine" is returned when no active alias matched. Otherwise the names are joined
                 ' with ", ", e.g. "Anna, Tom".
                 RetVal += "keine"
+                If RS.State = ObjectStateEnum.adStateOpen Then RS.Close
             End if
         Else
             MsgBox("Unbekanter Aliasnamen-Typ!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly,  "Fehler in Funktion <Delete_AliasnamenListe>")
@@ -628,6 +640,8 @@ Module S1_GlobalFunctions
                 RS.MoveNext
             loop
 
+            RS.Close
+        ElseIf RS.State = ObjectStateEnum.adStateOpen Then
             RS.Close
         End If
 
@@ -1057,6 +1071,8 @@ Module S1_GlobalFunctions
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
 
             e.Graphics.DrawString(_TabName, _Font, _BrushBackText, _Rectangle2, _StringFlags) 
+            _Font.Dispose
+            _StringFlags.Dispose
         Catch ex As Exception 
             System.Windows.Forms.MessageBox.Show(ex.Message.ToString(), "Fehler bei der Anzeige eines Registertitels", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
         End Try
