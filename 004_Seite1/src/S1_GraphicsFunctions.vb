@@ -46,7 +46,7 @@ Module S1_GraphicsFunctions
         Punkt3.X = Pan.Width - Offset : Punkt3.Y = Pan.Height - Offset
         Punkt4.X = Pan.Width - Offset : Punkt4.Y = Offset
 
-        Dim GradientBrush As New System.Drawing.SolidBrush(ColAnf)
+        Dim GradientBrush As New System.Drawing.Drawing2D.LinearGradientBrush(Punkt1, Punkt3, ColAnf, ColEnd)
 
         ZPunkt1.X = Punkt1.X : ZPunkt1.Y = Punkt1.Y + Radius
         ZPunkt2.X = Punkt2.X : ZPunkt2.Y = Punkt2.Y - Radius
@@ -71,6 +71,9 @@ Module S1_GraphicsFunctions
         GP.AddArc(Punkt1.X, Punkt1.Y, Advanced, Advanced, 270, -90)
 
         grafik.FillPath(GradientBrush, GP)
+        GradientBrush.Dispose()
+        GP.Dispose()
+        grafik.Dispose()
 
     End Sub
 
