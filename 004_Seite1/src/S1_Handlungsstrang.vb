@@ -72,6 +72,7 @@ Module S1_Handlungsstrang
                 ' If t_CAL_ID is still "0" after the dialog, no calendar was stored and there is
                 ' nothing to show.
                 If (.t_CAL_ID.Text = "0") Then
+                    CloseDBCon()
                     Exit Sub
                 End If
                 CalStartdatum = .dt_Beginn.Value
@@ -95,7 +96,7 @@ Module S1_Handlungsstrang
             .ForeColor = Color.WhiteSmoke
             .BackColor = Col_MonatsLabelHS
             Charakter = GetDBTableValue("T10_Person", CharakterID, "T10_Vorname").ToString
-            Charakter = Charakter & GetDBTableValue("T10_Person", CharakterID, "T10_Name").ToString
+            Charakter = Trim(Charakter & " " & GetDBTableValue("T10_Person", CharakterID, "T10_Name").ToString)
             .Text = Charakter
         End With
 
@@ -179,7 +180,7 @@ Module S1_Handlungsstrang
             Else
                 Load_Grafik(.pic_ScrollLeft, GraphicsPath & "ScrollLinks.png", 0)
                 .pic_ScrollLeft.Tag = 1
-                If (Startdatum.Year + 10 >= CalEnddatum.Year) Then
+                If (Startdatum.Year + 10 <= CalEnddatum.Year) Then
                     Load_Grafik(.pic_ScrollRight, GraphicsPath & "ScrollRechts.png", 0)
                     .pic_ScrollRight.Tag = 1
                 Else
@@ -253,6 +254,9 @@ Module S1_Handlungsstrang
         ' The panel stays hidden while hundreds of controls are added, so they are not laid out
         ' and painted one by one. It is made visible again at the end.
         Form_Handlungsstrang.pan_Scrollpanel.Visible = False
+        For i As Integer = Form_Handlungsstrang.pan_Scrollpanel.Controls.Count - 1 To 0 Step -1
+            Form_Handlungsstrang.pan_Scrollpanel.Controls(i).Dispose()
+        Next
         Form_Handlungsstrang.pan_Scrollpanel.Controls.Clear()
         ' ###############################################################################################
         ' *** loope alle Tage des Jahres, für jeden Monat ein Titelpanel einfügen
@@ -395,14 +399,14 @@ Module S1_Handlungsstrang
                 With SeparatorPanel
                     .Name = "Distance_" & datum.ToShortDateString
                     .Left = 0
-                    .Top = YOfs
+                    .Top = yofsMonat
                     .Width = Form_Handlungsstrang.lbl_Datum.Width
                     .Height = 3
                     .AutoSize = False
                     .BackColor = Color.White
                     .Tag = datum
                     .Visible = True
-                    NewPanel.Controls.Add(SeparatorPanel)
+                    MonatsPanel.Controls.Add(SeparatorPanel)
                     YOfs = YOfs + .Height
                     yofsMonat = yofsMonat + .Height
                 End With
@@ -584,8 +588,8 @@ Module S1_Handlungsstrang
                 ' record.
                 Dim looped As Byte = RS_ER.Fields("T05_Looped").Value
 
-                If (Tagesdatum.Month >= EreignisDatum_Von.Month And Tagesdatum.Day >= EreignisDatum_Von.Day _
-                    And Tagesdatum.Month <= EreignisDatum_Bis.Month And Tagesdatum.Day <= EreignisDatum_Bis.Day) Then
+                If (Tagesdatum.Date >= EreignisDatum_Von.Date _
+                    And Tagesdatum.Date <= EreignisDatum_Bis.Date) Then
                     ' In VB And binds tighter than Or. So the start year must match, or, for a
                     ' multi-day event (Dauer 3), the end year must match.
                     If (EreignisDatum_Von.Year = Tagesdatum.Year Or EreignisDauer = 3 And EreignisDatum_Bis.Year = Tagesdatum.Year) Then
@@ -638,7 +642,7 @@ Module S1_Handlungsstrang
                 ' ****************************************************************************************************************
                 EreignisDauer = RSLoop.Fields("T05_Dauer").Value
 
-                If (Tagesdatum.Month >= StartDatum.Month And Tagesdatum.Day >= StartDatum.Day And Tagesdatum.Month <= EndeDatum.Month And Tagesdatum.Day <= EndeDatum.Day) Then
+                If (Tagesdatum.Date >= StartDatum.Date And Tagesdatum.Date <= EndeDatum.Date) Then
                     If (StartDatum.Year = Tagesdatum.Year Or EreignisDauer = 3 And EndeDatum.Year = Tagesdatum.Year) Then
 
                         EreignisBeschreibung = RSLoop.Fields("T05_Beschreibung").Value.ToString
