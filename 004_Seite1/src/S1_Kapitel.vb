@@ -137,7 +137,7 @@ Module S1_Kapitel
                 Create_Titelei(PRJ_ID)
             End If
 
-            ClearKapitelMask(PRJ_ID)
+            If Not ClearKapitelMask(PRJ_ID) Then Exit Sub
 
             .ShowDialog()
 
@@ -244,7 +244,7 @@ Module S1_Kapitel
                 rst.Fields("T02_ZeitrahmenBis").Value = .dt_KapBis.Value
                 rst.Fields("T02_Fertig").Value = 0
                 rst.Fields("T02_Filter").Value = 0
-                rst.Fields("T02_ChangedBy").Value = 0
+                rst.Fields("T02_ChangedBy").Value = LoginUserId
                 rst.Fields("T02_ChangedOn").Value = Now()
                 rst.Update()
                 rst.Close()
@@ -311,7 +311,7 @@ Module S1_Kapitel
             DB_OpenForReading(False, False)
 
             ' Cell indexes used here and in Load_Selected_Kapitel follow this column list: 0
-            ' T02_ID, 1 T02_KapitelNr, 2 T02_Titel, 3 T02_Version, 4 T02_AnzahlSeiten, 11
+            ' T02_ID, 1 T02_KapitelNr, 2 T02_Titel, 3 T02_Version, 4 T02_AnzahlSeiten, 7 T02_Fertig, 11
             ' T02_Loaded, 14 T01_Bezeichnung. Changing the select order changes them.
             SQLstring = "Select T02_ID, T02_KapitelNr, T02_Titel, T02_Version, T02_AnzahlSeiten, T02_AnzahlWorte, T02_AnzahlZeichen, " _
                 & "T02_Fertig, T02_Export, T02_ZeitrahmenVon, T02_ZeitrahmenBis, T02_Loaded, T02_Filter, T02_ProjektRef, T01_Bezeichnung, T01_ID " _
@@ -582,8 +582,8 @@ Module S1_Kapitel
         TE.ParagraphFormat.HangingIndent = -i4
 
         TE.ParagraphFormat.LineSpacing = AKtPrjData.T01_Zeilenabstand
-        TE.ParagraphFormat.TopDistance = AKtPrjData.T01_AbsatzAbstandVor
-        TE.ParagraphFormat.BottomDistance = AKtPrjData.T01_AbsatzAbstandNach
+        TE.ParagraphFormat.TopDistance = S1_GlobalFunctions.MmToTwips(AKtPrjData.T01_AbsatzAbstandVor)
+        TE.ParagraphFormat.BottomDistance = S1_GlobalFunctions.MmToTwips(AKtPrjData.T01_AbsatzAbstandNach)
 
         TE.BackColor = Color.FromArgb(AKtPrjData.T01_Papierfarbe)
         ' System.Drawing.Font takes points, while Selection.FontSize elsewhere takes twips.
@@ -688,13 +688,13 @@ Module S1_Kapitel
         Dim KapiDrin As Long = 0
         Dim InKapID As Integer = 0
         Dim i As Integer = 0
-        ' The arrays hold 51 entries, the selected chapters plus the closing slot set after
+        ' The arrays hold one entry per selected chapter plus the closing slot set after
         ' collection.
-        Dim KapID2(50) As Long
-        Dim KapTitel2(50) As String
-        Dim KapNr2(50) As Integer
-        Dim KapVersion2(50) As String
-        Dim KapFertig2(50) As Byte
+        Dim KapID2(Form_Kapitelmanager.dgv_Kapitelliste.SelectedRows.Count) As Long
+        Dim KapTitel2(Form_Kapitelmanager.dgv_Kapitelliste.SelectedRows.Count) As String
+        Dim KapNr2(Form_Kapitelmanager.dgv_Kapitelliste.SelectedRows.Count) As Integer
+        Dim KapVersion2(Form_Kapitelmanager.dgv_Kapitelliste.SelectedRows.Count) As String
+        Dim KapFertig2(Form_Kapitelmanager.dgv_Kapitelliste.SelectedRows.Count) As Byte
         Dim KapTxt As String = ""
         Dim i1 As Integer = 0
         Dim s As String = "---"
@@ -719,6 +719,9 @@ Module S1_Kapitel
             KapitelCt = 0
 
             .Tab_Kapitel.Tag = 0
+            For OldIdx As Integer = .Tab_Kapitel.TabPages.Count - 1 To 0 Step -1
+                .Tab_Kapitel.TabPages(OldIdx).Dispose()
+            Next
             .Tab_Kapitel.TabPages.Clear()
 
             With Form_Kapitelmanager
@@ -734,7 +737,7 @@ Module S1_Kapitel
                                     KapNr2(i) = Rows.Cells(1).Value
                                     s = Rows.Cells(2).Value.ToString
                                     KapVersion2(i) = Rows.Cells(3).Value.ToString
-                                    KapFertig2(i) = CLng(Rows.Cells(4).Value)
+                                    KapFertig2(i) = CLng(Rows.Cells(7).Value)
 
                                     KapID2(i) = KapID
                                     KapTitel2(i) = s
@@ -1114,27 +1117,29 @@ Module S1_Kapitel
                                     CloseDBCon()
 
                                     ' Kap-Header aufbereiten (nach Einstellungen TITEL ANZEIGEN)
-                                    hf = sect.HeadersAndFooters.GetItem(HeaderFooterType.Header)
-                                    If IsNothing(hf) Then
-                                        sect.HeadersAndFooters.Add(HeaderFooterType.Header)
+                                    If listItem.KL_Nr > 0 AndAlso AKtPrjData.T01_ShowTitle = 1 Then
                                         hf = sect.HeadersAndFooters.GetItem(HeaderFooterType.Header)
+                                        If IsNothing(hf) Then
+                                            sect.HeadersAndFooters.Add(HeaderFooterType.Header)
+                                            hf = sect.HeadersAndFooters.GetItem(HeaderFooterType.Header)
+                                        End If
+                                        With hf.Selection
+                                            .ForeColor = Color.Black
+                                            .FontName = AKtPrjData.T01_HL_Fontname
+                                            .FontSize = CInt(AKtPrjData.T01_HL_FontSize * 20)
+                                            .Bold = If(AKtPrjData.T01_HL_FontStyle And 1, True, False)
+                                            .Italic = If(AKtPrjData.T01_HL_FontStyle And 2, True, False)
+                                            Select Case AKtPrjData.T01_HL_Align
+                                                Case 0
+                                                    .ParagraphFormat.Alignment = HorizontalAlignment.Left
+                                                Case 1
+                                                    .ParagraphFormat.Alignment = HorizontalAlignment.Center
+                                                Case 2
+                                                    .ParagraphFormat.Alignment = HorizontalAlignment.Right
+                                            End Select
+                                            .Text = KapiHeader
+                                        End With
                                     End If
-                                    With hf.Selection
-                                        .ForeColor = Color.Black
-                                        .FontName = AKtPrjData.T01_HL_Fontname
-                                        .FontSize = CInt(AKtPrjData.T01_HL_FontSize * 20)
-                                        .Bold = If(AKtPrjData.T01_HL_FontStyle And 1, True, False)
-                                        .Italic = If(AKtPrjData.T01_HL_FontStyle And 2, True, False)
-                                        Select Case AKtPrjData.T01_HL_Align
-                                            Case 0
-                                                .ParagraphFormat.Alignment = HorizontalAlignment.Left
-                                            Case 1
-                                                .ParagraphFormat.Alignment = HorizontalAlignment.Center
-                                            Case 2
-                                                .ParagraphFormat.Alignment = HorizontalAlignment.Right
-                                        End Select
-                                        .Text = KapiHeader
-                                    End With
 
                                 Else
                                     MsgBox("Kapitel-Datensatz mit ID " + Kap_ID.ToString + " nicht gefunden", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
@@ -1700,16 +1705,16 @@ Schluss:
                     TF.WriteLine("T02_AngelegtAm=" + rst.Fields("T02_AngelegtAm").Value.ToString)
 
                     ' Dateiname für Kapiteltext erzeugen
-                    strText = "Kapitel_" & rst.Fields("T02_KapitelNr").Value.ToString & ".rtf"
+                    strText = "Kapitel_" & rst.Fields("T02_ID").Value.ToString & ".rtf"
                     ' Text and summary go to separate RTF files in the backup folder, and only the
-                    ' file name goes into the list. The name depends only on the chapter number.
+                    ' file name goes into the list. The name depends on the chapter ID.
                     sw = File.CreateText(BackupRootPath & "\" + strText)
                     sw.Write(rst.Fields("T02_Text").Value.ToString)
                     sw.Close()
                     TF.WriteLine("T02_Text=" & strText)
 
                     ' Dateiname für Kurzfassung erzeugen
-                    strText = "Kapitelkurzfassung_" & rst.Fields("T02_KapitelNr").Value.ToString & ".rtf"
+                    strText = "Kapitelkurzfassung_" & rst.Fields("T02_ID").Value.ToString & ".rtf"
                     sw = File.CreateText(BackupRootPath + "\" + strText)
                     sw.Write(rst.Fields("T02_Kurzfassung").Value.ToString)
                     sw.Close()
