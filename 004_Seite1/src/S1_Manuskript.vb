@@ -13,6 +13,7 @@ Module S1_Manuskript
         Dim AktPRJ_ID As Long = 0               '
         Dim tmp_KapitelListItem As ty_KapitelListItem           '
         Dim m_Tabcontrol As TabControl = Form_Manuskript.Tab_Kapitel
+        Dim Gesichert As Boolean = True
 
         ' aktuell aufgerufenen Tab ermitteln ..
         aktTabPage = m_Tabcontrol.SelectedIndex
@@ -30,6 +31,7 @@ Module S1_Manuskript
                 If tmp_KapitelListItem.KL_Changed > 0 Then ' sichern ..
                     If Not Save_KapitelText(tmp_KapitelListItem.KL_ID) Then
 
+                        Gesichert = False
                         Call MsgBox("Speichern fehlgeschlagen", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
                     Else
                         tmp_KapitelListItem.KL_Changed = 0
@@ -78,12 +80,12 @@ Module S1_Manuskript
         Call CloseDBCon()
 
         ' Toolbar-Button "Speichern" disablen ..
-        Form_Manuskript.tsbtn_Save.Enabled = False
+        If Gesichert Then Form_Manuskript.tsbtn_Save.Enabled = False
 
 
-        ' Returns True on every path. A failed chapter save is reported only through the message
+        ' Returns False if a chapter save failed. The failure is also reported through the message
         ' box.
-        Return True
+        Return Gesichert
 
 
     End Function
@@ -348,6 +350,7 @@ Module S1_Manuskript
 
             IPos = Form_Manuskript.ManEd.InputPosition.TextPosition
 
+            Dim Alt_InsertionMode As NorvoZo.InsertionMode = Form_Manuskript.ManEd.InsertionMode
             Form_Manuskript.ManEd.InsertionMode = NorvoZo.InsertionMode.Overwrite
             Form_Manuskript.ManEd.Selection.Length = 0
 
@@ -359,6 +362,8 @@ Module S1_Manuskript
             Catch
 
                 Call MsgBox("Fehler beim Einfügen von Text aus der Zwischenablage", MsgBoxStyle.OkOnly, "Seite-1")
+                Form_Manuskript.ManEd.InsertionMode = Alt_InsertionMode
+                Form_Manuskript.ManEd.EndUndoAction()
 
                 Exit Sub
 
