@@ -181,7 +181,7 @@ Module S1_Notizen
         If IsNewNotiz Then
             ' New desktop notes advance 170 px across until X reaches 1200, then move down 50.
             ' From (132,600) X goes 132, 302, ..., 1152, 1322; the next note moves to (23,650),
-            ' and the row after that starts at X 36. From Y 750 on, only Y grows.
+            ' and the row after that starts at X 36. Later rows keep alternating between X 23 and 36.
             If Typ = 1 Then
                 If AktAllgNotizPos.X < 1200 Then
                     AktAllgNotizPos.X += 170
@@ -192,6 +192,8 @@ Module S1_Notizen
                             AktAllgNotizPos.X = 23
                         Case 700
                             AktAllgNotizPos.X = 36
+                        Case Else
+                            AktAllgNotizPos.X = If((AktAllgNotizPos.Y \ 50) Mod 2 = 1, 23, 36)
                     End Select
                 End If
             End If
