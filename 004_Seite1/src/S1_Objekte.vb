@@ -186,7 +186,12 @@ Module S1_Objekte
         DB_OpenForReading(False, False)
         Clear_ObjekteMask()
 
+        Dim OldButtons(Form_Objekte.pan_Buttons.Controls.Count - 1) As Control
+        Form_Objekte.pan_Buttons.Controls.CopyTo(OldButtons, 0)
         Form_Objekte.pan_Buttons.Controls.Clear()
+        For Each OldBtn As Control In OldButtons
+            OldBtn.Dispose()
+        Next
 
         ErrCode = ACC_ExecSelect("Select * from T30_Objekt where T30_ID in ( " & OB_IDs & ") order by T30_Bezeichnung asc", RS)
         If ErrCode > 0 Then
@@ -513,6 +518,8 @@ Module S1_Objekte
                 Else
                     MsgBox("Objekt mit ID " & NewObID.ToString & " nicht gefunden!", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
                     Copy_Objekte = False
+                    .Close()
+                    CloseDBCon()
                     Exit Function
                 End If
 
@@ -600,9 +607,9 @@ Module S1_Objekte
                     ErrCode = ACC_ExecSelect("Select * from T41_Album where (T41_TX_Typ = " & en_TX_Typ.Ding & ") and (T41_TX_Ref = " & OB_ID & ") and (T41_Filter = 0)", RS_Album)
                     If ErrCode > 0 Then
                         While Not RS_Album.EOF
-                            TF.WriteLine("## BILD")
                             FileInfo = New IO.FileInfo(AlbumPath & RS_Album.Fields("T41_Filename").Value.ToString)
                             If FileInfo.Exists Then
+                                TF.WriteLine("## BILD")
                                 TF.WriteLine("T41_Bezeichnung=" & RS_Album.Fields("T41_Bezeichnung").Value.ToString)
                                 TF.WriteLine("T41_Filename=" & RS_Album.Fields("T41_Filename").Value.ToString)
                                 TF.WriteLine("T41_Weblink=" & RS_Album.Fields("T41_Weblink").Value.ToString)
