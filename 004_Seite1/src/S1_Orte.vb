@@ -284,7 +284,7 @@ Module S1_Orte
             .Show()
             .btn_Charaktere.PerformClick()
             ' Den ersten Ort gleich anzeigen...
-            If Not IsNothing(Dyn_Orte(1)) Then Dyn_Orte(1).btn_Ort.PerformClick()
+            If OrtCt > 0 Then Dyn_Orte(1).btn_Ort.PerformClick()
         End With
         Ort_Loading = False
 
@@ -514,6 +514,8 @@ Module S1_Orte
 
             Else
                 MsgBox("Ort mit ID " & NewID.ToString & " nicht gefunden!", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
+                OldRst.Close()
+                CloseDBCon()
                 Return False
             End If
 
