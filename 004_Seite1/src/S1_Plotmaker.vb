@@ -452,6 +452,7 @@ Module S1_Plotmaker
         ' This needs BGHScroll to point at the new board, as set above.
         ReArrange_PlotSpalten(0)
         Form_Plotmaker.Tab_Plotboards.SelectedIndex = BoardNr - 1
+        Create_Plotboard = True
 
     End Function
 
@@ -686,6 +687,7 @@ Module S1_Plotmaker
 
             ' No tabs are built on this path; the form closes instead. A return of 0 means boards
             ' were only created, against 1 after a load and -1 when a tab could not be added.
+            CloseDBCon()
             MsgBox("Es wurden 3 Plotboards mit jeweils 12 Spalten angelegt", MsgBoxStyle.OkOnly, Nothing)
             Form_PlotmakerHinweise.ShowDialog()
             Form_Plotmaker.Close()
@@ -1046,6 +1048,7 @@ Module S1_Plotmaker
         ReArrange_PlotSpalten(ActStartspalte)
 
         SavingActive = False
+        Save_PlotBoards = True
 
     End Function
 
@@ -1351,7 +1354,7 @@ Module S1_Plotmaker
                         ActSpalteRef = TFSpalte.Fields("T46_ID").Value
                         TF.WriteLine("## PLOTSPALTE")
 
-                        TF.WriteLine("T46_ID=" & ActBoardRef)
+                        TF.WriteLine("T46_ID=" & ActSpalteRef)
                         TF.WriteLine("T46_BoardRef=" & TFSpalte.Fields("T46_BoardRef").Value.ToString)
                         TF.WriteLine("T46_Bezeichnung=" & TFSpalte.Fields("T46_Bezeichnung").Value.ToString)
                         TF.WriteLine("T46_XPos=" & TFSpalte.Fields("T46_XPos").Value.ToString)
@@ -1362,7 +1365,7 @@ Module S1_Plotmaker
                                 Dim ActKartenRef As Long = TFKarte.Fields("T47_ID").Value
                                 TF.WriteLine("## PLOTKARTE")
 
-                                TF.WriteLine("T47_ID=" & ActBoardRef)
+                                TF.WriteLine("T47_ID=" & ActKartenRef)
                                 TF.WriteLine("T47_SpalteRef=" & TFKarte.Fields("T47_SpalteRef").Value.ToString)
                                 TF.WriteLine("T47_Bezeichnung=" & TFKarte.Fields("T47_Bezeichnung").Value.ToString)
                                 TF.WriteLine("T47_YPos=" & TFKarte.Fields("T47_YPos").Value.ToString)
@@ -1454,6 +1457,12 @@ Module S1_Plotmaker
                 ActKartenColor = TFRead_Integer("T47_Color", TF, 0)
                 ActKartenHoehe = TFRead_Integer("T47_Hoehe", TF, 0)
                 ActKartenText = TFRead_String("T47_Text", TF, "")
+                ' Further lines up to the card's end line belong to a multi-line card text.
+                TextLine = If(TF.EndOfStream, "## PLOTKARTE ENDE", TF.ReadLine)
+                While TextLine <> "## PLOTKARTE ENDE"
+                    ActKartenText &= vbCrLf & TextLine
+                    TextLine = If(TF.EndOfStream, "## PLOTKARTE ENDE", TF.ReadLine)
+                End While
                 ActKartenRef = Create_PlotkarteRec(ActSpalteRef, ParamString, ActKartenPos, ActKartenColor, ActKartenHoehe, ActKartenText)
             End If
 
