@@ -217,7 +217,7 @@ Module S1_Projekt
                 .T01_LeerzeilenVorTitel = CByte(rs.Fields.Item("T01_LeerzeilenVorTitel").Value) = 1
                 .T01_LeerzeilenNachTitel = CByte(rs.Fields.Item("T01_LeerzeilenNachTitel").Value) = 1
                 .T01_LastCalendarUsed = CLng(rs.Fields.Item("T01_LastCalendarUsed").Value)
-                .T01_LastYearUsed = CLng(rs.Fields.Item("T01_LeerzeilenVorTitel").Value)
+                .T01_LastYearUsed = CLng(rs.Fields.Item("T01_LastYearUsed").Value)
                 .T01_Sprache = CByte(rs.Fields.Item("T01_Sprache").Value)
                 .T01_IgnoreUpperCase = CByte(rs.Fields.Item("T01_IgnoreUpperCase").Value)
                 .T01_IgnoreWebAdress = CByte(rs.Fields.Item("T01_IgnoreWebAdress").Value)
@@ -283,12 +283,13 @@ Module S1_Projekt
                 ' Festsetzen der Standardwerte:
                 Use_RechtschreibOptionen(Form_Schreibtisch.TxSpellCheck)
 
-                ' The connection is closed only on the path where the project was found.
                 CloseDBCon()
 
             End With
         Else
             MsgBox("Projekt mit der ID " & PRJ_ID & " nicht gefunden", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER #  / Load_ProjektMetaData")
+            If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+            CloseDBCon()
         End If
 
     End Sub
@@ -743,7 +744,8 @@ Module S1_Projekt
                 ' Rechtschreib- und Silbentrennungsregeln speichern:
                 Save_RechtschreibOptionen()
             Else
-                MsgBox("Projekt mit ID " & .t_PRJ_ID.ToString & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                MsgBox("Projekt mit ID " & .t_PRJ_ID.Text & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                CloseDBCon()
                 Return False
             End If      ' Erfolgsbedingung Recordset öffnen
 
@@ -864,10 +866,13 @@ Module S1_Projekt
 
                 Else
                     MsgBox("Projekt mit ID " & NewPRJ_ID.ToString & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                    CopyRS.Close()
+                    CloseDBCon()
                     Return 0
                 End If      ' Erfolgsbedingung Recordset öffnen
             Else
-                MsgBox("Projekt mit ID " & .t_PRJ_ID.ToString & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                MsgBox("Projekt mit ID " & PRJ_ID.ToString & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                CloseDBCon()
                 Return 0
             End If      ' Erfolgsbedingung Recordset öffnen
         End With
@@ -990,7 +995,8 @@ Module S1_Projekt
 
                 ProtokollText = ProtokollText & vbCrLf & "Löschen des Projektes erfolgreich abgeschlossen" & vbCrLf
             Else
-                MsgBox("Projekt mit ID " & .t_PRJ_ID.ToString & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                MsgBox("Projekt mit ID " & PRJ_ID.ToString & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                CloseDBCon()
                 Return False
             End If      ' Erfolgsbedingung Recordset öffnen
 
@@ -1312,6 +1318,7 @@ Module S1_Projekt
                 RS.Close()
             Else
                 MsgBox("Projekt mit ID " & PRJ_ID.ToString & " nicht gefunden!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+                CloseDBCon()
                 Return False
             End If      ' Erfolgsbedingung Recordset öffnen
         End With
@@ -1407,6 +1414,7 @@ Module S1_Projekt
             RS.Close()
         Else
             MsgBox("Anlegen der neuen Projektdatei ist fehlgeschlagen!", vbExclamation + vbOKOnly, " # DATENBANK-FEHLER # ")
+            CloseDBCon()
             Return 0
         End If      ' Erfolgsbedingung Recordset öffnen
 
