@@ -286,12 +286,16 @@ Module S1_Recherchen
                 ' Tab order starts at 15 and follows the button order.
                 Tab = Tab + 1
             End While
+            DBReci.Close()
 
             With Form_Recherche
                 .btn_Delete_Recherche.Visible = True
                 .btn_Delete_Recherche.Enabled = True
 
             End With
+        Else
+            Dyn_Recherche = Nothing
+            Form_Recherche.pan_Buttons.Controls.Clear()
         End If
 
         CloseDBCon()
@@ -322,6 +326,7 @@ Module S1_Recherchen
         Dim NewRecID As Long = 0
         Dim SaveSet As New NorvoZo.SaveSettings
         Dim RTFPath As String = ""
+        Dim SaveOK As Boolean = True
 
         ' Load the data
         DB_OpenForWriting(False)
@@ -332,11 +337,12 @@ Module S1_Recherchen
             ' Index to array
             RECount = .t_ArrIdx.Text
 
-            ' t_ArrIdx "0", as set by Clear_RechercheMask, marks a new entry. Any other value is
-            ' an index into Dyn_Recherche.
+            ' t_ArrIdx "0", as set by Clear_RechercheMask, marks an entry without a slot; it is new
+            ' while t_RE_ID is "0". Any other value is an index into Dyn_Recherche.
             If RECount = 0 Then
-                ' Neuer Eintrag
-                NewRecID = CreateRechercheRec(Form_Schreibtisch.t_PRJ_ID.Text)
+                ' Neuer Eintrag, sofern noch kein Record angelegt wurde
+                NewRecID = CLng(Val(.t_RE_ID.Text))
+                If NewRecID = 0 Then NewRecID = CreateRechercheRec(Form_Schreibtisch.t_PRJ_ID.Text)
 
             Else
                 ' Vorhandener Eintrag
@@ -362,6 +368,9 @@ Module S1_Recherchen
 
                 Catch
                     MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Fehler beim Speichern des Recherchetextes")
+                    ' The record keeps the path it already had.
+                    RTFPath = DBREREC.Fields("T35_Recherchen").Value.ToString
+                    SaveOK = False
 
                 End Try
 
@@ -385,11 +394,21 @@ Module S1_Recherchen
                 ' A new entry keeps t_ArrIdx at 0 and only receives its new database ID here.
                 .t_RE_ID.Text = NewRecID.ToString
             Else
-                ' Only existing entries have a slot whose change flag can be reset.
+                ' Only existing entries have a slot whose values and change flag can be refreshed.
+                Dyn_Recherche(RECount).Bezeichnung = .t_Bezeichnung.Text
+                Dyn_Recherche(RECount).Custom1_Titel = .t_Custom1Titel.Text
+                Dyn_Recherche(RECount).Custom1_Value = .t_Custom1.Text
+                Dyn_Recherche(RECount).Custom2_Titel = .t_Custom2Titel.Text
+                Dyn_Recherche(RECount).Custom2_Value = .t_Custom2.Text
+                Dyn_Recherche(RECount).Custom3_Titel = .t_Custom3Titel.Text
+                Dyn_Recherche(RECount).Custom3_Value = .t_Custom3.Text
+                Dyn_Recherche(RECount).Custom4_Titel = .t_Custom4Titel.Text
+                Dyn_Recherche(RECount).Custom4_Value = .t_Custom4.Text
+                Dyn_Recherche(RECount).Recherche = RTFPath
                 Dyn_Recherche(.t_ArrIdx.Text).HasChanged = False
             End If
 
-            .btn_Save_Recherche.Tag = 0
+            If SaveOK Then .btn_Save_Recherche.Tag = 0
 
         End With
 
@@ -398,7 +417,7 @@ Module S1_Recherchen
         ' Reloads the desk list so a new or renamed entry shows up there.
         Call Load_RecherchenListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Recherche)
 
-        Return True
+        Return SaveOK
 
     End Function
 
@@ -415,7 +434,7 @@ Module S1_Recherchen
         Dim TF As NorvoZo.TextFrame
         Dim TFSize As Size
 
-        TX = Clipboard.GetData(DataFormats.Text).ToString
+        TX = If(Clipboard.GetData(DataFormats.Text), "").ToString
         ' Matches both "http" and "https" links.
         If Left(TX, 4) = "http" Then
 
@@ -436,9 +455,9 @@ Module S1_Recherchen
             TFSize.Width = MmToTwips(180)
             TF = New NorvoZo.TextFrame(TFSize)
 
-            ' The frame is inserted at the caret position taken before the replaced text was
+            ' The frame is inserted at the caret position taken after the replaced text was
             ' removed.
-            TE.TextFrames.Add(TF, InPos.TextPosition)
+            TE.TextFrames.Add(TF, TE.InputPosition.TextPosition)
 
             TF.HypertextLinks.Add(Llink)
 
@@ -543,9 +562,16 @@ Module S1_Recherchen
                 rways2_RS.Fields("T35_Custom3_Value").Value = rways1_RS.Fields("T35_Custom3_Value").Value
                 rways2_RS.Fields("T35_Custom4_Titel").Value = rways1_RS.Fields("T35_Custom4_Titel").Value
                 rways2_RS.Fields("T35_Custom4_Value").Value = rways1_RS.Fields("T35_Custom4_Value").Value
-                ' The copy points at the same RTF file as the original until it is saved.
-                ' Save_Recherche then writes a file named after the copy's own ID.
-                rways2_RS.Fields("T35_Recherchen").Value = rways1_RS.Fields("T35_Recherchen").Value
+                ' The copy gets its own copy of the original's RTF file, named after the copy's
+                ' own ID as Save_Recherche names it.
+                Dim OldRTF As String = rways1_RS.Fields("T35_Recherchen").Value.ToString
+                Dim NewRTF As String = RecherchePath & "T35_ID-" & NewRecID.ToString("0000") & ".rtf"
+                If OldRTF > "" AndAlso File.Exists(OldRTF) Then
+                    File.Copy(OldRTF, NewRTF, True)
+                    rways2_RS.Fields("T35_Recherchen").Value = NewRTF
+                Else
+                    rways2_RS.Fields("T35_Recherchen").Value = rways1_RS.Fields("T35_Recherchen").Value
+                End If
                 rways2_RS.Fields("T35_Filter").Value = 0
                 rways2_RS.Fields("T35_ChangedBy").Value = LoginUserId
                 ' The copy is stamped with the current user and date, not the source's values.
@@ -566,7 +592,7 @@ Module S1_Recherchen
                             ' The link record gets the placeholder name "NEU" until the copied
                             ' file's final name is known. Links whose file is missing are not
                             ' copied at all.
-                            NewPDFID = CreatePDFLinkRec(NewPRJ_ID, NewRecID, 0, "NEU", "")
+                            NewPDFID = CreatePDFLinkRec(NewPRJ_ID, NewRecID, 0, "NEU", rways3_RS.Fields("T36_Bezeichnung").Value.ToString)
                             Dim NewFileName As String = rways3_RS.Fields("T36_Filename").Value.ToString
                             ' Strips the last four characters and appends the new link ID.
                             ' "scan.pdf" with link ID 57 becomes "scan_57.pdf", so the copy never
@@ -619,6 +645,8 @@ Module S1_Recherchen
             Else
 
                 MsgBox("Recherche mit ID " & NewRecID.ToString & " nicht gefunden!", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
+                rways1_RS.Close()
+                CloseDBCon()
                 Copy_Recherchen = False
                 Exit Function
 
@@ -708,8 +736,9 @@ Module S1_Recherchen
                     ' Pfad + Filename kopieren
                     sFullSourceFile = RERS.Fields("T35_Recherchen").Value.ToString
 
-                    ' The "T35_Recherchen=" line is written only when a path is stored. If the
+                    ' The "T35_Recherchen=" line is always written. Without a stored path or if the
                     ' file is missing, the value is left empty.
+                    BackupFilename = ""
                     If sFullSourceFile > "" Then
                         SourceFile = New FileInfo(sFullSourceFile)
                         If SourceFile.Exists Then
@@ -723,9 +752,9 @@ Module S1_Recherchen
                         Else
                             BackupFilename = ""
                         End If
-                        DatenZeileS = "T35_Recherchen=" & BackupFilename
-                        TF.WriteLine(DatenZeileS)
                     End If
+                    DatenZeileS = "T35_Recherchen=" & BackupFilename
+                    TF.WriteLine(DatenZeileS)
 
                     TF.WriteLine("## RECHERCHE ENDE")
 
@@ -772,11 +801,11 @@ Module S1_Recherchen
                     If RC > 0 Then
                         While Not ALRS.EOF
 
-                            TF.WriteLine("## BILD")
-
                             ' nur existierende Bilder übertragen
                             SourceFile = New FileInfo(AlbumPath & ALRS.Fields("T41_Filename").Value.ToString)
                             If SourceFile.Exists Then
+
+                                TF.WriteLine("## BILD")
 
                                 DatenZeileS = "T41_Bezeichnung=" + ALRS.Fields("T41_Bezeichnung").Value.ToString
                                 TF.WriteLine(DatenZeileS)
