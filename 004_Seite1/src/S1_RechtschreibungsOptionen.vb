@@ -232,8 +232,8 @@ L0:
 
             AdoMs.Update()
             AdoMs.Close()
-            CloseDBCon()
         End If
+        CloseDBCon()
 
     End Sub
 
