@@ -151,7 +151,7 @@ Module S1_Sicherung
     Public Sub Restore_Projekt(ByVal BackupRootPath As String)
         ' BackupRootPath here is the parameter holding the ZIP file path, and it hides the module
         ' field of the same name.
-        Dim R_File As StreamReader
+        Dim R_File As StreamReader = Nothing
         Dim NeuProjektID, OldProjektID As Long
         Dim PRJ_Importdir As String
         Dim ImportInfo As FileInfo
@@ -179,58 +179,63 @@ Module S1_Sicherung
 
         ' Archiv erfolgreich Entpackt -> mit Restore beginnen
         CopyTable.Clear()
-        R_File = File.OpenText(PRJ_Importdir & "\Projekt.txt")
-        ' Projekt.txt is read first because every later section is attached to the new project ID.
-        NeuProjektID = Restore_Projektdata(R_File, OldProjektID)
-        R_File.Close()
+        Try
+            R_File = File.OpenText(PRJ_Importdir & "\Projekt.txt")
+            ' Projekt.txt is read first because every later section is attached to the new project ID.
+            NeuProjektID = Restore_Projektdata(R_File, OldProjektID)
+            R_File.Close()
 
-        ' A return value of 0 means the project could not be created, and the import folder then
-        ' stays until the next restore removes it.
-        If NeuProjektID = 0 Then
-            MsgBox("Restore fehlgeschlagen, Projektdatei fehlerhaft.", MsgBoxStyle.Exclamation, " # SYSTEMFEHLER # ")
+            ' A return value of 0 means the project could not be created, and the import folder then
+            ' stays until the next restore removes it.
+            If NeuProjektID = 0 Then
+                MsgBox("Restore fehlgeschlagen, Projektdatei fehlerhaft.", MsgBoxStyle.Exclamation, " # SYSTEMFEHLER # ")
+                Form_Schreibtisch.Cursor = Cursors.Arrow
+                Exit Sub
+            End If
+
+            R_File = File.OpenText(PRJ_Importdir & "\Kapitel.txt")
+            Restore_Kapitel(NeuProjektID, R_File, PRJ_Importdir)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Charaktere.txt")
+            Restore_Personen(NeuProjektID, R_File, PRJ_Importdir)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Orte.txt")
+            Restore_Orte(NeuProjektID, R_File, PRJ_Importdir)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Objekte.txt")
+            Restore_Objekte(NeuProjektID, R_File, PRJ_Importdir)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Beziehungen.txt")
+            Restore_Beziehungen(R_File)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Plotboards.txt")
+            Restore_Plotboards(NeuProjektID, R_File)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Recherchen.txt")
+            Restore_Recherchen(NeuProjektID, R_File, PRJ_Importdir)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Welt.txt")
+            Restore_Welt(NeuProjektID, R_File, PRJ_Importdir)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Karten.txt")
+            Restore_Karten(NeuProjektID, R_File, PRJ_Importdir)
+            R_File.Close()
+
+            R_File = File.OpenText(PRJ_Importdir & "\Kalender.txt")
+            Restore_Kalender(NeuProjektID, R_File)
+            R_File.Close()
+        Finally
+            If R_File IsNot Nothing Then R_File.Close()
             Form_Schreibtisch.Cursor = Cursors.Arrow
-            Exit Sub
-        End If
-
-        R_File = File.OpenText(PRJ_Importdir & "\Kapitel.txt")
-        Restore_Kapitel(NeuProjektID, R_File, PRJ_Importdir)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Charaktere.txt")
-        Restore_Personen(NeuProjektID, R_File, PRJ_Importdir)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Orte.txt")
-        Restore_Orte(NeuProjektID, R_File, PRJ_Importdir)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Objekte.txt")
-        Restore_Objekte(NeuProjektID, R_File, PRJ_Importdir)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Beziehungen.txt")
-        Restore_Beziehungen(R_File)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Plotboards.txt")
-        Restore_Plotboards(NeuProjektID, R_File)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Recherchen.txt")
-        Restore_Recherchen(NeuProjektID, R_File, PRJ_Importdir)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Welt.txt")
-        Restore_Welt(NeuProjektID, R_File, PRJ_Importdir)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Karten.txt")
-        Restore_Karten(NeuProjektID, R_File, PRJ_Importdir)
-        R_File.Close()
-
-        R_File = File.OpenText(PRJ_Importdir & "\Kalender.txt")
-        Restore_Kalender(NeuProjektID, R_File)
-        R_File.Close()
+        End Try
 
         'Aufräumen
         ImportInfo = New FileInfo(BackupRootPath)
