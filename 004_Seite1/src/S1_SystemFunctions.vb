@@ -119,9 +119,9 @@ Module S1_SystemFunctions
                     End With
 
                 ' Form_Handlungsstrang has priority for Alt+H. Form_Hilfe is brought forward only
-                ' when the former is Nothing.
+                ' when the former is not shown.
                 Case 72     ' H
-                    If IsNothing(My.Forms.Form_Handlungsstrang) = False Then
+                    If IsNothing(Application.OpenForms("Form_Handlungsstrang")) = False AndAlso Application.OpenForms("Form_Handlungsstrang").Visible Then
                         With My.Forms.Form_Handlungsstrang
                             If .WindowState = FormWindowState.Minimized Then
                                 .WindowState = FormWindowState.Normal
