@@ -177,9 +177,9 @@ Module S1_Wortprüfungen
             ' a delimiter follows it inside the scanned range.
             Do While pos < Len(.Text) - 2                                                                                           'Alle Zeichen ausser dem letzten
                 zeichen = .Text(pos)                                                                                                'Einlesen eines Zeichens
-                ' Only these six characters end a word. Quotes, colons, dashes and tabs become
-                ' part of the word.
-                If zeichen = " " Or zeichen = "." Or zeichen = "," Or zeichen = ";" Or zeichen = "!" Or zeichen = "?" Then          'Endezeichen eines Wortes erkannt (Leerzeichen oder Satzzeichen)
+                ' Only these six characters and a paragraph break end a word. Quotes, colons, dashes
+                ' and tabs become part of the word.
+                If zeichen = " " Or zeichen = "." Or zeichen = "," Or zeichen = ";" Or zeichen = "!" Or zeichen = "?" Or (zeichen = vbCr And wordStart >= 0) Then          'Endezeichen eines Wortes erkannt (Leerzeichen oder Satzzeichen)
                     If wordStart >= 0 Then                                                                                          'Es gibt ein Wort, das in der letzten Runde im Zeichenspeicher eingelesen wurde
                         If wordStart = 0 Then                                                                                       'Nur, wenn es sich bei dem Wort um das erste Wort handelt
                             ' Gives the same result as Mid(.Text, 1, wordLen). Mid is 1-based,
@@ -210,6 +210,7 @@ Module S1_Wortprüfungen
                         End If
                         wordStart = -1                                                                                                          'wordStart zurücksetzen
                         wordLen = 0                                                                                                             'wordLen zurücksetzen
+                        If zeichen = vbCr Then pos -= 1                                                                                         'Absatzwechsel erneut einlesen
                     End If
                 ElseIf zeichen = vbCr Then                                                                                          'Enter
                     ' Expects exactly one LF after every CR and skips it together with the CR.
@@ -342,7 +343,7 @@ Module S1_Wortprüfungen
 
             Do While pos < Len(.Text) - 2                                                                                                   'Alle Zeichen ausser dem letzten
                 zeichen = .Text(pos)                                                                                                        'Einlesen eines Zeichens
-                If zeichen = " " Or zeichen = "." Or zeichen = "," Or zeichen = ";" Or zeichen = "!" Or zeichen = "?" Then                  'Endezeichen eines Wortes erkannt (Leerzeichen oder Satzzeichen)
+                If zeichen = " " Or zeichen = "." Or zeichen = "," Or zeichen = ";" Or zeichen = "!" Or zeichen = "?" Or (zeichen = vbCr And wordStart >= 0) Then                  'Endezeichen eines Wortes erkannt (Leerzeichen oder Satzzeichen)
                     If wordStart >= 0 Then                                                                                                  'Es gibt ein Wort, das in der letzten Runde im Zeichenspeicher eingelesen wurde
                         If wordStart = 0 Then                                                                                               'Nur, wenn es sich bei dem Wort um das erste Wort handelt
                             Wort1 = Left(.Text, wordLen)                                                                                    'Wort1 - Suchbegriff - vom Anfang des Textes bis zum Ende der aktuellen Position extrahieren
@@ -370,6 +371,7 @@ Module S1_Wortprüfungen
 
                         wordStart = -1                                                                                                          'wordStart zurücksetzen
                         wordLen = 0                                                                                                             'wordLen zurücksetzen
+                        If zeichen = vbCr Then pos -= 1                                                                                         'Absatzwechsel erneut einlesen
                     End If
                 ElseIf zeichen = vbCr Then                                                                                          'Enter
                     pos += 1                                                                                                            'Index um eins erhöhen, um vbLf abzuholen
