@@ -65,6 +65,7 @@ Module S1_Zeitstrahl
                 .ShowDialog()
                 ' *** falls Kalender erfasst wurde die Parameter aktualisieren und Form starten ***
                 If .t_CAL_ID.Text = "0" Then
+                    Call CloseDBCon()
                     Exit Sub
                 Else
                     KalStart = .dt_Beginn.Value
@@ -106,7 +107,7 @@ Module S1_Zeitstrahl
 
             ' *** feststellen, ob in diesem Jahr ein Ereignis gespeichert ist ***
             SQL = "Select * from T05_Ereignis where (T05_ProjektRef = " & CLng(Val(Form_Schreibtisch.t_PRJ_ID.Text)).ToString & ") and " &
-                        "(T05_KalenderRef = " & CLng(Val(Form_Schreibtisch.t_CAL_ID.Text)).ToString & ") and ((YEAR (T05_DatumVon) = " & Knt.ToString & ") or " &
+                        "(T05_KalenderRef = " & CAL_ID.ToString & ") and ((YEAR (T05_DatumVon) = " & Knt.ToString & ") or " &
                         "(YEAR (T05_DatumBis) = " & Knt.ToString & ")) and (T05_PersonRef = 0) and (T05_Filter = 0)"
             ' The count only decides the year's colour: black when an event without a person
             ' starts or ends in that year, silver otherwise. An event spanning the whole year
@@ -389,14 +390,14 @@ Module S1_Zeitstrahl
                 With DistancePanel
                     .Name = "Distance_" & Tagesdatum.ToShortDateString
                     .Left = 0
-                    .Top = p_Top
+                    .Top = p_Monatstop
                     .Width = Form_Zeitstrahl.lbl_Datum.Width
                     .Height = 3
                     .AutoSize = False
                     .BackColor = Color.White
                     .Tag = Tagesdatum
                     .Visible = True
-                    TagesPanel.Controls.Add(DistancePanel)
+                    MonatsPanel.Controls.Add(DistancePanel)
                 End With
                 ' *** akt. Top für den Folgetag merken ***
                 p_Top += DistancePanel.Height
@@ -565,10 +566,8 @@ Module S1_Zeitstrahl
 
                 ' *** welches Ereignis anzeigen, oh über Tage ? ***
                 If Tagesdatum.Year >= Datum_Von.Year And Tagesdatum.Year <= Datum_Bis.Year Then
-                    If Tagesdatum.Month >= Datum_Von.Month Then
-                        If Tagesdatum.Month <= Datum_Bis.Month Then
-                            If Tagesdatum.Day >= Datum_Von.Day Then
-                                If Tagesdatum.Day <= Datum_Bis.Day Then
+                    If Tagesdatum.Date >= Datum_Von.Date Then
+                        If Tagesdatum.Date <= Datum_Bis.Date Then
 
                                     ' An event is drawn only in its start year. Multi-day events
                                     ' (Dauer 3) are also drawn in their end year.
@@ -586,7 +585,7 @@ Module S1_Zeitstrahl
                                                 Case 2 ' ganztägig
                                                     AnzahlEreignisse = EreignisAnzeigen(Datum_Von, ER_ID, ereignistext, True, 12, TagPanel, EreignisanzeigeY)
                                                 Case 3 ' mehrtägig
-                                                    AnzahlEreignisse = EreignisAnzeigen(Datum_Von, ER_ID, ereignistext, True, 13, TagPanel, EreignisanzeigeY)
+                                                    AnzahlEreignisse = EreignisAnzeigen(Datum_Von, ER_ID, ereignistext, False, 13, TagPanel, EreignisanzeigeY)
                                             End Select
                                         Else
                                             ' *** normalen Ereignistatus und übergreifende Ereignisse panelweise anzeigen ***
@@ -608,8 +607,6 @@ Module S1_Zeitstrahl
                                     ' Adds 0 when nothing was drawn, so records that do not fall
                                     ' on this day leave the position unchanged.
                                     EreignisanzeigeY += AnzahlEreignisse
-                                End If
-                            End If
                         End If
                     End If
                 End If
@@ -631,8 +628,8 @@ Module S1_Zeitstrahl
                 Datumloopbis = RSLoop.Fields("T06_DatumBis").Value
                 Dauer = RSLoop.Fields("T05_Dauer").Value
                 ereignistext = RSLoop.Fields("T05_Beschreibung").Value.ToString
-                If (Tagesdatum.Month >= Datumloop.Month) And (Tagesdatum.Day >= Datumloop.Day) Then
-                    If ((Tagesdatum.Month <= Datumloopbis.Month) And (Tagesdatum.Day <= Datumloopbis.Day)) Then
+                If Tagesdatum.Date >= Datumloop.Date Then
+                    If Tagesdatum.Date <= Datumloopbis.Date Then
                         ' The same year rule as for events applies: the repetition's start year,
                         ' and for Dauer 3 also its end year.
                         If (Datumloop.Year = Tagesdatum.Year) Or ((Dauer = 3) And (Datumloopbis.Year = Tagesdatum.Year)) Then ' *** 30. 5. 2018 ***
@@ -646,6 +643,7 @@ Module S1_Zeitstrahl
                                     Datum_Bis = RSLoop.Fields("T05_DatumBis").Value      ' Ende
                                     Dauer = RSLoop.Fields("T05_Dauer").Value
                                     i_StartZeit = Datum_Von.ToShortTimeString & "-" & Datum_Bis.ToShortTimeString & "  "
+                                    ereignistext = i_StartZeit & vbNewLine & ereignistext
                                     AnzahlEreignisse = EreignisAnzeigen(Datumloop, ER_ID, ereignistext, True, 11, TagPanel, EreignisanzeigeY)
                                 Case 2 ' ganztägig
                                     AnzahlEreignisse = EreignisAnzeigen(Datumloop, ER_ID, ereignistext, True, 12, TagPanel, EreignisanzeigeY)
@@ -1039,7 +1037,7 @@ Module S1_Zeitstrahl
                                 i_PosLeft = Form_Zeitstrahl.lbl_Kapitel.Left + 2
                             End If
                             ' *** Panelhöhe kopieren ***
-                            ev_tx_height = Max(ev_tx_height, ev_lbl_top_KapNr - YOfs_Ereignis)
+                            ev_tx_height = Max(ev_tx_height, .Top + .Height - YOfs_Ereignis)
                         End With
                         AddHandler btn_KapitelNr.MouseMove, AddressOf Form_Zeitstrahl.Kapitel_MouseMove
                         AddHandler btn_KapitelNr.MouseLeave, AddressOf Form_Zeitstrahl.Kapitel_MouseLeave
