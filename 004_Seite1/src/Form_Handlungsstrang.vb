@@ -357,6 +357,7 @@ Public Class Form_Handlungsstrang
         If CByte(lbl_Datum.Tag) = 1 Then ' alle Monate Öffnen
             pan_Scrollpanel.Visible = False  'Verhindert Fehlberechnung des start Online screens (Anker)
             For Each ct_DBCont As Control In pan_Scrollpanel.Controls
+                ScrollLabelShift = 0
                 ' Direct children of pan_Scrollpanel whose names start with "Monat" are cast to
                 ' Panel. Inside them, the first child with that prefix is taken as the month
                 ' label.
@@ -398,6 +399,7 @@ Public Class Form_Handlungsstrang
             pan_Scrollpanel.Visible = False  'Verhindert Fehlberechnung des start Online screens (Anker. Positioning Bugfix)
 
             For Each ct_DBCont As Control In pan_Scrollpanel.Controls
+                ScrollLabelShift = 0
                 If Strings.Left(ct_DBCont.Name, 5) = "Monat" Then 'Bei Monats Panels wird der Monat geöffnet.
                     ActMonthPanel = CType(ct_DBCont, Panel)
                     If CInt(ActMonthPanel.Tag) >= 0 Then 'nur bei dynamischen Monaten, lbl_Datum bleibt zu
