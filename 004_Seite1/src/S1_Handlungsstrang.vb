@@ -608,7 +608,7 @@ Module S1_Handlungsstrang
                                 Case 2 ' ganztägig
                                     EreignisZeile = EreignisAnzeigen(EreignisDatum_Von, lngER_TBL_ID, EreignisBeschreibung, True, 12, TagPanel, AnzPixelGesamt_Ereignis)
                                 Case 3 ' mehrtägig / Ereignis über Zeitspanne
-                                    EreignisZeile = EreignisAnzeigen(EreignisDatum_Von, lngER_TBL_ID, EreignisBeschreibung, True, 13, TagPanel, AnzPixelGesamt_Ereignis)
+                                    EreignisZeile = EreignisAnzeigen(EreignisDatum_Von, lngER_TBL_ID, EreignisBeschreibung, False, 13, TagPanel, AnzPixelGesamt_Ereignis)
                             End Select
                         Else
                             Select Case EreignisDauer
@@ -618,7 +618,7 @@ Module S1_Handlungsstrang
                                 Case 2 ' ganztägig
                                     EreignisZeile = EreignisAnzeigen(EreignisDatum_Von, lngER_TBL_ID, EreignisBeschreibung, True, 2, TagPanel, AnzPixelGesamt_Ereignis)
                                 Case 3 ' mehrtägig / Ereignis über Zeitspanne
-                                    EreignisZeile = EreignisAnzeigen(EreignisDatum_Von, lngER_TBL_ID, EreignisBeschreibung, True, 3, TagPanel, AnzPixelGesamt_Ereignis)
+                                    EreignisZeile = EreignisAnzeigen(EreignisDatum_Von, lngER_TBL_ID, EreignisBeschreibung, False, 3, TagPanel, AnzPixelGesamt_Ereignis)
                             End Select
                         End If
 
@@ -659,7 +659,7 @@ Module S1_Handlungsstrang
                             Case 2 ' ganztägig
                                 EreignisZeile = EreignisAnzeigen(StartDatum, lngER_TBL_ID, EreignisBeschreibung, True, 12, TagPanel, AnzPixelGesamt_Ereignis)
                             Case 3 ' mehrtägig / Ereignis über Zeitspanne
-                                EreignisZeile = EreignisAnzeigen(StartDatum, lngER_TBL_ID, EreignisBeschreibung, True, 13, TagPanel, AnzPixelGesamt_Ereignis)
+                                EreignisZeile = EreignisAnzeigen(StartDatum, lngER_TBL_ID, EreignisBeschreibung, False, 13, TagPanel, AnzPixelGesamt_Ereignis)
                         End Select
                         AnzPixelGesamt_Ereignis += EreignisZeile
                     End If
@@ -960,7 +960,7 @@ Module S1_Handlungsstrang
                                     YOfs_Kapitel += (.Height + 2)
                                     KapitelOfs = Form_Handlungsstrang.lbl_Kapitel.Left + 2
                                 End If
-                                Anzahl_Pixel = System.Math.Max(Anzahl_Pixel, YOfs_Kapitel - YOfs_Ereignis)
+                                Anzahl_Pixel = System.Math.Max(Anzahl_Pixel, .Top + .Height - YOfs_Ereignis)
                             End With
                             AddHandler Label.MouseMove, AddressOf Form_Handlungsstrang.Kapitel_MouseMove
                             AddHandler Label.MouseLeave, AddressOf Form_Handlungsstrang.Kapitel_MouseLeave
