@@ -256,6 +256,9 @@ Module S1_Zeitstrahl
 
         ' *** Panel-Tabelle rücksetzen ***
         Form_Zeitstrahl.pan_Scrollpanel.Visible = False
+        For i As Integer = Form_Zeitstrahl.pan_Scrollpanel.Controls.Count - 1 To 0 Step -1
+            Form_Zeitstrahl.pan_Scrollpanel.Controls(i).Dispose()
+        Next
         Form_Zeitstrahl.pan_Scrollpanel.Controls.Clear()
 
         ' *** Kalenderbeginn in [Jahr], [Monat]-Format umrechnen ***
