@@ -603,9 +603,9 @@ Module S1_Orte
                 ' Alle Bilder kopieren
                 If ACC_ExecSelect("Select * from T41_Album where (T41_TX_Typ = " & en_TX_Typ.Ort & ") and (T41_TX_Ref = " & OldID & ") and (T41_Filter = 0)", AlbumRst) > 0 Then
                     While Not AlbumRst.EOF
-                        TF.WriteLine("## BILD")
                         PicFile = New System.IO.FileInfo(AlbumPath & AlbumRst.Fields("T41_Filename").Value.ToString)
                         If PicFile.Exists Then
+                            TF.WriteLine("## BILD")
                             TF.WriteLine("T41_Bezeichnung=" & AlbumRst.Fields("T41_Bezeichnung").Value.ToString)
                             TF.WriteLine("T41_Filename=" & AlbumRst.Fields("T41_Filename").Value.ToString)
                             TF.WriteLine("T41_Weblink=" & AlbumRst.Fields("T41_Weblink").Value.ToString)
