@@ -370,6 +370,7 @@ Module S1_Orte
                     ChangeNamesAllover(Form_Schreibtisch.t_PRJ_ID.Text, .t_AlteBezeichnung.Text, .t_Bezeichnung.Text, "Die Bezeichnung des Ortes")
                 End If
             End If
+            .t_AlteBezeichnung.Text = .t_Bezeichnung.Text
 
         End With
 
