@@ -197,7 +197,7 @@ Module S1_Notizen
                     End Select
                 End If
             End If
-            ' From (10,400) chapter slots run (180,400), (36,450), (206,450), (206,500), (206,550)
+            ' From (10,400) chapter slots run (180,400), (36,450), (206,450), (23,500), (193,500)
             ' and so on. Y only grows from 400, so the case 400 branch is never reached from the
             ' starting value.
             If Typ = 2 Then
@@ -210,6 +210,8 @@ Module S1_Notizen
                             AktKapNotizPos.X = 23
                         Case 450
                             AktKapNotizPos.X = 36
+                        Case Else
+                            AktKapNotizPos.X = If((AktKapNotizPos.Y \ 50) Mod 2 = 1, 36, 23)
                     End Select
                 End If
             End If
