@@ -77,7 +77,7 @@ Partial Public Class Form_Manuskript
                     Case ChrW(1)    'STRG & A
                         ManEd.SelectAll()
                     Case ChrW(3)    'STRG & C
-                        My.Computer.Clipboard.SetText(ManEd.Selection.Text)
+                        If Len(ManEd.Selection.Text) > 0 Then My.Computer.Clipboard.SetText(ManEd.Selection.Text)
                     Case ChrW(6), ChrW(8)   'STRG & F
                         ' ChrW(8) entspricht STRG & H 
                         tsbtn_Suchen.PerformClick()   ' Suchbutton im Werkzeugstreifen Simulieren
