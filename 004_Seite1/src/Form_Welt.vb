@@ -129,10 +129,9 @@ Public Class Form_Welt
     End Sub
 
     Private Sub btn_Save_Welt_Click(sender As Object, e As EventArgs) Handles btn_Save_Welt.Click
-        Save_Welt()
         ' Hide does not raise FormClosing, so no prompt appears and the zoom step is not written
         ' on this path.
-        Me.Hide()
+        If Save_Welt() Then Me.Hide()
     End Sub
 
     Private Sub txc_Welttext_HypertextLinkClicked(sender As Object, e As NorvoZo.HypertextLinkEventArgs) Handles txc_Welttext.HypertextLinkClicked
@@ -201,7 +200,7 @@ Public Class Form_Welt
                     Case 1
                         txc_Welttext.SelectAll()
                     Case 3
-                        My.Computer.Clipboard.SetText(txc_Welttext.Selection.Text)
+                        If Not String.IsNullOrEmpty(txc_Welttext.Selection.Text) Then My.Computer.Clipboard.SetText(txc_Welttext.Selection.Text)
                     Case 22
                         If Clipboard.ContainsText = True Then
                             Call CheckAndHandleHyperlinks_Welt(txc_Welttext, False)
@@ -229,6 +228,7 @@ Public Class Form_Welt
 
             ' --- Reload Weltthemenliste  ------------------------------------------
             Call Load_WeltListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Welt)
+            btn_Save_Welt.Tag = 0
             Me.Close()
         End If
     End Sub

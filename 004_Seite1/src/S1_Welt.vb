@@ -239,10 +239,14 @@ Module S1_Welt
 					TabIndex = TabIndex + 1
 				End With
 			Loop
+            rs_T37.Close()
 
             Form_Welt.btn_Delete_Welt.Visible = True
             Form_Welt.btn_Delete_Welt.Enabled = True
 
+        Else
+            Dyn_Welt = Nothing
+            Form_Welt.pan_Buttons.Controls.Clear()
         End If
 
         Call CloseDBCon()
@@ -267,12 +271,15 @@ Module S1_Welt
         Dim WE_ID As Long = 0
         Dim SavSetting As New SaveSettings
         Dim s_Path As String = ""
+        Dim SaveOK As Boolean = True
 		Call DB_OpenForWriting(False)
 		With Form_Welt
-			' The text is converted to Integer; 0 means the form holds a world not yet saved.
+			' The text is converted to Integer; 0 means the form holds a world without array slot,
+			' new while t_WE_ID is "0".
 			Idx = .t_ArrIdx.Text
 			If Idx = 0 Then
-                WE_ID = CreateWeltRec(Form_Schreibtisch.t_PRJ_ID.Text)
+                WE_ID = CLng(Val(.t_WE_ID.Text))
+                If WE_ID = 0 Then WE_ID = CreateWeltRec(Form_Schreibtisch.t_PRJ_ID.Text)
 			Else
                 WE_ID = Dyn_Welt(Idx).ID
             End If
@@ -291,11 +298,13 @@ Module S1_Welt
                     Form_Welt.txc_Welttext.Save(s_Path, StreamType.RichTextFormat, SavSetting)
                 Catch
                     MsgBox( Err.Description, vbOKOnly, "Fehler beim Speichern des Welttextes")
+                    s_Path = rs.Fields("T37_Welt").Value.ToString
+                    SaveOK = False
                 End Try
 
 
                 rs.Fields("T37_Bezeichnung").Value =  .t_Bezeichnung.Text
-                ' The path is written even when saving the file raised an error.
+                ' If saving the file raised an error, the record keeps the path it already had.
                 rs.Fields("T37_Welt").Value = s_Path
                 rs.Update()
                 rs.Close()
@@ -305,6 +314,8 @@ Module S1_Welt
             If Idx = 0 Then
                 .t_WE_ID.Text = WE_ID.ToString
             Else
+                Dyn_Welt(Idx).Bezeichnung = .t_Bezeichnung.Text
+                Dyn_Welt(Idx).Welt = s_Path
                 Dyn_Welt(.t_ArrIdx.Text ).HasChanged = False
             End If
             .btn_Save_Welt.Tag = 0
@@ -315,7 +326,7 @@ Module S1_Welt
         ' Reloads the project's list so a new or renamed world appears in its sorted place.
         Call Load_WeltListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Welt)
 
-        Return True
+        Return SaveOK
 
     End Function
 
@@ -328,7 +339,7 @@ Module S1_Welt
 
 		' Text starting with "http" is taken as just pasted: the same number of characters before
 		' the cursor is replaced by a line break, and the link goes into a text frame.
-		sTmpText = Clipboard.GetData(DataFormats.Text).ToString
+		sTmpText = If(Clipboard.GetData(DataFormats.Text), "").ToString
 		If Left(sTmpText, 4) = "http" Then
 
 			TE.Selection.Start = IP.TextPosition - Len(sTmpText)
@@ -343,7 +354,7 @@ Module S1_Welt
 			Dim textFrame = New TextFrame(size)
 
 			' add new text frame at the current cursor position
-			TE.TextFrames.Add(textFrame, IP.TextPosition)
+			TE.TextFrames.Add(textFrame, TE.InputPosition.TextPosition)
 
 			' apply hyperlinks to text frame
 			textFrame.HypertextLinks.Add(hyperlink)
@@ -421,9 +432,16 @@ Module S1_Welt
 
                 rs_T37_Dest.Fields("T37_ProjektRef").Value = NewPRJ_ID
                 rs_T37_Dest.Fields("T37_Bezeichnung").Value = rs_T37_Source.Fields("T37_Bezeichnung").Value
-                ' The path is copied as is, so both worlds point to the same RTF file until one is
-                ' saved, because Save_Welt then writes to a file named after its own ID.
-                rs_T37_Dest.Fields("T37_Welt").Value = rs_T37_Source.Fields("T37_Welt").Value
+                ' The copy gets its own copy of the original's RTF file, named after the copy's own
+                ' ID as Save_Welt names it.
+                Dim OldRTF As String = rs_T37_Source.Fields("T37_Welt").Value.ToString
+                Dim NewRTF As String = WeltPath & "T37_ID-" & New_ID.ToString("0000") & ".rtf"
+                If OldRTF > "" AndAlso File.Exists(OldRTF) Then
+                    File.Copy(OldRTF, NewRTF, True)
+                    rs_T37_Dest.Fields("T37_Welt").Value = NewRTF
+                Else
+                    rs_T37_Dest.Fields("T37_Welt").Value = rs_T37_Source.Fields("T37_Welt").Value
+                End If
 
                 rs_T37_Dest.Fields("T37_Filter").Value = 0
                 rs_T37_Dest.Fields("T37_ChangedBy").Value = LoginUserId
@@ -439,7 +457,7 @@ Module S1_Welt
                         If fInfo.Exists Then
                             ' The record starts with the name "NEU" and gets the real file name
                             ' once the copy exists.
-                            New_PDFLink_ID = CreatePDFLinkRec(NewPRJ_ID, 0, New_ID, "NEU", "")
+                            New_PDFLink_ID = CreatePDFLinkRec(NewPRJ_ID, 0, New_ID, "NEU", rs_T36.Fields("T36_Bezeichnung").Value.ToString)
                             strSource = rs_T36.Fields("T36_Filename").Value.ToString
                             ' Assumes a four-character extension: "plan.pdf" with link ID 12
                             ' becomes "plan_12.pdf".
@@ -486,6 +504,8 @@ Module S1_Welt
             Else
                 ' Worlds already copied in earlier passes stay in the new project.
                 MsgBox("Welt-Daten mit ID " & New_ID.ToString & " nicht gefunden!", vbExclamation, " # DATENBANK-FEHLER # ")
+                rs_T37_Source.Close()
+                Call CloseDBCon()
                 Copy_Welt = False
                 Exit Function
 			End If
@@ -538,9 +558,10 @@ Module S1_Welt
                     Else
                         sTmpFile = ""
                     End If
-                    ' A missing RTF file still writes the key, with an empty value.
-                    TF.WriteLine("T37_Welt=" & sTmpFile)
                 End If
+                ' The key is always written; without a stored path or with a missing RTF file its
+                ' value is empty.
+                TF.WriteLine("T37_Welt=" & sTmpFile)
 
                 TF.WriteLine("## Welt ENDE")
 
@@ -570,10 +591,10 @@ Module S1_Welt
                 If ACC_ExecSelect("Select * from T41_Album where (T41_TX_Typ = 40) and (T41_TX_Ref = " & WE_ID.ToString & ") and (T41_Filter = 0)", rs_AL) > 0 Then
 
                     Do While rs_AL.EOF = False
-                        TF.WriteLine("## BILD")
 
                         fInfo = New FileInfo(AlbumPath & rs_AL.Fields("T41_Filename").Value.ToString)
                         If fInfo.Exists Then
+                            TF.WriteLine("## BILD")
                             TF.WriteLine("T41_Bezeichnung=" & rs_AL.Fields("T41_Bezeichnung").Value.ToString)
                             TF.WriteLine("T41_Filename=" & rs_AL.Fields("T41_Filename").Value.ToString)
                             TF.WriteLine("T41_Weblink=" & rs_AL.Fields("T41_Weblink").Value.ToString)
