@@ -395,6 +395,7 @@ Public Class Form_Objekte
             Msg = Delete_Objekt(CLng(Form_Schreibtisch.t_PRJ_ID.Text), CLng(t_OB_ID.Text))
             Call Load_ObjekteListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Objekte)
             Call Find_Datenbankobjekte()
+            btn_Save_Objekt.Tag = 0
             Me.Close()
             If AdminMode = True Then
                 MsgBox(Msg)

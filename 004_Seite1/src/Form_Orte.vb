@@ -531,6 +531,7 @@ Public Class Form_Orte
             ' list.
             Load_OrteListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Orte)
             Find_Datenbankobjekte()
+            btn_Save_Ort.Tag = 0
             Call Me.Close()
 
             ' The message from Delete_Ort is shown only in admin mode.

@@ -443,6 +443,7 @@ Public Class Form_Charaktere
             ' the deleted character. The result text is shown only in admin mode.
             Load_CharaktereListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Charaktere)
             Find_Datenbankobjekte()
+            btn_Save_Charakter.Tag = 0
             Me.Close()
             If AdminMode Then
                 MsgBox(ReturnValue)
