@@ -477,6 +477,8 @@ Module S1_Beziehungen
                         MsgBox("Beziehung mit ID " & ID_new.ToString & " nicht gefunden!",
                                MsgBoxStyle.Exclamation,
                                " # DATENBANK-FEHLER # ")
+                        DBRS0.Close()
+                        CloseDBCon()
                         Return False
                     End If
                 End If

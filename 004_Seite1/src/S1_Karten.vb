@@ -1147,6 +1147,8 @@ Module S1_Karten
                 rel.Close()
             Else        'Satz nicht in Karten-Tabelle gefunden
                 MsgBox("Karte mit ID " & i.ToString & " nicht gefunden!", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
+                res.Close()
+                CloseDBCon()
                 Return False
             End If
             res.MoveNext()
