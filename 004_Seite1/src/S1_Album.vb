@@ -35,7 +35,6 @@ Module S1_Album
 
     Public Sub LoadPicture(ByRef PicControl As PictureBox, T41_ID As Long)
         Dim Filename As String = ""
-        Dim fs As System.IO.FileStream
         Dim thmbUrl As System.Drawing.Image
 
         DB_OpenForReading(False, False)
@@ -55,9 +54,11 @@ Module S1_Album
             Filename = AlbumPath & GetDBTableValue("T41_Album", T41_ID, "T41_Filename").ToString
         End If
 
-        fs = New System.IO.FileStream(Filename, IO.FileMode.Open)
-        thmbUrl = System.Drawing.Image.FromStream(fs)
-        fs.Close()
+        Using fs As New System.IO.FileStream(Filename, IO.FileMode.Open)
+            Using SrcImg As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                thmbUrl = New System.Drawing.Bitmap(SrcImg)
+            End Using
+        End Using
 
         PicControl.Image = thmbUrl
         ' Stores the record ID for later delete and reload.

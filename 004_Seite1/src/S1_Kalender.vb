@@ -1136,9 +1136,11 @@ Module S1_Kalender
 
         Try
             Dim img As System.Drawing.Image
-            Dim stream As System.IO.FileStream = New IO.FileStream(PngPath, IO.FileMode.Open)
-            img = System.Drawing.Image.FromStream(stream)
-            stream.Close()
+            Using stream As System.IO.FileStream = New IO.FileStream(PngPath, IO.FileMode.Open)
+                Using SrcImg As System.Drawing.Image = System.Drawing.Image.FromStream(stream)
+                    img = New System.Drawing.Bitmap(SrcImg)
+                End Using
+            End Using
             PBox.Image = img
 
         Catch ex As Exception
