@@ -74,6 +74,13 @@ Public Module ExportJobs
         Act("Form_Manuskript", Sub()
                                    Say("TEXT1 " & Editor(0, False).Text.Replace(vbCr, "").Replace(vbLf, "|"))
                                    Say("TITLE " & CType(Editor(0, False), NorvoZo.TextControl).Sections(1).HeadersAndFooters.GetItem(NorvoZo.HeaderFooterType.Header).Selection.ParagraphFormat.Alignment.ToString)
+                                   ' A straight quote typed inside a quotation, where only a closing « follows the caret.
+                                   Dim te As NorvoZo.TextControl = CObj(Frm("Form_Manuskript")).ManEd
+                                   te.Selection.Start = 0
+                                   te.Selection.Text = "»Hallo Welt« "
+                                   te.Selection.Start = 7
+                                   Raise(te, "OnKeyPress", New KeyPressEventArgs(""""c))
+                                   Say("QUOTE " & te.Text.Substring(0, 13))
                                End Sub)
     End Sub
 
@@ -250,7 +257,7 @@ Public Class ExportTests
     End Function
 
     ' Margins, mirroring, title alignment and chevrons are saved and applied to the open chapters
-    ' (straight quotes become » «); the monthly goal follows the weekly one (7000 / 7 * 30).
+    ' (straight quotes become » «, also one typed inside a quotation); the monthly goal follows the weekly one (7000 / 7 * 30).
     <Fact>
     Public Sub ScriptManager_SavesAndAppliesToAllChapters()
         Dim seen = RunJob("Skript")
@@ -262,6 +269,7 @@ Public Class ExportTests
         Assert.Equal("2", Db("Select T01_Anfuehrungszeichen from T01_Projekt"))
         Assert.Equal("1", Db("Select T01_HL_Align from T01_Projekt"))
         Assert.Contains("SEEN TITLE Center", seen)
+        Assert.Contains("SEEN QUOTE »Hallo «Welt«", seen)
         Assert.Contains("\'bbGuten Morgen.\'ab", Db("Select T02_Text from T02_Kapitel where T02_Titel = 'Der Anfang'"))
     End Sub
 
