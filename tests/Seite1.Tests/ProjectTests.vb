@@ -241,6 +241,24 @@ Public Class ProjectTests
         Assert.Equal(Source, Contents(2))
     End Sub
 
+    ' Two versions of one chapter keep their own texts, a card its text of two lines; an object whose picture file is
+    ' gone and research notes without a text file leave the entries after them whole.
+    <Fact>
+    Public Sub ProjectBackup_KeepsVersions_CardLines_AndTheEntriesAfterAMissingFile()
+        MakeSource()
+        Sql("insert into T02_Kapitel (T02_ProjektRef, T02_KapitelNr, T02_Version, T02_Text) values (1, 1, 'A', 'Text A'), (1, 1, 'B', 'Text B');" &
+            "update T47_Plotkarte set T47_Text = 'Zeile 1' || char(13, 10) || 'Zeile 2';" &
+            "insert into T30_Objekt (T30_ProjektRef, T30_Bezeichnung) values (1, 'Seil'); insert into T41_Album (T41_TX_Typ, T41_TX_Ref, T41_Filename) values (30, 1, 'fehlt.png');" &
+            "insert into T35_Recherche (T35_ProjektRef, T35_Bezeichnung, T35_Recherchen) values (1, 'Notizen', ''), (1, 'Zoll', '')")
+
+        Run("open=Quelle;Backup_Projekt=" & Saved & ";Restore_Projekt=" & Saved & "/S1_Projektbackup_" & Today.ToString("dd.MM.yyyy") & "_Quelle.zip")
+
+        Assert.Equal("Text A|Text B", Sql("select group_concat(T02_Text, '|') from (select T02_Text from T02_Kapitel where T02_ProjektRef = 2 and T02_KapitelNr = 1 order by T02_Version)"))
+        Assert.Equal("Zeile 1" & vbCrLf & "Zeile 2", Sql("select T47_Text from T47_Plotkarte, T46_Plotspalte, T45_Plotboard where T47_SpalteRef = T46_ID and T46_BoardRef = T45_ID and T45_ProjektRef = 2"))
+        Assert.Equal("Schlüssel,Seil", Sql("select group_concat(T30_Bezeichnung) from (select T30_Bezeichnung from T30_Objekt where T30_ProjektRef = 2 order by 1)"))
+        Assert.Equal("Notizen,Schiffe,Zoll", Sql("select group_concat(T35_Bezeichnung) from (select T35_Bezeichnung from T35_Recherche where T35_ProjektRef = 2 order by 1)"))
+    End Sub
+
     <Fact>
     Public Sub CompleteBackup_RestoresTheUserData_OnlyWhereNoneIs()
         MakeSource()
