@@ -17,7 +17,7 @@ U="$DIR/root/Seite1/Seite1_Update"
 rm -rf "$DIR/root"
 mkdir -p "$U/Graphics" "$U/Userdata/Wortlisten" "$U/Userdata/Vorlagen/Unterordner" "$U/Userdata/CloudFiles" "$U/UpdatedMachines" \
          "$DIR/root/Seite1/Seite1_License"
-printf '2025.06.17-1' > "$U/Version.txt"            # one line, no line end (the Updater compares it with the installed one)
+printf '2025.06.17-1\n' > "$U/Version.txt"          # one line with its line end, as text files are written
 printf '2025.06.17-1' > "$U/Testversion.txt"
 {
   printf '{\\rtf1\\ansi\\deff0{\\fonttbl{\\f0 Tahoma;}}\\f0\\fs20\n{\\b Seite 1 - Version 2025.06.17-1}\\par\\par\n'
