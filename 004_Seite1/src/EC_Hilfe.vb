@@ -106,7 +106,8 @@ Module EC_Hilfe
         If OutText > "" Then
 
             ' The bullet and number prefixes are only added when the label starts near the left
-            ' border. Labels continuing an item after a style change or wrap stay unprefixed.
+            ' border. Labels continuing an item after a style change stay unprefixed and take no
+            ' number; a wrapped line starts at the border again.
             If IsList And SumLen < 20 Then
                 OutText = "  " + Chr(183) + "  " + OutText
             End If
@@ -114,8 +115,8 @@ Module EC_Hilfe
             If IsNumber Then
                 If SumLen < 20 Then
                     OutText = "  " + ActNumber.ToString + ".  " + OutText
+                    ActNumber += 1
                 End If
-                ActNumber += 1
             End If
 
             Dim myLabel As Label = New Label
@@ -759,6 +760,8 @@ Module EC_Hilfe
                                 Counter += 1
                                 .pb_CheckHilfe.Maximum += 1
                                 EndPos = 0
+                            Else
+                                SearchPos = 0 ' kein Komma mehr: keine weitere Grafik
                             End If
                         End If
                     Loop
