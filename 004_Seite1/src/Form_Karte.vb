@@ -95,13 +95,19 @@ Public Class Form_Karte
                 Dim MyKarte As ty_Karte = CType(tab_Karten.TabPages(tab_Karten.SelectedIndex).Tag, ty_Karte)
                 With MyKarte
                     If IsNothing(.MapLines) Then
-                        ' A plan without lines gets one empty slot 0 and the route goes into slot
-                        ' 1. This path does not reuse an empty slot.
+                        ' A plan without lines gets one empty slot 0, which the route then fills.
                         ReDim .MapLines(0)
                     End If
                     Dim LastIndex As Integer = .MapLines.GetUpperBound(0)
-                    LastIndex += 1
-                    ReDim Preserve .MapLines(LastIndex)
+                    If Not .MapLines(LastIndex).MapLineColor.IsEmpty Then
+                        LastIndex += 1
+                        ReDim Preserve .MapLines(LastIndex)
+                    End If
+                    ' Panel coordinates become map coordinates, as when the route ends from the menu.
+                    For Pos = 0 To MapLine.MapLinePoints.GetUpperBound(0)
+                        MapLine.MapLinePoints(Pos).MapLinePoint_PosX -= .MapOfsX
+                        MapLine.MapLinePoints(Pos).MapLinePoint_PosY -= .MapOfsY
+                    Next
                     .MapLines(LastIndex) = MapLine
                     tab_Karten.TabPages(tab_Karten.SelectedIndex).Tag = MyKarte
                 End With
@@ -110,6 +116,7 @@ Public Class Form_Karte
                 Me.Cursor = Cursors.Arrow
                 tsmItem_New_Wegstrecke.BackColor = Color.Gainsboro
                 tsmItem_New_Wegstrecke.Text = "Neue Wegstrecke"
+                btn_Save_Karte.Tag = 1
                 e.Handled = True
             ElseIf e.KeyChar = ChrW(8) Then  'Löschen des letzten Punktes einer Polyline
                 Dim TabI As Integer = tab_Karten.SelectedIndex
@@ -1190,6 +1197,16 @@ Public Class Form_Karte
         MyKarte = CType(tab_Karten.TabPages(tab_Karten.SelectedIndex).Tag, ty_Karte)
         If MsgBox("Möchtest Du den aktiven Plan wirklich löschen?", vbYesNo, "Sicherheitsnachfrage") = vbNo Then
             Exit Sub
+        End If
+        ' Delete_Plan loads all plans again from the database, so changes to the others are saved first
+        ' (a new plan so gets the ID that the deletion takes).
+        If CByte(btn_Save_Karte.Tag) = 1 Then
+            If MsgBox("Du hast die Daten mindestens eines Plans verändert. " &
+                      "Sollen diese Änderungen gespeichert werden ?",
+                      vbYesNo, "Sicherheitsnachfrage") = vbYes Then
+                If Not Save_Karten() Then Exit Sub
+                MyKarte = CType(tab_Karten.TabPages(tab_Karten.SelectedIndex).Tag, ty_Karte)
+            End If
         End If
         Delete_Plan(MyKarte.ID)
         ' The change flag is reset so that closing the form does not offer to save the deleted

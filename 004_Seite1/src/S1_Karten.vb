@@ -337,7 +337,8 @@ Module S1_Karten
         MM.MMPosX = MMLeft
         MM.MMPosY = MMTop
 
-        If IsNothing(Karte.MapMarkers) Then
+        ' Deleting the only marker leaves an empty array, which gets its slot 0 again.
+        If IsNothing(Karte.MapMarkers) OrElse Karte.MapMarkers.Length = 0 Then
             ReDim Karte.MapMarkers(0)
         End If
 
@@ -942,7 +943,7 @@ Module S1_Karten
                             If Not IsNothing(Label) Then
                                 'neuen Record erzeugen und ID zuweisen
                                 If MM.MapMarker_ID = 0 Then
-                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left, MM.MapMarkerPanel.Top, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb, If(IsNothing(MM.MapMarkerPanel.BackgroundImage), "", MM.MapMarkerPanel.BackgroundImage.Tag.ToString))
+                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left - Karte.MapOfsX, MM.MapMarkerPanel.Top - Karte.MapOfsY, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb, If(IsNothing(MM.MapMarkerPanel.BackgroundImage), "", MM.MapMarkerPanel.BackgroundImage.Tag.ToString))
                                     Karte.MapMarkers(mli) = MM
                                 End If
                             End If
@@ -997,7 +998,7 @@ Module S1_Karten
                                 Label = MM.MapMarkerPanel.Controls("Textlabel")
 
                                 If MM.MapMarker_ID = 0 Then     'nur neu Anzulegende eintragen
-                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left, MM.MapMarkerPanel.Top, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb, If(IsNothing(MM.MapMarkerPanel.BackgroundImage), "", MM.MapMarkerPanel.BackgroundImage.Tag.ToString))
+                                    MM.MapMarker_ID = Create_MapMarkerRec(ID, MM.MapMarkerPanel.Left - Karte.MapOfsX, MM.MapMarkerPanel.Top - Karte.MapOfsY, Label.Text, MM.MapMarkerPanel.ForeColor.ToArgb, MM.MapMarkerPanel.BackColor.ToArgb, CByte(Label.Tag), Farbe.ToArgb, If(IsNothing(MM.MapMarkerPanel.BackgroundImage), "", MM.MapMarkerPanel.BackgroundImage.Tag.ToString))
                                     Karte.MapMarkers(mli) = MM
                                 End If
 
