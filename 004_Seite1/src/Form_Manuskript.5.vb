@@ -422,6 +422,8 @@ Partial Public Class Form_Manuskript
                         MsgBox("Speichern des Kapiteltextes ist fehlgeschlagen!", _
                                 MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, _
                                 " # DATENBANK-FEHLER # ")
+                        ' The tab stays open, so the unsaved text is not lost.
+                        Exit Sub
                     Else
                         MsgBox("Kapiteltext wurde gespeichert", MsgBoxStyle.OkOnly, " + INFORMATION + ")
                     End If
