@@ -76,11 +76,9 @@ Public Class Form_Problem
                 WK_Message = "Fehlerbeschreibung:%0D"
                 WK_Mailto = "support@contact.example"
 
-            Case 1
+            Case 1, 2
                 WK_Message = "Anregung/Wunsch:%0D"
                 WK_Mailto = "feedback@contact.example"
-
-            Case 2
 
         End Select
 
