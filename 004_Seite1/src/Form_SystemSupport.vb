@@ -79,7 +79,7 @@ Public Class Form_SystemSupport
                             Case DataTypeEnum.adDate
                                 TextBoxArray(ColumnCounter - 1).Text = CDate("01.01.2019").ToShortDateString
                             Case DataTypeEnum.adBoolean
-                                TextBoxArray(ColumnCounter - 1).Text = "Falsch"
+                                TextBoxArray(ColumnCounter - 1).Text = "False"
                             Case DataTypeEnum.adVarWChar
                                 TextBoxArray(ColumnCounter - 1).Text = ""
                             Case DataTypeEnum.adLongVarWChar
@@ -130,50 +130,57 @@ Public Class Form_SystemSupport
         rs_DB = New Recordset
         If ACC_ExecSelect("Select * from " & sTabellenname & " where " & TableColumn & " = " & GeleseneID, rs_DB) = 1 Then
             ColumnCounter = 0
-            ' Starting at 1 leaves the key column untouched; field i is written from
-            ' TextBoxArray(i - 1).
-            For i As Integer = 1 To rs_DB.Fields.Count - 1
-                If ColumnCounter <= 50 Then
-                    Select Case rs_DB.Fields.Item(i).Type
-                        Case ADODB.DataTypeEnum.adUnsignedTinyInt
-                            ' CType throws on text that cannot be converted, such as letters in a
-                            ' numeric field.
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Byte)
-                        Case DataTypeEnum.adSmallInt
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Integer)
-                        Case DataTypeEnum.adBigInt
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Long)
-                        Case DataTypeEnum.adSingle
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Single)
-                        Case DataTypeEnum.adDouble
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Double)
-                        Case DataTypeEnum.adDBDate
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Date)
-                        Case DataTypeEnum.adBoolean
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Boolean)
-                        Case DataTypeEnum.adInteger
-                            rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Integer)
-                        Case DataTypeEnum.adVarWChar
-                            rs_DB.Fields.Item(i).Value = TextBoxArray(ColumnCounter).Text
-                        Case DataTypeEnum.adVarChar
-                            rs_DB.Fields.Item(i).Value = TextBoxArray(ColumnCounter).Text
-                        Case DataTypeEnum.adLongVarWChar
-                            rs_DB.Fields.Item(i).Value = TextBoxArray(ColumnCounter).Text
-                        Case Else
-                            ' The field keeps its stored value; the loop goes on with the next
-                            ' field.
-                            Microsoft.VisualBasic.MsgBox("Unbekannter Datentyp " & rs_DB.Fields.Item(i).Type)
-                    End Select
-                    ColumnCounter += 1
-                Else
-                    Microsoft.VisualBasic.MsgBox("Mehr als " & 50 & " Felder im Datensatz !", MsgBoxStyle.Exclamation, " ! ! WARNUNG ! !")
-                    CloseDBCon()
-                    ' Leaving here skips Update, so nothing of this record is written.
-                    Exit Sub
-                End If
-            Next
-            ' All field values are written in one Update after the loop.
-            rs_DB.Update()
+            Try
+                ' Starting at 1 leaves the key column untouched; field i is written from
+                ' TextBoxArray(i - 1).
+                For i As Integer = 1 To rs_DB.Fields.Count - 1
+                    If ColumnCounter <= 50 Then
+                        Select Case rs_DB.Fields.Item(i).Type
+                            Case ADODB.DataTypeEnum.adUnsignedTinyInt
+                                ' CType throws on text that cannot be converted, such as letters in a
+                                ' numeric field.
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Byte)
+                            Case DataTypeEnum.adSmallInt
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Integer)
+                            Case DataTypeEnum.adBigInt
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Long)
+                            Case DataTypeEnum.adSingle
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Single)
+                            Case DataTypeEnum.adDouble
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Double)
+                            Case DataTypeEnum.adDate, DataTypeEnum.adDBDate
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Date)
+                            Case DataTypeEnum.adCurrency
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Decimal)
+                            Case DataTypeEnum.adBoolean
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Boolean)
+                            Case DataTypeEnum.adInteger
+                                rs_DB.Fields.Item(i).Value = CType(TextBoxArray(ColumnCounter).Text, Integer)
+                            Case DataTypeEnum.adVarWChar
+                                rs_DB.Fields.Item(i).Value = TextBoxArray(ColumnCounter).Text
+                            Case DataTypeEnum.adVarChar
+                                rs_DB.Fields.Item(i).Value = TextBoxArray(ColumnCounter).Text
+                            Case DataTypeEnum.adLongVarWChar
+                                rs_DB.Fields.Item(i).Value = TextBoxArray(ColumnCounter).Text
+                            Case Else
+                                ' The field keeps its stored value; the loop goes on with the next
+                                ' field.
+                                Microsoft.VisualBasic.MsgBox("Unbekannter Datentyp " & rs_DB.Fields.Item(i).Type)
+                        End Select
+                        ColumnCounter += 1
+                    Else
+                        Microsoft.VisualBasic.MsgBox("Mehr als " & 50 & " Felder im Datensatz !", MsgBoxStyle.Exclamation, " ! ! WARNUNG ! !")
+                        CloseDBCon()
+                        ' Leaving here skips Update, so nothing of this record is written.
+                        Exit Sub
+                    End If
+                Next
+                ' All field values are written in one Update after the loop.
+                rs_DB.Update()
+            Catch ex As Exception
+                ' Text that does not fit its field's type: nothing of this record is written.
+                Microsoft.VisualBasic.MsgBox("Eingabe passt nicht zum Datentyp des Feldes: " & ex.Message, MsgBoxStyle.Exclamation, " ! ! WARNUNG ! !")
+            End Try
         Else
             Microsoft.VisualBasic.MsgBox("Datensatz mit ID " & GeleseneID & " nicht gefunden !", MsgBoxStyle.Exclamation, " ! ! WARNUNG ! !")
         End If
