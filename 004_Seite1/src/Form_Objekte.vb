@@ -256,6 +256,7 @@ Public Class Form_Objekte
                         .Farbe = t_Farbe.Text
                         .Oberfläche = t_Oberfläche.Text
                         .Material = t_Material.Text
+                        .Aggregatzustand = t_Aggregatzustand.Text
                         .UndSonst = t_UndSonst.Text
                         .Custom1_Titel = t_Custom1Titel.Text
                         .Custom1_Value = t_Custom1.Text
@@ -269,6 +270,9 @@ Public Class Form_Objekte
                         .HasChanged = False
                     End With
                     Call Load_ObjekteListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Objekte)
+                Else
+                    ' The save failed: the object stays shown with its edits.
+                    Exit Sub
                 End If
             End If
         End If

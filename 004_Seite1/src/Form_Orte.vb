@@ -392,6 +392,7 @@ Public Class Form_Orte
                         If rb_Gewässer.Checked Then .Art = 5
                         If rb_Weg.Checked Then .Art = 6
                         .Lage = t_Lage.Text
+                        .Land = t_ArtSiedlung.Text
                         .AusdehnungAbmessung = t_AusdehnungAbmessung.Text
                         .CharakterArchitekturStil = t_CharacterArchitekturStil.Text
                         .ProfilEinwohnerMaterial = t_ProfilEinwohnerMaterial.Text
@@ -422,6 +423,9 @@ Public Class Form_Orte
                         .HasChanged = False
                     End With
                     Load_OrteListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Orte)
+                Else
+                    ' The save failed: the place stays shown with its edits.
+                    Exit Sub
                 End If
             End If
         End If

@@ -309,6 +309,7 @@ Public Class Form_Charaktere
                         .Geschlecht = t_Geschlecht.Text
                         .Rolle = t_Rolle.Text
                         .Haarfarbe = t_Haarfarbe.Text
+                        .Hautfarbe = t_Hautfarbe.Text
                         .Frisur_Bart = t_Frisur_Bart.Text
                         .Augenfarbe = t_Augenfarbe.Text
                         .Stimmlage = t_Stimmlage.Text
@@ -332,6 +333,9 @@ Public Class Form_Charaktere
                     End With
 
                     Load_CharaktereListe(Form_Schreibtisch.t_PRJ_ID.Text, Form_Schreibtisch.dgv_Charaktere)
+                Else
+                    ' The save failed: the character stays shown with its edits.
+                    Exit Sub
                 End If
 
             End If
