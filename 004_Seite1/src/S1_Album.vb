@@ -252,6 +252,7 @@ Module S1_Album
         If DragDrop Then 'Bild aus dem FileManager in Picturebox ziehen und fallen lassen
             MsgBox("Drag&Drop ist noch nicht implementiert",
                                MsgBoxStyle.Information, " * HINWEIS *")
+            GoTo LB_LetsGo
         Else
             If Filename = "" Then
                 If My.Computer.Clipboard.ContainsImage Then
