@@ -471,7 +471,7 @@ Module S1_Welt
                 rs_T36.Close()
 
 
-                If ACC_ExecSelect("Select * from T41_Album where (T41_TX_Typ = 35) and (T41_TX_Ref = " & Old_WE_ID.ToString & ") and (T41_Filter = 0)", rs_T41) > 0 Then
+                If ACC_ExecSelect("Select * from T41_Album where (T41_TX_Typ = 40) and (T41_TX_Ref = " & Old_WE_ID.ToString & ") and (T41_Filter = 0)", rs_T41) > 0 Then
                     Do While rs_T41.EOF = False
                         fInfo = New FileInfo(AlbumPath & rs_T41.Fields("T41_Filename").Value.ToString)
 
