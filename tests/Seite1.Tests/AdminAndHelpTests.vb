@@ -49,6 +49,10 @@ Public Class AdminAndHelpTests
         Assert.Contains("SQL 1", seen)
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Die Datenbankabfrage ist fehlgeschlagen") AndAlso l.Contains("T99_Nichts"))
         Assert.Contains("BOX Ergebnismenge der Abfrage ist leer!", seen)
+        ' a date field is saved; a text that is no number is refused, and the program goes on
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Eingabe passt nicht zum Datentyp des Feldes"))
+        Assert.StartsWith("2024-06-05", Sql("Select T42_ChangedOn || '|' || T42_Laenge from T42_Papierformat where T42_ID = 10").ToString())
+        Assert.EndsWith("|297", Sql("Select T42_ChangedOn || '|' || T42_Laenge from T42_Papierformat where T42_ID = 10").ToString())
     End Sub
 
     ' A database of version 30 is brought to 31 at start; the log shows in Form_UpdateDB.
@@ -95,6 +99,7 @@ Public Class AdminAndHelpTests
         Assert.Contains("Lizenz-Typ: TESTVERSION%0D", mail)
         Assert.Contains("Systeminformationen:%0D", mail)
         Assert.Contains("&CC=support@helpdesk.example", mail)
+        Assert.Contains("xdg-open mailto:feedback@contact.example?subject=Wunsch&body=Anregung/Wunsch:%0DMehr Farben%0D", mail)
     End Sub
     ' Help editor (admin) and help: a page made in the editor is what the help shows; a page that does not exist
     ' is reported; one bookmark per page; the search finds the page; the graphics check
@@ -107,6 +112,7 @@ Public Class AdminAndHelpTests
         Assert.Contains("SAVED 1", seen)
         Assert.Contains("SHOWN 1 Erste Schritte", seen)
         Assert.Contains("LINK Roman:00000", seen)
+        Assert.Contains("NUMBERED   2.  Zwei", seen)
         Assert.Contains("BOX Diese Seite ist bereits als Lesezeichen gesetzt!", seen)
         Assert.Contains("BOOKMARKS Erste Schritte", seen)
         Assert.Contains("FOUND 1", seen)
@@ -161,6 +167,17 @@ Module AdminJob
         Console.WriteLine("SQL " & Find(f, "lbl_RecsFound").Text)
         Find(f, "t_SQL_Check").Text = "Select * from T99_Nichts"
         Click(f, "btn_ManualSQL_Click")
+        tables.SelectedItem = "T42_Papierformat"
+        labels = CType(f.GetType().GetField("LabelArray").GetValue(f), Label())
+        Dim boxes = CType(f.GetType().GetField("TextBoxArray").GetValue(f), TextBox())
+        Find(f, "t_DB_ID").Text = "10"
+        Click(f, "btn_LoadDBSet_Click")
+        boxes(Array.FindIndex(labels, Function(l) l IsNot Nothing AndAlso l.Text = "T42_ChangedOn")).Text = "05.06.2024"
+        Dim laenge = boxes(Array.FindIndex(labels, Function(l) l IsNot Nothing AndAlso l.Text = "T42_Laenge"))
+        laenge.Text = "lang"
+        Click(f, "btn_SaveDBSet_Click")
+        laenge.Text = "297"
+        Click(f, "btn_SaveDBSet_Click")
         f.Close()
     End Sub
 End Module
@@ -205,6 +222,10 @@ Module ProblemReportJob
         Find(f, "t_Problembeschreibung").Text = "Absturz 100% & mehr"
         Click(f, "btn_SendMessage_Click")
         Threading.Thread.Sleep(1000)
+        f.GetType().GetMethod("btn_Feedback_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Find(f, "btn_Wunschzettel"), EventArgs.Empty})
+        Find(f, "t_Problembeschreibung").Text = "Mehr Farben"
+        Click(f, "btn_SendMessage_Click")
+        Threading.Thread.Sleep(1000)
         f.Close()
     End Sub
 End Module
@@ -222,7 +243,7 @@ Module HelpJob
         Click(f, "btn_New_HelpPage_Click")
         Find(f, "t_Help_Title").Text = "Erste Schritte"
         Dim text = CType(Find(f, "t_Help_Text"), TextBox)
-        text.Text = "Ein Roman beginnt mit der Idee."
+        text.Text = "Ein Roman beginnt mit der Idee." & vbLf & "<l#>Eins <b+>fett<b-> Ende" & vbLf & "Zwei<l=>"
         text.Select(4, 5)
         Click(f, "btn_Insert_Link_Click")
         Click(f, "btn_Save_HelpPage_Click")
@@ -231,6 +252,7 @@ Module HelpJob
         Dim h = Application.OpenForms("Form_Hilfe")
         Console.WriteLine("SHOWN " & Find(h, "t_Help_ID").Text & " " & Find(h, "lbl_Seitentitel").Text)
         Console.WriteLine("LINK " & String.Join(",", Find(h, "pan_Hilfe").Controls.OfType(Of Label)().Where(Function(l) l.Tag IsNot Nothing).Select(Function(l) l.Text & ":" & l.Tag.ToString())))
+        Console.WriteLine("NUMBERED " & Find(h, "pan_Hilfe").Controls.OfType(Of Label)().First(Function(l) l.Text.EndsWith("Zwei")).Text)
         Click(h, "SetBookmark_Click")
         Click(h, "SetBookmark_Click")
         Console.WriteLine("BOOKMARKS " & String.Join(",", Find(h, "pan_Lesezeichen").Controls.Cast(Of Control)().Select(Function(b) b.Text)))
@@ -238,7 +260,7 @@ Module HelpJob
         Click(h, "pic_Search_Click")
         Dim grid = CType(Find(Application.OpenForms("Form_Suchergebnis"), "dgv_Suchergebnis"), DataGridView)
         Console.WriteLine("FOUND " & grid.Rows.Count)
-        text.Text &= "$/nirgends/Bild.png,_PosX_,PosY,Scale%$"
+        text.Text &= "$/nirgends/Bild.png,_PosX_,PosY,Scale%$" & vbLf & "Preis: 5 $"
         Click(f, "btn_Save_HelpPage_Click")
         Click(f, "btn_CheckGraphics_Click")
         Console.WriteLine("GRAPHIC " & String.Join(",", grid.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value)))

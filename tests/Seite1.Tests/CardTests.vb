@@ -47,6 +47,30 @@ Public Module CardUser
         g.GetType().GetMethod(handler, Any).Invoke(g, {args})
     End Sub
 
+    ' Both cards of the grid opened at once (two rows selected), as a Shift-click does.
+    Private Sub OpenBoth(grid As String)
+        Dim g As DataGridView = C("Form_Schreibtisch", grid)
+        g.ClearSelection()
+        g.Rows(0).Selected = True
+        g.Rows(1).Selected = True
+        g.GetType().GetMethod("OnCellMouseUp", Any).Invoke(g, {New DataGridViewCellMouseEventArgs(1, 1, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+    End Sub
+
+    ' A field edited, the other card's button clicked (Yes, save) and back; then a name that the save refuses, and the
+    ' other card's button: the card stays. The name is put back.
+    Private Sub SwitchCards(form As String, field As String, value As String, name As String, id As String)
+        Dim switchTo = Sub(i As Integer) CType(C(form, "pan_Buttons"), Panel).Controls.OfType(Of Button)().First(Function(b) CInt(b.Tag) = i).PerformClick()
+        Dim before = ""
+        Go(Sub() Type(form, field, value),
+           Sub() switchTo(2),
+           Sub() switchTo(1),
+           Sub() See("SWITCHED " & C(form, field).Text),
+           Sub() before = C(form, name).Text,
+           Sub() Type(form, name, C(form, "pan_Buttons").Controls(1).Text),
+           Sub() switchTo(2),
+           Sub() See("STAYED " & C(form, name).Text & "|" & C(form, id).Text),
+           Sub() Type(form, name, before))
+    End Sub
 
     Private Sub See(text As String)
         Console.WriteLine("SEEN " & text)
@@ -156,6 +180,10 @@ Public Module CardUser
            Sub() Type("Form_Charaktere", "t_Name", "Anna Bergmann"),
            Sub() Click("Form_Charaktere", "btn_Save_Charakter"))
         WaitUntil(Function() Not F("Form_Charaktere").Visible)
+        Go(Sub() OpenBoth("dgv_Charaktere"))
+        SwitchCards("Form_Charaktere", "t_Hautfarbe", "hell", "t_Name", "t_CH_ID")
+        Go(Sub() Click("Form_Charaktere", "btn_Cancel"))
+        WaitUntil(Function() Not F("Form_Charaktere").Visible)
         Go(Sub() ClickRow("Form_Schreibtisch", "dgv_Charaktere", 1),
            Sub() Click("Form_Charaktere", "btn_Delete_Character"),
            Sub() SeeRows("select T10_ID, T10_Name, T10_Geburt, T10_Filter from T10_Person"),
@@ -253,7 +281,9 @@ Public Module CardUser
            Sub() Click("Form_Album", "cms_Delete"),
            Sub() SeeRows("select T41_Bezeichnung, T41_Filter from T41_Album where T41_ID = 1"),
            Sub() SeeRows("select T41_Bezeichnung from T41_Album where T41_ID = 2"),
-           Sub() See("FILES " & String.Join(",", Directory.GetFiles(Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Albumbilder").Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))))
+           Sub() See("FILES " & String.Join(",", Directory.GetFiles(Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Albumbilder").Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))),
+           Sub() F("Form_Album").GetType().GetMethod("pic_Album_1_DragDrop", Any).Invoke(F("Form_Album"), {C("Form_Album", "pic_Album_1"), New DragEventArgs(Nothing, 0, 5, 5, DragDropEffects.Copy, DragDropEffects.Copy)}),
+           Sub() SeeRows("select count(*) from T41_Album where T41_ID > 4"))
         Clock.Start()
     End Sub
 
@@ -331,7 +361,12 @@ Public Module CardUser
            Sub() Type("Form_Schreibtisch", "t_Search_Welt", "xyz"),
            Sub() SeeGrid("Form_Schreibtisch", "dgv_Welt"),
            Sub() Type("Form_Schreibtisch", "t_Search_Welt", "SYSTEM"),
-           Sub() SeeGrid("Form_Schreibtisch", "dgv_Welt"))
+           Sub() SeeGrid("Form_Schreibtisch", "dgv_Welt"),
+           Sub() OpenBoth("dgv_Orte"))
+        SwitchCards("Form_Orte", "t_ArtSiedlung", "Bayern", "t_Bezeichnung", "t_LOC_ID")
+        Go(Sub() Type("Form_Schreibtisch", "t_Search_Objekte", ""),
+           Sub() OpenBoth("dgv_Objekte"))
+        SwitchCards("Form_Objekte", "t_Aggregatzustand", "fest", "t_Bezeichnung", "t_OB_ID")
         Clock.Start()
     End Sub
 End Module
@@ -378,6 +413,8 @@ Public Class CardTests
         Assert.Contains("SEEN ROW 1|Anna Bergmann|01.02.1990|0", seen)
         Assert.Contains("SEEN ROW 2|Bruno Kalt||1", seen)
         Assert.Contains("SEEN ROW Änni|10|1", seen)
+        Assert.Contains("SEEN SWITCHED hell", seen)
+        Assert.Contains("SEEN STAYED Bruno Kalt|1", seen)
     End Sub
 
     ' Places and objects with their duplicate rule, the desk's sort and search, a world topic whose
@@ -398,6 +435,11 @@ Public Class CardTests
         Assert.Contains("SEEN ROW Magiesystem", seen)
         Assert.Contains("SEEN dgv_Welt: ", seen)
         Assert.Contains("SEEN dgv_Welt: Magiesystem", seen)
+        ' switching keeps what was saved; a refused save keeps the card shown
+        Assert.Contains("SEEN SWITCHED Bayern", seen)
+        Assert.Contains("SEEN STAYED Zollhaus|2", seen)
+        Assert.Contains("SEEN SWITCHED fest", seen)
+        Assert.Contains("SEEN STAYED Messer|2", seen)
     End Sub
 
     ' Both sides of a relationship are stored and shown on the other card; deleting it asks about the
@@ -430,6 +472,9 @@ Public Class CardTests
         Assert.Contains("SEEN ROW Gelöscht|1", seen)
         Assert.Contains("SEEN ROW Haus am See", seen)
         Assert.Contains("SEEN FILES Bild_2_Haus.png,Bild_3_Hund.png,Bild_4_Auto.png", seen)
+        ' a picture dropped on the album is only answered with a notice: no record is made
+        Assert.Contains("BOX Drag&Drop ist noch nicht implementiert", seen)
+        Assert.Contains("SEEN ROW 0", seen)
     End Sub
 
     <Fact>

@@ -212,6 +212,12 @@ Module ManuscriptJobs
         Tool("tsbtn_SaveAsNewVersion", "Form_Kapitel")
         Click(Fm("Form_Kapitel"), "btn_Save_KapitelData")
         Tab(1)
+        ' changed, and its record gone while it is open: the failed save keeps the tab
+        Type("Neu")
+        Db("update T02_Kapitel set T02_ID = T02_ID + 1000 where T02_Titel = 'Zweites'")
+        Tool("cmItem_CloseKapitel")
+        Tabs()
+        Db("update T02_Kapitel set T02_ID = T02_ID - 1000 where T02_Titel = 'Zweites'")
         Tool("cmItem_CloseKapitel")
         Tabs()
     End Sub
@@ -522,6 +528,8 @@ Public Class ManuscriptTests
     Public Sub Editor_Save_NewVersion_Close_SameAfterRestart()
         Dim seen = RunJob("Editor")
         Assert.Contains("BOX Kapitel wurde als neue Version gespeichert.", seen)
+        Assert.Contains("BOX Speichern des Kapiteltextes ist fehlgeschlagen!", seen)
+        Assert.Contains(seen, Function(l) l.StartsWith("TABS 1. Über die Brücke;2. Zweites"))
         Assert.Contains("TABS 1. Über die Brücke;+", seen)
         seen = RunJob("Reopen")
         Assert.Contains("LIST 0|Titelei (Vorschaltseiten)|;1|Über die Brücke|;1|Über die Brücke|Variante 1;2|Zweites|", seen)

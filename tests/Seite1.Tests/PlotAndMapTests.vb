@@ -109,6 +109,27 @@ Public Module PlotAndMapJobs
         fk = Frm("Form_Karte")
         mm = C(fk, "tab_Karten").TabPages(0).Controls("pan_Karte0").Controls("MMPanel_1")
         Say("MARKER " & mm.Controls("Textlabel").Text & "|" & mm.Left & "|" & mm.Top & "|" & mm.BackgroundImage?.Tag?.ToString())
+        ' the only marker deleted and a new one made; the map panned down and a route ended with Escape
+        pan = C(fk, "tab_Karten").TabPages(0).Controls("pan_Karte0")
+        Go(fk, "Handle_MMPanel_MouseDown", mm, Mouse(MouseButtons.Right))
+        C(fk, "tsmItem_Löschen").PerformClick()
+        C(fk, "tsmItem_New_MapMarker").PerformClick()
+        Say("MARKERS " & String.Join(",", pan.Controls.OfType(Of Panel)().Select(Function(m) m.Controls("Textlabel").Text)))
+        fk.Cursor = Cursors.NoMoveVert
+        Go(fk, "Handle_KartenPanel_MouseDown", pan, Mouse(MouseButtons.Left, New Point(300, 300)))
+        Go(fk, "Handle_KartenPanel_MouseMove", pan, Mouse(MouseButtons.Left, New Point(300, 200)))
+        Go(fk, "Handle_KartenPanel_MouseUp", pan, Mouse(MouseButtons.Left, New Point(300, 200)))
+        Dim plan = C(fk, "tab_Karten").TabPages(0).Tag
+        Say("OFFSET " & plan.GetType().GetField("MapOfsY").GetValue(plan).ToString())
+        C(fk, "tsmItem_New_Wegstrecke").PerformClick()
+        For Each p In {New Point(500, 300), New Point(600, 350)} : Go(fk, "Handle_KartenPanel_MouseUp", pan, Mouse(MouseButtons.Left, p)) : Next
+        Go(fk, "Form_KeyPress", fk, New KeyPressEventArgs(ChrW(27)))
+        ' a second plan, deleted: the first one's changes are saved on the way
+        C(fk, "tsmItem_New_Plan").PerformClick()
+        C(fk, "tab_Karten").SelectedIndex = 1
+        C(fk, "btn_Delete_Plan").PerformClick()
+        Say("PLANS " & C(fk, "tab_Karten").TabPages.Count)
+        C(fk, "tab_Karten").SelectedIndex = 0
         C(fk, "btn_Delete_Plan").PerformClick()
         Say("PLANS " & C(fk, "tab_Karten").TabPages.Count)
         C(fk, "btn_OK").PerformClick()
@@ -252,12 +273,19 @@ Public Class PlotAndMapTests
         Dim seen = RunJob("Karte")
 
         Assert.Contains("BOX Es wurde noch kein Kartenbild hinterlegt!", seen)
-        Assert.Equal({"Insel|00001_Insel.png|1"}, Rows("Select T51_Mapname, T51_Filename, T51_Filter from T51_Map"))
+        Assert.Equal({"Insel|00001_Insel.png|1", "Insel|00002_Insel.png|1"}, Rows("Select T51_Mapname, T51_Filename, T51_Filter from T51_Map"))
         Assert.True(File.Exists(Install & "Userdata/Karten/00001_Insel.png"))
         ' distance line: straight start; route: ring start, turned into an arrow; both end in an arrow
-        Assert.Equal({"0|1|2", "1|1|3"}, Rows("Select T53_StartTyp, T53_EndTyp, count(T54_ID) from T53_MapLine join T54_MapLinePoint on T54_MapLineRef = T53_ID where T53_Filter = 0 group by T53_ID"))
-        Assert.Equal({"Hafen|600|300|Pergament"}, Rows("Select T52_Text, T52_PosX, T52_PosY, T52_Filename from T52_MapMarker where T52_Filter = 0"))
+        Assert.Equal({"0|1|2", "1|1|3", "3|1|2"}, Rows("Select T53_StartTyp, T53_EndTyp, count(T54_ID) from T53_MapLine join T54_MapLinePoint on T54_MapLineRef = T53_ID where T53_Filter = 0 group by T53_ID"))
         Assert.Contains("MARKER Hafen|600|300|Pergament", seen)
+        ' after the only marker was deleted a new one is made; on the map panned by 100, the new marker and the route
+        ' ended with Escape keep their places on the map; deleting the second plan saved them first
+        Assert.Contains("MARKERS Textfeld", seen)
+        Assert.Contains("OFFSET -100", seen)
+        Assert.Equal({"Hafen|600|300|Pergament|1", "Textfeld|20|40||0"}, Rows("Select T52_Text, T52_PosX, T52_PosY, T52_Filename, T52_Filter from T52_MapMarker"))
+        Assert.Equal({"500|400", "600|450"}, Rows("Select T54_PosX, T54_PosY from T54_MapLinePoint where T54_MapLineRef = 3"))
+        Assert.Contains("BOX Du hast die Daten mindestens eines Plans verändert. Sollen diese Änderungen gespeichert werden ?", seen)
+        Assert.Contains("PLANS 1", seen)
         Assert.Contains("BOX Möchtest Du den aktiven Plan wirklich löschen?", seen)
         Assert.Contains("PLANS 0", seen)
         Assert.Equal("EXIT", seen.Last())
