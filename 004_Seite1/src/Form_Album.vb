@@ -88,9 +88,9 @@ Public Class Form_Album
         End If
         If e.Button = Windows.Forms.MouseButtons.Left Then
             PicBoxSelected = sender
-            ' A Tag above 0 means the slot holds a stored picture, which opens enlarged. Otherwise
-            ' a file is picked for the empty slot.
-            If CLng(PicBoxSelected.Tag) > 0L Then
+            ' A Tag above 0 means the slot holds a stored picture, which opens enlarged. Otherwise,
+            ' or when its file was not found (no Image), a file is picked for the slot.
+            If CLng(PicBoxSelected.Tag) > 0L AndAlso PicBoxSelected.Image IsNot Nothing Then
                 With Form_AlbumZoom
                     LoadPicture(.pic_Zoom, PicBoxSelected.Tag)
                     .ShowDialog()

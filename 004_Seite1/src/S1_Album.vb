@@ -102,9 +102,10 @@ Module S1_Album
                     Filename = rec.Fields("T41_Filename").Value.ToString
                     If Filename > "" Then
                         Try
-                            LoadPicture(piCtr, CLng(rec.Fields("T41_ID").Value))
-                            ' The Tag keeps the record ID so DeletePicture can find the row.
+                            ' The Tag keeps the record ID so DeletePicture can find the row, also
+                            ' when the picture cannot be loaded.
                             piCtr.Tag = rec.Fields("T41_ID").Value.ToString
+                            LoadPicture(piCtr, CLng(rec.Fields("T41_ID").Value))
                         Catch
                             MsgBox("Das Bild """ & Filename & """ wurde nicht im Album-Ordner gefunden oder konnte nicht geladen werden!",
                                    MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
@@ -271,6 +272,7 @@ Module S1_Album
                         Catch
                             MsgBox("Die Daten aus der Zwischenablage können hier nicht importiert werden.",
                                    MsgBoxStyle.OkOnly, "Inkompatibles Datenformat")
+                            GoTo LB_LetsGo
                         End Try
                     Else
                         MsgBox("Die Zwischenablage enthält weder ein Bild noch eine Bilddatei !",
@@ -279,7 +281,13 @@ Module S1_Album
                     End If
                 End If
             Else
-                PicBox.Load(Filename)
+                Try
+                    PicBox.Load(Filename)
+                Catch
+                    MsgBox("Das Bild """ & Filename & """ konnte nicht geladen werden!",
+                           MsgBoxStyle.OkOnly, "Inkompatibles Datenformat")
+                    GoTo LB_LetsGo
+                End Try
             End If
 
 
@@ -341,10 +349,14 @@ Module S1_Album
             rec.Update()
             rec.Close()
 
-            ' The record is updated before the file is written, so if Save throws, the record
-            ' stays and Reload_Album later reports the picture as not found. (GDI+ takes the name
-            ' as it is: the separators are the system's own.)
-            PicBox.Image.Save(Replace(AlbumPath & Filename, "\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
+            ' The record is updated before the file is written, so if Save fails, the record
+            ' stays, a box says so, and Reload_Album later reports the picture as not found. (GDI+
+            ' takes the name as it is: the separators are the system's own.)
+            Try
+                PicBox.Image.Save(Replace(AlbumPath & Filename, "\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
+            Catch
+                MsgBox("Das Bild konnte nicht im Album-Ordner gespeichert werden!", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
+            End Try
         Else
             MsgBox("Es konnte kein neuer Album-Datensatz erzeugt werden!", MsgBoxStyle.Exclamation, " # DATENBANK-FEHLER # ")
         End If
