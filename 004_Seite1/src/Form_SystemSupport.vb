@@ -294,9 +294,9 @@ Public Class Form_SystemSupport
         sTabelle = cb_Tabelle.SelectedItem.ToString
         sTabellenSpalte = Strings.Left(sTabelle, 4) & "ID"
 
-        ' The record with ID 1 is used as a sample to get field names and first values.
-        If ACC_ExecSelect("Select * from " & sTabelle & " where " & sTabellenSpalte & " = 1", rs_DB) = 1 Then
-            t_DB_ID.Text = "1"
+        ' The record with the lowest ID is used as a sample to get field names and first values.
+        If ACC_ExecSelect("Select * from " & sTabelle & " where " & sTabellenSpalte & " = (Select min(" & sTabellenSpalte & ") from " & sTabelle & ")", rs_DB) = 1 Then
+            t_DB_ID.Text = rs_DB.Fields(0).Value.ToString
             ' Indexes 0 to 50 give 51 box and label pairs; unused ones are hidden rather than
             ' removed.
             For iSpaltenZähler = 0 To 50
