@@ -343,14 +343,16 @@ Public Class Form_Plotmaker
         If AktKarte.Left < 0 Then
             AktKarte.Left = 10
         End If
-        If AktKarte.Top < 0 Then
+        ' Top and bottom are kept only for a card on the board: in a column they count from the
+        ' column's scroll panel, where a long column goes on below.
+        If AktKarte.Top < 0 AndAlso AktKarte.Parent Is TabScroll Then
             AktKarte.Top = 10
         End If
         If AktKarte.Left + AktKarte.Width > Me.Width - 16 Then
             AktKarte.Left = Me.Width - 26 - AktKarte.Width
         End If
         ' A bottom edge below 600 moves the card up so that it ends at 590.
-        If (AktKarte.Top + AktKarte.Height) > 600 Then
+        If (AktKarte.Top + AktKarte.Height) > 600 AndAlso AktKarte.Parent Is TabScroll Then
             AktKarte.Top = 590 - AktKarte.Height
         End If
         If Drag_Karte Then
