@@ -1049,7 +1049,7 @@ Module S1_Karten
                                             For mlpi As Integer = 0 To ML.MapLinePoints.GetUpperBound(0)
                                                 MLP = ML.MapLinePoints(mlpi)
                                                 If MLP.MapLinePoint_ID = 0 Then 'neuen Record einfügen
-                                                    Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
+                                                    ML.MapLinePoints(mlpi).MapLinePoint_ID = Create_MapLinePointRec(ML.MapLine_ID, MLP.MapLinePoint_PosX, MLP.MapLinePoint_PosY, MLP.MapLinePoint_Number, MLP.MapLinePoint_Last, MLP.MapLinePoint_Next, MLP.MapLinePointTyp)
                                                 End If
                                                 If CLng(resLPData.Fields("T54_ID").Value) = MLP.MapLinePoint_ID Then
                                                     MLPIstNeu = True
