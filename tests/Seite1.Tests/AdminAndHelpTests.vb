@@ -37,9 +37,12 @@ Public Class AdminAndHelpTests
         End Using
     End Function
 
-    ' Admin mode: table list and its fields' places, one record saved and loaded again, manual SQL (and one that fails).
+    ' Admin mode: table list and its fields' places, one record saved and loaded again, manual SQL (and one that fails);
+    ' a table whose record 1 was deleted shows its first record.
     <Fact>
     Public Sub Administration_TableList_RecordSaveLoad_ManualSQL()
+        RunSeite1("")
+        Sql("Delete from T42_Papierformat where T42_ID = 1")
         Dim seen = RunSeite1("AdminJob", "ADMIN")
 
         Assert.Contains(seen, Function(l) l.StartsWith("TABLES ") AndAlso l.Contains("T00_System") AndAlso l.Contains("T01_Projekt"))
@@ -49,6 +52,7 @@ Public Class AdminAndHelpTests
         Assert.Contains("SQL 1", seen)
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Die Datenbankabfrage ist fehlgeschlagen") AndAlso l.Contains("T99_Nichts"))
         Assert.Contains("BOX Ergebnismenge der Abfrage ist leer!", seen)
+        Assert.Contains("FIRST 2", seen)
         ' a date field is saved; a text that is no number is refused, and the program goes on
         Assert.Contains(seen, Function(l) l.StartsWith("BOX Eingabe passt nicht zum Datentyp des Feldes"))
         Assert.StartsWith("2024-06-05", Sql("Select T42_ChangedOn || '|' || T42_Laenge from T42_Papierformat where T42_ID = 10").ToString())
@@ -168,6 +172,7 @@ Module AdminJob
         Find(f, "t_SQL_Check").Text = "Select * from T99_Nichts"
         Click(f, "btn_ManualSQL_Click")
         tables.SelectedItem = "T42_Papierformat"
+        Console.WriteLine("FIRST " & Find(f, "t_DB_ID").Text)
         labels = CType(f.GetType().GetField("LabelArray").GetValue(f), Label())
         Dim boxes = CType(f.GetType().GetField("TextBoxArray").GetValue(f), TextBox())
         Find(f, "t_DB_ID").Text = "10"

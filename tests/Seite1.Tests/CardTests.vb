@@ -259,6 +259,8 @@ Public Module CardUser
         Using b As New Drawing.Bitmap(40, 30)
             b.SetPixel(1, 1, Drawing.Color.Red)
             b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+            Directory.CreateDirectory(Environment.GetEnvironmentVariable("S1_InstallPath") & "System/Graphics")
+            b.Save(Environment.GetEnvironmentVariable("S1_InstallPath") & "System/Graphics/NotFound.png", Drawing.Imaging.ImageFormat.Png)
         End Using
         NewProject()
         Go(Sub() Click("Form_Schreibtisch", "btx_Charaktere"))
@@ -284,6 +286,26 @@ Public Module CardUser
            Sub() See("FILES " & String.Join(",", Directory.GetFiles(Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Albumbilder").Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))),
            Sub() F("Form_Album").GetType().GetMethod("pic_Album_1_DragDrop", Any).Invoke(F("Form_Album"), {C("Form_Album", "pic_Album_1"), New DragEventArgs(Nothing, 0, 5, 5, DragDropEffects.Copy, DragDropEffects.Copy)}),
            Sub() SeeRows("select count(*) from T41_Album where T41_ID > 4"))
+        ' a file that is no picture, first in the clipboard's file list and then picked: a box each, no title asked,
+        ' no record, the connection closed; a picture file gone from the album folder: a click picks a file for its slot,
+        ' and the slot can be deleted
+        Dim notPicture = Environment.GetEnvironmentVariable("S1_InstallPath") & "notiz.png"
+        File.WriteAllText(notPicture, "kein Bild")
+        Go(Sub() Clipboard.SetFileDropList(New Specialized.StringCollection From {notPicture}),
+           Sub() ClickPicture(4, MouseButtons.Right), Sub() Click("Form_Album", "cms_Insert"),
+           Sub() See("TITLE " & F("Form_Texteingabe").Visible),
+           Sub() ClickPicture(4, MouseButtons.Left))
+        PickFile("Bild auswählen", "Form_Album", "OpenFileDialogAlbum", notPicture)
+        Go(Sub() See("DB " & S1.GetType("Seite_1.S1_Database").GetField("DBConIsOpen").GetValue(Nothing).ToString()),
+           Sub() File.Delete(Environment.GetEnvironmentVariable("S1_InstallPath") & "Userdata/Albumbilder/Bild_3_Hund.png"),
+           Sub() Click("Form_Charaktere", "btn_Album_Charaktere"),
+           Sub() ClickPicture(2, MouseButtons.Left))
+        WaitFor("Bild auswählen")
+        Go(Sub() CType(GetType(FileDialog).GetField("cancelButton", Any).GetValue(C("Form_Album", "OpenFileDialogAlbum")), Button).PerformClick(),
+           Sub() ClickPicture(2, MouseButtons.Right),
+           Sub() Click("Form_Album", "cms_Delete"),
+           Sub() SeeRows("select T41_ID, T41_Bezeichnung, T41_Filter from T41_Album where T41_ID = 3"),
+           Sub() SeeRows("select count(*), 'neu' from T41_Album where T41_ID > 4"))
         Clock.Start()
     End Sub
 
@@ -475,6 +497,13 @@ Public Class CardTests
         ' a picture dropped on the album is only answered with a notice: no record is made
         Assert.Contains("BOX Drag&Drop ist noch nicht implementiert", seen)
         Assert.Contains("SEEN ROW 0", seen)
+        Assert.Contains("BOX Die Daten aus der Zwischenablage können hier nicht importiert werden.", seen)
+        Assert.Contains("SEEN TITLE False", seen)
+        Assert.Contains(seen, Function(l) l.StartsWith("BOX Das Bild """) AndAlso l.EndsWith("notiz.png"" konnte nicht geladen werden!"))
+        Assert.Contains("SEEN DB Closed", seen)
+        Assert.Contains("BOX Das Bild ""Bild_3_Hund.png"" wurde nicht im Album-Ordner gefunden oder konnte nicht geladen werden!", seen)
+        Assert.Contains("SEEN ROW 3|Gelöscht|1", seen)
+        Assert.Contains("SEEN ROW 0|neu", seen)
     End Sub
 
     <Fact>

@@ -68,6 +68,21 @@ Public Module PlotAndMapJobs
         C(pm, "tms_Create_Spalte").PerformClick()
         C(pm, "cms_Spalte").Close()
         Say("BOARDS " & C(pm, "Tab_Plotboards").TabPages.Count & " COLUMNS " & bg.Controls.Count)
+        ' a long column: four new cards dragged under the first; a click on the lowest card leaves it where it is
+        For i = 1 To 4
+            C(pm, "btn_Create_Plotkarte").PerformClick()
+            Dim t = C(pm, "Tab_Plotboards").TabPages(0).Controls("Karte-1").Controls(0)
+            Go(pm, "Handle_KartenTitel_MouseEnter", t, EventArgs.Empty)
+            Go(pm, "Handle_KartenTitel_MouseDown", t, Mouse(MouseButtons.Left))
+            Cursor.Position = New Point(pm.Left + 8 + 250 + bg.Controls("Spaltenpanel-3").Left + 125, pm.Top + 30 + 36 + 150)
+            Go(pm, "Handle_KartenTitel_MouseMove", t, Mouse(MouseButtons.Left))
+            Go(pm, "Handle_KartenTitel_MouseUp", t, Mouse(MouseButtons.Left))
+        Next
+        Dim low As Control = bg.Controls("Spaltenpanel-3").Controls("Scrollpanel-3").Controls.Cast(Of Control)().OrderBy(Function(k) k.Top).Last()
+        Dim lowTop = low.Top
+        Go(pm, "Handle_KartenPanel_MouseDown", low, Mouse(MouseButtons.Left, New Point(100, 60)))
+        Go(pm, "Handle_KartenPanel_MouseUp", low, Mouse(MouseButtons.Left, New Point(100, 60)))
+        Say("CLICKED " & lowTop & " " & low.Top)
         C(pm, "btn_OK").PerformClick()
     End Sub
 
@@ -259,12 +274,13 @@ Public Class PlotAndMapTests
         Assert.Contains("DIALOG Form_PlotmakerHinweise", seen)
         Assert.Contains("MOVED Scrollpanel-3", seen)
         Assert.Contains("CARD Akt Drei|  Mentor|Held trifft Mentor|True", seen)
-        Assert.Equal({"Akt Drei|  Mentor|Held trifft Mentor"}, Rows("Select T46_Bezeichnung, T47_Bezeichnung, T47_Text from T47_Plotkarte join T46_Plotspalte on T46_ID = T47_SpalteRef"))
+        Assert.Equal({"Akt Drei|  Mentor|Held trifft Mentor", "Akt Drei|  NEUE KARTE|", "Akt Drei|  NEUE KARTE|", "Akt Drei|  NEUE KARTE|", "Akt Drei|  NEUE KARTE|"}, Rows("Select T46_Bezeichnung, T47_Bezeichnung, T47_Text from T47_Plotkarte join T46_Plotspalte on T46_ID = T47_SpalteRef"))
         ' trial: "add board" is off and refuses, the eleven columns a board starts with admit no more
         Assert.Contains("CREATE False", seen)
         Assert.Contains("BOX Mehr als ein Plot-Board ist mit der Testversion nicht möglich!", seen)
         Assert.Contains("BOX Mehr als 10 Plot-Spalten sind mit der Testversion nicht möglich!", seen)
         Assert.Contains("BOARDS 3 COLUMNS 11", seen)
+        Assert.Contains("CLICKED 510 510", seen)
         Assert.Equal("EXIT", seen.Last())
     End Sub
 
