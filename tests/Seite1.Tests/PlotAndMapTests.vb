@@ -37,11 +37,14 @@ Public Module PlotAndMapJobs
         Dim card = tab.Controls("Karte-1"), title = card.Controls(0)
         Dim bg As Panel = tab.Controls("pan_BGScroll1")
         ' drag by the title into the third column: the mouse goes where Get_SpaltenPanel sees that column
-        Go(pm, "Handle_KartenTitel_MouseEnter", title, EventArgs.Empty)
-        Go(pm, "Handle_KartenTitel_MouseDown", title, Mouse(MouseButtons.Left))
-        Cursor.Position = New Point(pm.Left + 8 + 250 + bg.Controls("Spaltenpanel-3").Left + 125, pm.Top + 30 + 36 + 150)
-        Go(pm, "Handle_KartenTitel_MouseMove", title, Mouse(MouseButtons.Left))
-        Go(pm, "Handle_KartenTitel_MouseUp", title, Mouse(MouseButtons.Left))
+        Dim drag = Sub(t As Control)
+                       Go(pm, "Handle_KartenTitel_MouseEnter", t, EventArgs.Empty)
+                       Go(pm, "Handle_KartenTitel_MouseDown", t, Mouse(MouseButtons.Left))
+                       Cursor.Position = New Point(pm.Left + 8 + 250 + bg.Controls("Spaltenpanel-3").Left + 125, pm.Top + 30 + 36 + 150)
+                       Go(pm, "Handle_KartenTitel_MouseMove", t, Mouse(MouseButtons.Left))
+                       Go(pm, "Handle_KartenTitel_MouseUp", t, Mouse(MouseButtons.Left))
+                   End Sub
+        drag(title)
         Say("MOVED " & card.Parent.Name)
         ' title (context menu), colour 3, text, column title, save
         Go(pm, "Handle_KartenTitel_MouseDown", title, Mouse(MouseButtons.Right))
@@ -71,12 +74,7 @@ Public Module PlotAndMapJobs
         ' a long column: four new cards dragged under the first; a click on the lowest card leaves it where it is
         For i = 1 To 4
             C(pm, "btn_Create_Plotkarte").PerformClick()
-            Dim t = C(pm, "Tab_Plotboards").TabPages(0).Controls("Karte-1").Controls(0)
-            Go(pm, "Handle_KartenTitel_MouseEnter", t, EventArgs.Empty)
-            Go(pm, "Handle_KartenTitel_MouseDown", t, Mouse(MouseButtons.Left))
-            Cursor.Position = New Point(pm.Left + 8 + 250 + bg.Controls("Spaltenpanel-3").Left + 125, pm.Top + 30 + 36 + 150)
-            Go(pm, "Handle_KartenTitel_MouseMove", t, Mouse(MouseButtons.Left))
-            Go(pm, "Handle_KartenTitel_MouseUp", t, Mouse(MouseButtons.Left))
+            drag(C(pm, "Tab_Plotboards").TabPages(0).Controls("Karte-1").Controls(0))
         Next
         Dim low As Control = bg.Controls("Spaltenpanel-3").Controls("Scrollpanel-3").Controls.Cast(Of Control)().OrderBy(Function(k) k.Top).Last()
         Dim lowTop = low.Top
