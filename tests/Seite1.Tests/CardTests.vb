@@ -9,6 +9,8 @@ Imports Mono.Data.Sqlite
 Public Module CardUser
     Private WithEvents Clock As New Timer With {.Interval = 150}
     Private ReadOnly Steps As New Queue(Of Object)    ' an Action, or a condition to wait for
+    Private Pending As Boolean                        ' a step handed to the message loop and not yet begun
+    Private Running As Integer                        ' steps begun and not yet ended: one waits in the dialog it opened
     Private ReadOnly S1 As Assembly = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Seite1.exe"))
     Private Const Any = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
@@ -113,7 +115,7 @@ Public Module CardUser
     End Sub
 
     Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
-        If Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+        If Pending OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
         If Steps.Count = 0 Then
             Clock.Stop()
             F("Form_Schreibtisch").Close()
@@ -123,21 +125,28 @@ Public Module CardUser
         ' Mono's ShowDialog disables the other forms and enables them again only when the dialog is closed, not when it
         ' hides itself as the program's dialogs do (Windows enables them again then): do that here.
         Dim forms = Application.OpenForms.Cast(Of Form)().ToArray()
-        If Not forms.Any(Function(x) x.Visible AndAlso x.Modal) Then
+        Dim modal = forms.Any(Function(x) x.Visible AndAlso x.Modal)
+        If Not modal Then
             For Each x In forms.Where(Function(y) Not y.Enabled) : x.Enabled = True : Next
         End If
+        ' A step goes on after its message box was answered: the next one waits for its end, or for a dialog it opened.
+        If Running > 0 AndAlso Not modal Then Return
         ' Run from the message loop, not in this handler: a Mono timer does not tick again while its handler runs.
         If TypeOf Steps.Peek() Is Func(Of Boolean) Then
             If CType(Steps.Peek(), Func(Of Boolean))() Then Steps.Dequeue()
             Return
         End If
         Dim action As Action = Steps.Dequeue()
+        Pending = True
         F("Form_Schreibtisch").BeginInvoke(Sub()
+                                               Pending = False
+                                               Running += 1
                                                Try
                                                    action()
                                                Catch ex As Exception
                                                    See("ERROR " & ex.ToString().Replace(vbLf, "|"))
                                                End Try
+                                               Running -= 1
                                            End Sub)
     End Sub
 
